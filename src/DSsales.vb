@@ -1,0 +1,6 @@
+Partial Class DSsales
+    Partial Class DT_02_UnterDataTable
+
+    End Class
+
+End Class

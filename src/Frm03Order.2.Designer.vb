@@ -1,0 +1,62 @@
+Partial Class Frm03Order
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BoxTable As System.Windows.Forms.GroupBox
+    Friend WithEvents LblTablename As System.Windows.Forms.Label
+    Friend WithEvents BoxPerson1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LPerson As System.Windows.Forms.Label
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ButBack As System.Windows.Forms.Button
+    Friend WithEvents ButDelete As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButAdd As System.Windows.Forms.Button
+    Friend WithEvents ButClear As System.Windows.Forms.Button
+    Friend WithEvents But0 As System.Windows.Forms.Button
+    Friend WithEvents But9 As System.Windows.Forms.Button
+    Friend WithEvents But8 As System.Windows.Forms.Button
+    Friend WithEvents But7 As System.Windows.Forms.Button
+    Friend WithEvents But6 As System.Windows.Forms.Button
+    Friend WithEvents But5 As System.Windows.Forms.Button
+    Friend WithEvents But4 As System.Windows.Forms.Button
+    Friend WithEvents But3 As System.Windows.Forms.Button
+    Friend WithEvents But2 As System.Windows.Forms.Button
+    Friend WithEvents But1 As System.Windows.Forms.Button
+    Friend WithEvents idFood As System.Windows.Forms.Label
+    Friend WithEvents lOrder As System.Windows.Forms.Label
+    Friend WithEvents ButOrder As System.Windows.Forms.Button
+    Friend WithEvents EingabeHold As System.Windows.Forms.Label
+    Friend WithEvents Gextras As System.Windows.Forms.DataGridView
+    Friend WithEvents ShowPrice As System.Windows.Forms.Label
+    Friend WithEvents LblNichtImMenu As System.Windows.Forms.Label
+    Friend WithEvents TimNotMenue As System.Windows.Forms.Timer
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+
+    Friend WithEvents GOrder As System.Windows.Forms.DataGridView
+    Friend WithEvents ButChangePrice As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BoxOrder As System.Windows.Forms.GroupBox
+    Friend WithEvents LblMakeBy As System.Windows.Forms.Label
+    Friend WithEvents LblVatNo As System.Windows.Forms.Label
+    Friend WithEvents Lpricein As System.Windows.Forms.Label
+    Friend WithEvents LblThaiZub As System.Windows.Forms.Label
+    Friend WithEvents LblThaiTxt As System.Windows.Forms.Label
+    Friend WithEvents LblEngZub As System.Windows.Forms.Label
+    Friend WithEvents LblEngTxt As System.Windows.Forms.Label
+    Friend WithEvents IDrExtr As System.Windows.Forms.Label
+    Friend WithEvents LKonto As System.Windows.Forms.Label
+    Friend WithEvents Lprice As System.Windows.Forms.Label
+    Friend WithEvents lNr As System.Windows.Forms.Label
+    Friend WithEvents BoxLady As System.Windows.Forms.GroupBox
+    Friend WithEvents LblXX As System.Windows.Forms.Label
+    Friend WithEvents LblLadyAnz As System.Windows.Forms.Label
+    Friend WithEvents LblLadyNr As System.Windows.Forms.Label
+    Friend WithEvents LblLadyArt As System.Windows.Forms.Label
+    Friend WithEvents LblLadyName As System.Windows.Forms.Label
+    Friend WithEvents BtnNotInMenu As System.Windows.Forms.Button
+    Friend WithEvents GPSelNiM As System.Windows.Forms.GroupBox
+    Friend WithEvents ButAcc07 As System.Windows.Forms.Button
+    Friend WithEvents ButAcc06 As System.Windows.Forms.Button
+    Friend WithEvents ButAcc05 As System.Windows.Forms.Button
+    Friend WithEvents ButAcc04 As System.Windows.Forms.Button
+    Friend WithEvents ButAcc03 As System.Windows.Forms.Button
+End Class

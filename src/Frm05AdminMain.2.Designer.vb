@@ -1,0 +1,67 @@
+Partial Class Frm05AdminMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ButSetting As System.Windows.Forms.Button
+    Friend WithEvents LblAdmin As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButTab1 As System.Windows.Forms.Button
+    Friend WithEvents ButTab3 As System.Windows.Forms.Button
+    Friend WithEvents ButTab4 As System.Windows.Forms.Button
+    Friend WithEvents ButTab5 As System.Windows.Forms.Button
+    Friend WithEvents ButTab6 As System.Windows.Forms.Button
+    Friend WithEvents ButTab2 As System.Windows.Forms.Button
+    Friend WithEvents ButEnde As System.Windows.Forms.Button
+    Friend WithEvents ButBackup As System.Windows.Forms.Button
+    Friend WithEvents ButLogOff As System.Windows.Forms.Button
+    Friend WithEvents ButReport As System.Windows.Forms.Button
+    Friend WithEvents ButHappy As System.Windows.Forms.Button
+    Friend WithEvents ButTable As System.Windows.Forms.Button
+    Friend WithEvents ButtUser As System.Windows.Forms.Button
+    Friend WithEvents ButLadys As System.Windows.Forms.Button
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GBoxSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents LblPlace As System.Windows.Forms.Label
+    Friend WithEvents GBoxUser As System.Windows.Forms.GroupBox
+    Friend WithEvents GBTable As System.Windows.Forms.GroupBox
+    Friend WithEvents ButPrinter As System.Windows.Forms.Button
+    Friend WithEvents GBoxLadyBoy As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxTab1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxBackup As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxReport As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxHappy As System.Windows.Forms.GroupBox
+    Friend WithEvents LblMenuChange As System.Windows.Forms.Label
+    Friend WithEvents ButLogo As System.Windows.Forms.Button
+    Friend WithEvents GBoxMWSt As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioBohne As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioBexcl As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioBincl As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtVat1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtVat5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVat3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVat6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVat4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVat2 As System.Windows.Forms.TextBox
+    Friend WithEvents LblService As System.Windows.Forms.Label
+    Friend WithEvents LblKurTax As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,59 @@
+Partial Class Frm05AdminMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DGVtab1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButTab1New As System.Windows.Forms.Button
+    Friend WithEvents LblEx2 As System.Windows.Forms.Label
+    Friend WithEvents LblEx1 As System.Windows.Forms.Label
+    Friend WithEvents ButTab1Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab1Edit As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents ButTab5Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab5Edit As System.Windows.Forms.Button
+    Friend WithEvents ButTab5New As System.Windows.Forms.Button
+    Friend WithEvents DGVtab5 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ButTab6Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab6Edit As System.Windows.Forms.Button
+    Friend WithEvents ButTab6New As System.Windows.Forms.Button
+    Friend WithEvents DGVtab6 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents ButTab4Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab4Edit As System.Windows.Forms.Button
+    Friend WithEvents ButTab4New As System.Windows.Forms.Button
+    Friend WithEvents DGVtab4 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ButTab3Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab3Edit As System.Windows.Forms.Button
+    Friend WithEvents ButTab3New As System.Windows.Forms.Button
+    Friend WithEvents DGVtab3 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents ButTab2Delete As System.Windows.Forms.Button
+    Friend WithEvents ButTab2Edit As System.Windows.Forms.Button
+    Friend WithEvents ButTab2New As System.Windows.Forms.Button
+    Friend WithEvents DGVtab2 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButDPdelete As System.Windows.Forms.Button
+    Friend WithEvents ButDPEdit As System.Windows.Forms.Button
+    Friend WithEvents ButDPNew As System.Windows.Forms.Button
+    Friend WithEvents DGVDrinkPers As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButDPsave As System.Windows.Forms.Button
+    Friend WithEvents CBtime As System.Windows.Forms.CheckBox
+    Friend WithEvents CBoffDuty As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtSprache2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSprache1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIDdp As System.Windows.Forms.TextBox
+    Friend WithEvents LblnewDP As System.Windows.Forms.Label
+    Friend WithEvents ButDPcancel As System.Windows.Forms.Button
+    Friend WithEvents GPHHdaytime As System.Windows.Forms.GroupBox
+    Friend WithEvents ButHHcance As System.Windows.Forms.Button
+    Friend WithEvents LblNewHH As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButHHsave As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,37 @@
+Imports System.Data.SQLite
+Imports LarcomAndYoung.Tools.Announcer
+Imports LarcomAndYoung.Tools.Convertor
+Imports Microsoft.Reporting.WinForms
+
+
+Partial Module ModPrint
+#Region "Drucken vom TALDATEC"
+
+    Private PrintForm As Frm20Print
+
+    ''' <summary>
+    ''' Created once with the module, so every print job here shares one preview and one page setup
+    ''' dialog.
+    ''' </summary>
+    Private ppdld As New System.Windows.Forms.PrintPreviewDialog
+    Private psdlg As New PageSetupDialog
+
+    Private x10 As Int32 = 10
+    Private x12 As Int32 = 12
+    Private x8 As Int32 = 8
+    Private Txtlaenge35 As Int32 = 35
+    Private Txtlaenge30 As Int32 = 30
+    Private Txtlaenge25 As Int32 = 25
+    ''' <summary>
+    ''' Starts at 0 until assigned.
+    ''' </summary>
+    Private m_intCurrentPage As Integer
+
+
+    Private strTeil1 As String
+    Private strTeil2 As String
+    Private strTeilZW As String
+
+#End Region
+
+End Module

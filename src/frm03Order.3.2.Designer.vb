@@ -1,0 +1,4 @@
+Partial Class frm03Order
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm05AdminMain
+    Inherits System.Windows.Forms.Form
+
+End Class
