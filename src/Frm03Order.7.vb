@@ -19,14 +19,14 @@ Partial Public Class Frm03Order
             L1 = Len(EnGOrder) - Len(Mid(EnGOrder, 1, InStr(1, EnGOrder, "/") - 1))
             LblEngTxt.Text = Mid(EnGOrder, 1, InStr(1, EnGOrder, "/") - 1)
             Zub = L1
-            LblEngZub.Text = Right(EnGOrder.ToString, Zub)
+            LblEngZub.Text = Strings.Right(EnGOrder.ToString, Zub)
             Ausdruck = Len(ThaiOrder)
             ' The Thai text is cut at its own first slash, not at the position found in the
             ' English text.
             Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
             LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
             Zub = Q1
-            LblThaiZub.Text = Right(ThaiOrder.ToString, Zub)
+            LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
         Else
             LblEngTxt.Text = EnGOrder
             LblThaiTxt.Text = ThaiOrder
@@ -69,12 +69,12 @@ Partial Public Class Frm03Order
             L1 = Len(EnGOrder) - Len(Mid(EnGOrder, 1, InStr(1, EnGOrder, "/") - 1))
             LblEngTxt.Text = Mid(EnGOrder, 1, InStr(1, EnGOrder, "/") - 1)
             Zub = L1
-            LblEngZub.Text = Right(EnGOrder.ToString, Zub)
+            LblEngZub.Text = Strings.Right(EnGOrder.ToString, Zub)
             Ausdruck = Len(ThaiOrder)
             Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
             LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
             Zub = Q1
-            LblThaiZub.Text = Right(ThaiOrder.ToString, Zub)
+            LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
         Else
             LblEngTxt.Text = EnGOrder
             LblThaiTxt.Text = ThaiOrder

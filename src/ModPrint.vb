@@ -34,4 +34,23 @@ Partial Module ModPrint
 
 #End Region
 
+    ''' <summary>
+    ''' Opens the cash drawer named in CashDrawer (PriPort PrID 11). On a serial port Com1 to Com3
+    ''' the ESC/POS pulse goes straight to the drawer; a drawer behind a printer is kicked by the
+    ''' printer's driver at every job, so an empty job is printed there.
+    ''' </summary>
+    Public Sub OpenDrawer()
+        If UCase(CashDrawer) Like "COM#" Then
+            Dim Kick() As Byte = {27, 112, 0, 25, 250}
+            Using Port As New IO.Ports.SerialPort(CashDrawer, 9600)
+                Port.Open()
+                Port.Write(Kick, 0, Kick.Length)
+            End Using
+        Else
+            Dim Doc As New System.Drawing.Printing.PrintDocument
+            Doc.PrinterSettings.PrinterName = CashDrawer
+            Doc.Print()
+        End If
+    End Sub
+
 End Module

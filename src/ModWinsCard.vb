@@ -283,3 +283,25 @@ Public Class ModWinsCard
     End Sub
 
 End Class
+
+''' <summary>
+''' The PC/SC protocol control information passed to SCardTransmit: the protocol in use and the
+''' length of this structure.
+''' </summary>
+Public Structure SCARD_IO_REQUEST
+    Public dwProtocol As Integer
+    Public cbPciLength As Integer
+End Structure
+
+''' <summary>
+''' One reader's state for SCardGetStatusChange: its name, the caller's data, the state known to
+''' the caller and the one reported back, and the card's ATR.
+''' </summary>
+Public Structure SCARD_READERSTATE
+    Public RdrName As String
+    Public UserData As Integer
+    Public RdrCurrState As Integer
+    Public RdrEventState As Integer
+    Public ATRLength As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=36)> Public ATRValue() As Byte
+End Structure
