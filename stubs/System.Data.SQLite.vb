@@ -1,13 +1,13 @@
 ' Stand-in for the System.Data.SQLite provider, whose NuGet build cannot open a connection with a
 ' password on Linux. It hands the SQL work on to Debian's Mono.Data.Sqlite. SetPassword keeps the
 ' password, but no cipher is applied: the database file is plain SQLite.
-Imports Mono.Data.Sqlite
+Imports Native = Mono.Data.Sqlite
 
 Namespace Global.System.Data.SQLite
 
     Public Class SQLiteConnection
         Implements IDisposable
-        Friend ReadOnly Inner As New SqliteConnection
+        Friend ReadOnly Inner As New Native.SqliteConnection
         Private Password As String
 
         Public Sub New()
@@ -51,17 +51,17 @@ Namespace Global.System.Data.SQLite
 
     Public Class SQLiteCommand
         Implements IDisposable
-        Friend ReadOnly Inner As SqliteCommand
+        Friend ReadOnly Inner As Native.SqliteCommand
 
         Public Sub New()
-            Inner = New SqliteCommand()
+            Inner = New Native.SqliteCommand()
         End Sub
 
         Public Sub New(commandText As String, connection As SQLiteConnection)
-            Inner = New SqliteCommand(commandText, connection.Inner)
+            Inner = New Native.SqliteCommand(commandText, connection.Inner)
         End Sub
 
-        Friend Sub New(inner As SqliteCommand)
+        Friend Sub New(inner As Native.SqliteCommand)
             Me.Inner = inner
         End Sub
 
@@ -74,13 +74,13 @@ Namespace Global.System.Data.SQLite
             End Set
         End Property
 
-        Public ReadOnly Property Parameters As SqliteParameterCollection
+        Public ReadOnly Property Parameters As Native.SqliteParameterCollection
             Get
                 Return Inner.Parameters
             End Get
         End Property
 
-        Public Function CreateParameter() As SqliteParameter
+        Public Function CreateParameter() As Native.SqliteParameter
             Return Inner.CreateParameter()
         End Function
 
@@ -98,9 +98,9 @@ Namespace Global.System.Data.SQLite
     End Class
 
     Public Class SQLiteDataReader
-        Private ReadOnly Inner As SqliteDataReader
+        Private ReadOnly Inner As Native.SqliteDataReader
 
-        Friend Sub New(inner As SqliteDataReader)
+        Friend Sub New(inner As Native.SqliteDataReader)
             Me.Inner = inner
         End Sub
 
@@ -140,14 +140,14 @@ Namespace Global.System.Data.SQLite
     End Class
 
     Public Class SQLiteDataAdapter
-        Private ReadOnly Inner As SqliteDataAdapter
+        Private ReadOnly Inner As Native.SqliteDataAdapter
 
         Public Sub New(commandText As String, connection As SQLiteConnection)
             Me.New(New SQLiteCommand(commandText, connection))
         End Sub
 
         Public Sub New(command As SQLiteCommand)
-            Inner = New SqliteDataAdapter(command.Inner)
+            Inner = New Native.SqliteDataAdapter(command.Inner)
             SelectCommand = command
         End Sub
 
