@@ -86,7 +86,7 @@ Public Class VirtualComPort
     ''' </summary>
     Public Sub New()
         ' Creates a new hidden window
-        MyBase.CreateHandle(New CreateParams)
+        MyBase.CreateHandle(New CreateParams With {.Caption = ""})
     End Sub
 
     Protected Overloads Overrides Sub Finalize()

@@ -1,0 +1,111 @@
+Imports QuataVel
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program behind the licence check, as modLimit.Main does, on fresh data files made
+''' from the shipped scripts, and drives its modal screens from inside their message loops.
+''' </summary>
+Friend Module Program
+    Private Failure As Exception
+
+    ''' <summary>The program's default form instances (My.Forms).</summary>
+    Public ReadOnly Property Screens As Global.QuataVel.My.MyProject.MyForms
+        Get
+            Return Global.QuataVel.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Main's steps around Checksumm, which ends every start here: owner data, language, database
+    ''' location, then the connection strings, FillUserFelder and the start-up load.
+    ''' </summary>
+    Public Sub StartBehindLicenceCheck()
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "quatavel-" & Guid.NewGuid().ToString("N"))
+        Dim Data As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "data")
+        For Each Item In {"FGSsoftware/POS/Restaurant.Rdb|restaurant", "FGSsoftware/POS/Container.Rdb|container", "FGSsoftware/Common/FGSlang.dll|fgslang",
+                          "FGSsoftware/POS/config/FGSprint.dll|fgsprint", "WinRes/pfsr.dll|pfsr"}
+            Dim Parts = Item.Split("|"c)
+            Dim File = Path.Combine(Root, Parts(0))
+            Directory.CreateDirectory(Path.GetDirectoryName(File))
+            Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & File)
+                Conn.Open()
+                Dim Cmd As New System.Data.SQLite.SQLiteCommand(IO.File.ReadAllText(Path.Combine(Data, Parts(1) & ".sql")), Conn)
+                Cmd.ExecuteNonQuery()
+            End Using
+        Next
+        OrtEigDat = Root
+        PAWo = "JET_PASSWORD_PLACEHOLDER"
+        DbPw = "DB_PASSWORD_PLACEHOLDER"
+        Owner1 = "Test Restaurant"
+        Anfang = ""
+        VArt = "T"
+        Version = "6.5.6 Trial (Test)"
+        LetzteDB()
+        Calculat()
+        DeziTrenn = Mid(Format(0.0, "0.00"), 2, 1)
+        aktVersion = "Version: " & Version & " " & ProgKind
+        ProgArt = "R"
+        Titel = DistriButor & "-Restaurant"
+        MenuFlags()
+        SQLconn6.ConnectionString = "Data Source=" & OrtEigDat & "\FGSsoftware\Common\FGSlang.dll"
+        idLang = "en"
+        FillLangu()
+        Mydatabase3 = OrtEigDat & "\FGSsoftware\POS\config\FGSprint.dll"
+        conn3.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & Mydatabase3 & "';Persist Security Info=True;Jet OLEDB:Database Password='" & PAWo & "';"
+        Mydatabase1 = OrtEigDat & "\FGSsoftware\POS\Restaurant.Rdb"
+        ' modLimit.Main from Checksumm on.
+        DBpath = Strings.Left(Mydatabase1, Len(Mydatabase1) - 14)
+        Backuppfad = DBpath & "Backup\"
+        SQLconn1.ConnectionString = "Data Source=" & Mydatabase1
+        SQLconn2.ConnectionString = "Data Source=" & DBpath & "Container.Rdb"
+        SQLconn3.ConnectionString = "Data Source=" & Backuppfad & "Restaurant.Rdb"
+        FillUserFelder()
+        Screens.Frm00ProgressBar.Show()
+        Screens.Frm00ProgressBar.Work()
+        Screens.Frm00ProgressBar.Close()
+        Rethrow()
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on the first visible form of type T, from the message loop that shows it.
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(action As Action(Of T))
+        Dim Poll As New Timer With {.Interval = 50}
+        AddHandler Poll.Tick, Sub()
+                                  Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                  If Shown Is Nothing Then Return
+                                  Poll.Stop()
+                                  Try
+                                      action(Shown)
+                                  Catch ex As Exception
+                                      Failure = ex
+                                      Shown.Close()
+                                  End Try
+                              End Sub
+        Poll.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box: gives its text to action and closes it.
+    ''' </summary>
+    Public Sub WhenMessage(action As Action(Of String))
+        Dim Poll As New Timer With {.Interval = 50}
+        AddHandler Poll.Tick, Sub()
+                                  Dim Box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                                  If Box Is Nothing Then Return
+                                  Poll.Stop()
+                                  Dim Text = String.Join(vbLf, Box.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                                  Box.Close()
+                                  action(Text)
+                              End Sub
+        Poll.Start()
+    End Sub
+
+    ''' <summary>Throws what a WhenShown action threw.</summary>
+    Public Sub Rethrow()
+        Dim Thrown = Failure
+        Failure = Nothing
+        If Thrown IsNot Nothing Then Throw New Exception("in a screen: " & Thrown.Message, Thrown)
+    End Sub
+End Module
