@@ -27,5 +27,6 @@ Public Class Frm00Login
         Else
             Frm02SelectTable.ShowDialog()
         End If
+        Me.Close()
     End Sub
 End Class

@@ -14,11 +14,13 @@ Public Class Frm00LoginAddimat
         Me.Hide()
         Frm00selectPerson.Visible = False
         Frm05AdminMain.ShowDialog()
+        Me.Close()
     End Sub
 
     Private Sub ButTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTable.Click
         Me.Hide()
         Frm00selectPerson.Visible = False
         Frm02SelectTable.ShowDialog()
+        Me.Close()
     End Sub
 End Class

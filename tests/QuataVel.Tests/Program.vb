@@ -8,6 +8,7 @@ Imports QuataVel
 ''' </summary>
 Friend Module Program
     Private Failure As Exception
+    Private ReadOnly Pending As New List(Of Timer)
 
     ''' <summary>The program's default form instances (My.Forms).</summary>
     Public ReadOnly Property Screens As Global.QuataVel.My.MyProject.MyForms
@@ -68,10 +69,43 @@ Friend Module Program
     End Sub
 
     ''' <summary>
+    ''' A first start on which Frm000Welcom makes the boss "Anna" with PIN 1234, currency EUR.
+    ''' </summary>
+    Public Sub StartWithBoss()
+        WhenShown(Of Frm000Welcom)(Sub(f)
+                                       f.TxtCurr.Text = "EUR"
+                                       f.TxtUserName.Text = "Anna"
+                                       f.TxtPW.Text = "1234"
+                                       f.ButStart.PerformClick()
+                                   End Sub)
+        StartBehindLicenceCheck()
+    End Sub
+
+    ''' <summary>Adds a user row and reloads the user tables, as Frm05User does on saving.</summary>
+    Public Sub AddUser(name As String, pin As String, bill As Integer, admin As Integer)
+        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+            Conn.Open()
+            Dim Cmd As New System.Data.SQLite.SQLiteCommand("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin) VALUES ((SELECT max(id) + 1 FROM User), @n, @n, @p, @b, @a)", Conn)
+            Cmd.Parameters.AddWithValue("@n", name)
+            Cmd.Parameters.AddWithValue("@p", pin)
+            Cmd.Parameters.AddWithValue("@b", bill)
+            Cmd.Parameters.AddWithValue("@a", admin)
+            Cmd.ExecuteNonQuery()
+        End Using
+        FillUsers()
+    End Sub
+
+    ''' <summary>Clicks a grid cell: raises the grid's CellClick, which the form handles.</summary>
+    Public Sub ClickCell(grid As DataGridView, row As Integer, column As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    ''' <summary>
     ''' Runs action on the first visible form of type T, from the message loop that shows it.
     ''' </summary>
     Public Sub WhenShown(Of T As Form)(action As Action(Of T))
         Dim Poll As New Timer With {.Interval = 50}
+        Pending.Add(Poll)
         AddHandler Poll.Tick, Sub()
                                   Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                   If Shown Is Nothing Then Return
@@ -91,19 +125,22 @@ Friend Module Program
     ''' </summary>
     Public Sub WhenMessage(action As Action(Of String))
         Dim Poll As New Timer With {.Interval = 50}
+        Pending.Add(Poll)
         AddHandler Poll.Tick, Sub()
                                   Dim Box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
                                   If Box Is Nothing Then Return
                                   Poll.Stop()
-                                  Dim Text = String.Join(vbLf, Box.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                                  Dim Text = String.Join(vbLf, Box.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(Box)))
                                   Box.Close()
                                   action(Text)
                               End Sub
         Poll.Start()
     End Sub
 
-    ''' <summary>Throws what a WhenShown action threw.</summary>
+    ''' <summary>Drops the handlers still waiting for a screen, and throws what one threw.</summary>
     Public Sub Rethrow()
+        Pending.ForEach(Sub(t) t.Stop())
+        Pending.Clear()
         Dim Thrown = Failure
         Failure = Nothing
         If Thrown IsNot Nothing Then Throw New Exception("in a screen: " & Thrown.Message, Thrown)
