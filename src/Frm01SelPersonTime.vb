@@ -12,6 +12,7 @@ Public Class Frm01SelPersonTime
 
         Call FillGrid()
         ' This needs at least one employee, because Rows(0) does not exist on an empty grid.
+        DGV1.CurrentCell = DGV1.Rows(0).Cells(0)
         DGV1.Rows(0).Cells(0).Selected = True
         ResizeMich()
         DGV1.CurrentCell.Selected = False

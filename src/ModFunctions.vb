@@ -86,7 +86,8 @@ Module ModFunctions
     Public EPerson, TPerson, FullPerson, TBname, TBcolor, Passwort, PAWo As String
     Public UserStatus, Kundenzaehler, Bewirtungskst, Rdays As Long
     Public prbill, shBoss, copyOK, CloseConn1, PrintAfterPayment As Boolean
-    Public BesetztCell, FreieCell As DataGridViewTextBoxCell
+    Public BesetztCell As New DataGridViewTextBoxCell With {.Style = New DataGridViewCellStyle With {.BackColor = Color.Red}}
+    Public FreieCell As New DataGridViewTextBoxCell With {.Style = New DataGridViewCellStyle With {.BackColor = Color.LightGreen}}
     Public ThaiOrder, EnGOrder As String
     Public LastNummer, OnlyNewOrder, AnzUser, PrDayZahl, OrdNr As Integer
     Public ZeitW As Date

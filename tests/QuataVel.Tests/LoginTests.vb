@@ -88,3 +88,134 @@ Public Class LoginTests
         Assert.Equal("Carl", Opened)
     End Sub
 End Class
+
+Public Class KeyAndCardTests
+
+    <Fact>
+    Public Sub ABossKeyAsksWhereToGoAndOpensTheAdminScreen()
+        StartWithBoss()
+        AddUser("Dora", "5", 1, 1, "K-42")
+        Dim Seen As String = ""
+        WhenShown(Of Frm00LoginAddimat)(Sub(f)
+                                            Seen = f.LblLogger.Text
+                                            WhenShown(Of Frm05AdminMain)(Sub(a)
+                                                                             Seen &= " " & a.Name
+                                                                             a.ButLogOff.PerformClick()
+                                                                         End Sub)
+                                            f.ButAdmin.PerformClick()
+                                        End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            AddiLog = "K-42"
+                                            f.AddiLogin()
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+        Assert.Equal("Dora Frm05AdminMain", Seen)
+    End Sub
+
+    <Fact>
+    Public Sub AWaiterCardOpensTheTablesAndTakingItAwayLogsOut()
+        StartWithBoss()
+        AddUser("Emil", "", 1, 0, "04A1B2C3")
+        Dim Seen As String = ""
+        WhenShown(Of Frm02SelectTable)(Sub(t)
+                                           Seen = t.LPerson.Text & " " & NFCok
+                                           NFCid = "nA"
+                                           t.Timer3.Interval = 10
+                                           t.Timer3.Start()
+                                       End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            NFCid = "04A1B2C3"
+                                            f.NFClogin()
+                                            Seen &= " " & f.Visible
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+        Assert.Equal("Emil True True", Seen)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAReaderTheScreensGoOnWithoutNfc()
+        StartWithBoss()
+        NFCname = Nothing
+        WhenShown(Of Frm00selectPerson)(Sub(f) f.Close())
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+        Assert.Equal("", NFCname)
+    End Sub
+End Class
+
+Public Class StaffTimeTests
+
+    <Fact>
+    Public Sub ClockingInThenOutWritesOneStaffTimeRow()
+        StartWithBoss()
+        For Each Expected In {"in", "out"}
+            WhenShown(Of Frm01SelPersonTime)(Sub(t)
+                                                 ClickCell(t.DGV1, 0, 0)
+                                                 t.BtCancel.PerformClick()
+                                             End Sub)
+            WhenShown(Of Frm00selectPerson)(Sub(f)
+                                                ClickOn(f.PictureBox1)
+                                                f.Close()
+                                            End Sub)
+            Screens.Frm00selectPerson.ShowDialog()
+            Rethrow()
+        Next
+        SQLconn1.Open()
+        sqlite_cmd = SQLconn1.CreateCommand()
+        sqlite_cmd.CommandText = "SELECT ZeitName, ZeitIn, ZeitOut FROM StaffTime"
+        sqlR = sqlite_cmd.ExecuteReader()
+        Assert.True(sqlR.Read())
+        Assert.Equal("Anna", sqlR("ZeitName"))
+        Assert.NotEqual("", sqlR("ZeitOut"))
+        Assert.False(sqlR.Read())
+        sqlR.Close()
+        SQLconn1.Close()
+    End Sub
+End Class
+
+Public Class LanguageAndLicenceTests
+
+    <Fact>
+    Public Sub ChangingTheLanguageReloadsTheCaptions()
+        StartWithBoss()
+        SQLconn6.Open()
+        sqlite_cmd = SQLconn6.CreateCommand()
+        sqlite_cmd.CommandText = "UPDATE Sprache SET de = 'Ende' WHERE id = 't002'"
+        sqlite_cmd.ExecuteNonQuery()
+        SQLconn6.Close()
+        Dim Caption As String = ""
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            WhenShown(Of Frm05ChangeLangu)(Sub(l) l.ButtonDeu.PerformClick())
+                                            ClickOn(f.PictureBox2)
+                                            Caption = f.cmdEnde.Text
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+        idLang = "en"
+        FillLangu()
+        Assert.Equal("Ende", Caption)
+    End Sub
+
+    <Fact>
+    Public Sub AWrongExtensionCodeIsRefused()
+        StartWithBoss()
+        Dim Said As String = ""
+        WhenShown(Of FrmXmessage)(Sub(m)
+                                      Said = m.LblTop.Text
+                                      m.ButOnlyYes.PerformClick()
+                                  End Sub)
+        WhenShown(Of Frm01Verlaengerung)(Sub(f)
+                                             f.TBcode.Text = "12 3456 7890 11"
+                                             f.ButFreischalten.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Screens.Frm01Verlaengerung.ShowDialog()
+        Rethrow()
+        Assert.Contains("# 519", Said)
+    End Sub
+End Class

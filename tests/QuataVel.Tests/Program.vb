@@ -82,17 +82,23 @@ Friend Module Program
     End Sub
 
     ''' <summary>Adds a user row and reloads the user tables, as Frm05User does on saving.</summary>
-    Public Sub AddUser(name As String, pin As String, bill As Integer, admin As Integer)
+    Public Sub AddUser(name As String, pin As String, bill As Integer, admin As Integer, Optional key As String = "")
         Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
             Conn.Open()
-            Dim Cmd As New System.Data.SQLite.SQLiteCommand("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin) VALUES ((SELECT max(id) + 1 FROM User), @n, @n, @p, @b, @a)", Conn)
+            Dim Cmd As New System.Data.SQLite.SQLiteCommand("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin, Addimat) VALUES ((SELECT max(id) + 1 FROM User), @n, @n, @p, @b, @a, @k)", Conn)
             Cmd.Parameters.AddWithValue("@n", name)
             Cmd.Parameters.AddWithValue("@p", pin)
             Cmd.Parameters.AddWithValue("@b", bill)
             Cmd.Parameters.AddWithValue("@a", admin)
+            Cmd.Parameters.AddWithValue("@k", key)
             Cmd.ExecuteNonQuery()
         End Using
         FillUsers()
+    End Sub
+
+    ''' <summary>Clicks a control that has no PerformClick, such as a picture.</summary>
+    Public Sub ClickOn(target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Clicks a grid cell: raises the grid's CellClick, which the form handles.</summary>
