@@ -16,4 +16,5 @@ create /WinRes/pfsr.dll pfsr.sql
 exe="$here/src/bin/Debug/net48/QuataVel.exe"
 [ -f "$exe" ] || dotnet build "$here/src/QuataVel.vbproj"
 cd "$here"
-MONO_IOMAP=all exec mono "$exe"
+export MONO_IOMAP=all
+exec mono "$exe"

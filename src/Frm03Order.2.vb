@@ -1,7 +1,7 @@
 Partial Public Class Frm03Order
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm03Order_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm03Order_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The table screen's Timer2 is stopped while this order screen loads.
         Frm02SelectTable.Timer2.Stop()
@@ -79,7 +79,7 @@ Partial Public Class Frm03Order
         GroupBox1.Focus()
 
     End Sub
-    Private Sub Frm03Order_Shown(sender As Object, e As EventArgs)
+    Private Sub Frm03Order_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         ' This runs again once the form is shown, when the grids have their displayed size. Load
         ' already ran it through FillGridOrderLeo.

@@ -189,7 +189,7 @@ Partial Public Class Frm03Order
         CloseStartWait()
     End Sub
 
-    Private Sub Frm03Order_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm03Order_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Restart the table-overview refresh timer only when Addi is True.
         If Addi = True Then Frm02SelectTable.Timer2.Start()
     End Sub

@@ -534,7 +534,7 @@ Public Class Frm04SelectBill
             sqlite_cmd.CommandText = "SELECT RegNr.RegNr FROM RegNr ORDER BY RegNr.RegNr"
             SQLconn1.Open()
             sqlR = sqlite_cmd.ExecuteReader
-
+            sqlR.Read()
             Billnummer = sqlR.Item("RegNr")
             sqlR.Close()
             CreateTXT()

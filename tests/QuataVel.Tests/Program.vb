@@ -96,26 +96,84 @@ Friend Module Program
         FillUsers()
     End Sub
 
+    ''' <summary>Runs SQL with parameters @p0, @p1, ... on the restaurant database.</summary>
+    Public Sub Execute(sql As String, ParamArray values() As Object)
+        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+            Conn.Open()
+            Dim Cmd As New System.Data.SQLite.SQLiteCommand(sql, Conn)
+            For i = 0 To values.Length - 1
+                Cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The rows a query gives on the restaurant database.</summary>
+    Public Function Query(sql As String) As DataTable
+        Dim Result As New DataSet
+        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+            Dim Adapter As New System.Data.SQLite.SQLiteDataAdapter(sql, Conn)
+            Adapter.Fill(Result, "Rows")
+        End Using
+        Return Result.Tables("Rows")
+    End Function
+
+    ''' <summary>
+    ''' Logs in the cashier "Ben" (PIN 77) from the login screen and runs action on the table
+    ''' screen that opens; action must leave it.
+    ''' </summary>
+    Public Sub AsCashier(action As Action(Of Frm02SelectTable))
+        Execute("INSERT INTO User (id, namethai, nameengl, passwort, bill, Cashier) VALUES (2, 'Ben', 'Ben', '77', 1, 1)")
+        FillUsers()
+        WhenShown(Of Frm00Login)(Sub(f)
+                                     WhenShown(Of Frm02SelectTable)(action)
+                                     f.TxtPW.Text = "77"
+                                     f.ButOK.PerformClick()
+                                 End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            f.FillGrid()
+                                            ClickCell(f.DGV1, 0, 1)
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+    End Sub
+
+    ''' <summary>Presses a button as a finger does: it takes the focus, then clicks.</summary>
+    Public Sub Press(ParamArray buttons() As Button)
+        For Each Pressed In buttons
+            Pressed.Focus()
+            Pressed.PerformClick()
+        Next
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick, such as a picture.</summary>
     Public Sub ClickOn(target As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Clicks a grid cell: raises the grid's CellClick, which the form handles.</summary>
+    ''' <summary>
+    ''' Clicks on the content of a grid cell: the cell becomes current, then the grid raises
+    ''' CellClick and CellContentClick, which the form handles.
+    ''' </summary>
     Public Sub ClickCell(grid As DataGridView, row As Integer, column As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        For Each Raise In {"OnCellClick", "OnCellContentClick"}
+            GetType(DataGridView).GetMethod(Raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+        Next
     End Sub
 
     ''' <summary>
-    ''' Runs action on the first visible form of type T, from the message loop that shows it.
+    ''' Runs action on the first visible form of type T, from the message loop that shows it;
+    ''' with every, on each one shown until the test ends.
     ''' </summary>
-    Public Sub WhenShown(Of T As Form)(action As Action(Of T))
+    Public Sub WhenShown(Of T As Form)(action As Action(Of T), Optional every As Boolean = False)
         Dim Poll As New Timer With {.Interval = 50}
         Pending.Add(Poll)
         AddHandler Poll.Tick, Sub()
                                   Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                   If Shown Is Nothing Then Return
-                                  Poll.Stop()
+                                  If Not every Then Poll.Stop()
                                   Try
                                       action(Shown)
                                   Catch ex As Exception
