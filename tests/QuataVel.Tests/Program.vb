@@ -149,7 +149,12 @@ Friend Module Program
 
     ''' <summary>Clicks a control that has no PerformClick, such as a picture.</summary>
     Public Sub ClickOn(target As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Raises an event of a control through its On... method, as Windows Forms does.</summary>
+    Public Sub Raise(target As Control, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
     ''' <summary>
@@ -158,8 +163,8 @@ Friend Module Program
     ''' </summary>
     Public Sub ClickCell(grid As DataGridView, row As Integer, column As Integer)
         grid.CurrentCell = grid.Rows(row).Cells(column)
-        For Each Raise In {"OnCellClick", "OnCellContentClick"}
-            GetType(DataGridView).GetMethod(Raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+        For Each EventMethod In {"OnCellClick", "OnCellContentClick"}
+            GetType(DataGridView).GetMethod(EventMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
         Next
     End Sub
 

@@ -1,44 +1,52 @@
 Imports QuataVel
 
 Public Class ServiceTests
+    Private ReadOnly Printed As New List(Of String)
 
-    <Fact>
-    Public Sub Explore()
+    ''' <summary>The boss has set up a beer (item 1, 3.50) and a soup (item 2, 5.00).</summary>
+    Private Sub StartWithMenu()
         StartWithBoss()
         Execute("INSERT INTO Tab1 (id, english, thai, priceout, makeby) VALUES (1, 'Beer', 'Beer', 3.5, 'B')")
+        Execute("INSERT INTO Tab2 (id, english, thai, priceout, makeby) VALUES (2, 'Soup', 'Soup', 5, 'K')")
         FillArtikel()
-        Dim Log As New List(Of String)
         WhenShown(Of Frm20Print)(Sub(p)
-                                     Log.Add("print " & p.PPC1.Document.DocumentName)
+                                     Printed.Add(PRwas)
                                      p.BtnClose.PerformClick()
                                  End Sub, every:=True)
+    End Sub
+
+    ''' <summary>On the order screen of table 1, group A: keys, then the order is sent.</summary>
+    Private Sub OrderOnTable1(t As Frm02SelectTable, keys As Action(Of Frm03Order))
+        ClickCell(t.gEX, 0, 0)
+        WhenShown(Of Frm03Order)(Sub(o)
+                                     keys(o)
+                                     o.ButOrder.PerformClick()
+                                 End Sub)
+        t.ButA.PerformClick()
+    End Sub
+
+    Private Function Sales(Optional where As String = "1 = 1") As DataTable
+        Return Query("SELECT sellNR, sellTxt2, sellprice, tablename, tablecolor, billnr, paywith, del FROM Sales WHERE " & where & " ORDER BY ID")
+    End Function
+
+    <Fact>
+    Public Sub AnOrderIsSentBilledAndPaidInCashWithChange()
+        StartWithMenu()
+        Dim Change As String = ""
         AsCashier(Sub(t)
-                      ClickCell(t.gEX, 0, 0)
-                      Log.Add("table " & TBname)
-                      WhenShown(Of Frm03Order)(Sub(o)
-                                                   o.But1.PerformClick()
-                                                   o.ButAdd.PerformClick()
-                                                   o.ButOrder.PerformClick()
-                                                   Log.Add("sent")
-                                                   If o.Visible Then Log.Add("still open") : o.Close()
-                                               End Sub)
-                      t.ButA.PerformClick()
+                      OrderOnTable1(t, Sub(o)
+                                           Press(o.But1, o.ButAdd, o.But2, o.ButAdd)
+                                       End Sub)
                       WhenShown(Of Frm04SelectBill)(Sub(b)
                                                         ClickCell(b.gEX, 0, 0)
-                                                        Log.Add("bill table " & TBname & " rows " & b.DBGridA.RowCount)
                                                         b.ButA.PerformClick()
-                                                        Log.Add("billed")
                                                         WhenShown(Of Frm04EndBill1)(Sub(e1)
-                                                                                        Log.Add("endbill1 " & e1.DGV1.RowCount)
-                                                                                        WhenShown(Of Frm04EndBill2)(Sub(e2)
-                                                                                                                        Log.Add("endbill2 " & e2.TxtPreis.Text)
-                                                                                                                        WhenShown(Of Frm04Rechner)(Sub(r)
-                                                                                                                                                       Press(r.Button2, r.Button0)
-                                                                                                                                                       Log.Add("change " & r.TxtRest.Text)
-                                                                                                                                                       Press(r.ButPrint)
-                                                                                                                                                   End Sub)
-                                                                                                                        e2.ButCash.PerformClick()
-                                                                                                                    End Sub)
+                                                                                        WhenShown(Of Frm04EndBill2)(Sub(e2) e2.ButCash.PerformClick())
+                                                                                        WhenShown(Of Frm04Rechner)(Sub(r)
+                                                                                                                       Press(r.Button2, r.Button0)
+                                                                                                                       Change = r.TxtRest.Text
+                                                                                                                       Press(r.ButPrint)
+                                                                                                                   End Sub)
                                                                                         ClickCell(e1.DGV1, 0, 0)
                                                                                     End Sub)
                                                         b.ButMoneyIN.PerformClick()
@@ -47,9 +55,110 @@ Public Class ServiceTests
                       t.ButBill.PerformClick()
                       t.ButBack.PerformClick()
                   End Sub)
-        Console.WriteLine("LOG " & String.Join(" | ", Log))
-        For Each r As DataRow In Query("SELECT sellTxt2, sellprice, tablename, tablecolor, billnr, paywith FROM Sales").Rows
-            Console.WriteLine("SALE " & String.Join(",", r.ItemArray))
-        Next
+        Dim Lines = Sales()
+        Assert.Equal({"Beer", "Soup"}, Lines.Rows.Cast(Of DataRow).Select(Function(r) r("sellTxt2").ToString))
+        Assert.All(Lines.Rows.Cast(Of DataRow), Sub(r)
+                                                     Assert.Equal("1", r("tablename").ToString)
+                                                     Assert.Equal(1L, r("billnr"))
+                                                     Assert.Equal("A", r("paywith"))
+                                                 End Sub)
+        Assert.Equal("11.50", Change)
+        Assert.Equal({"PRD", "PRK", "PRO", "PRI", "PRI"}, Printed)
+        Assert.Equal(0, Query("SELECT * FROM RegNr WHERE RegNr = 1").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub QuantityAddsLinesAndAnUnsentLineCanBeRemoved()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           Press(o.But1, o.ButX, o.x3, o.ButXok)
+                                           WhenShown(Of FrmXmessage)(Sub(m) m.ButYes.PerformClick())
+                                           ClickCell(o.GOrder, 0, 1)
+                                           o.ButDelete.PerformClick()
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal(2, Sales("sellTxt2 = 'Beer'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AnOpenOrderMovesToAnotherTableAndItsSalesListShows()
+        StartWithMenu()
+        Dim Listed As Integer
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      t.ButChangeTab.PerformClick()
+                      ClickCell(t.gEX, 0, 0)
+                      t.ButA.PerformClick()
+                      ClickCell(t.gEX, 1, 0)
+                      t.ButB.PerformClick()
+                      t.ButChangeTab.PerformClick()
+                      ClickCell(t.gEX, 1, 0)
+                      WhenShown(Of Frm02ShowSales)(Sub(l)
+                                                       Listed = l.DGV1.RowCount
+                                                       l.ButClose.PerformClick()
+                                                   End Sub)
+                      Raise(t.DBGridB, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Line = Sales().Rows(0)
+        Assert.Equal("2 B", Line("tablename") & " " & Line("tablecolor"))
+        Assert.Equal(1, Listed)
+    End Sub
+
+    <Fact>
+    Public Sub WithVatAddedAndADiscountTheBillSumsBoth()
+        StartWithMenu()
+        Execute("UPDATE zOption SET vatincl = 1, vat1 = 10, PromCard = 1, PromPerc = 20")
+        FillUserFelder()
+        Dim Total As String = ""
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But2, o.ButAdd))
+                      WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                        ClickCell(b.gEX, 0, 0)
+                                                        WhenShown(Of Frm04Discount)(Sub(d) d.ButP.PerformClick())
+                                                        b.ButA.PerformClick()
+                                                        WhenShown(Of Frm04EndBill1)(Sub(e1)
+                                                                                        Total = e1.DGV1.Rows(0).Cells(1).Value.ToString
+                                                                                        e1.ButCancel.PerformClick()
+                                                                                    End Sub)
+                                                        b.ButMoneyIN.PerformClick()
+                                                        b.ButBack.PerformClick()
+                                                    End Sub)
+                      t.ButBill.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        ' 5.00 less 20 % is 4.00, plus 10 % VAT.
+        Assert.Equal("4.40", Total)
+    End Sub
+
+    <Fact>
+    Public Sub PettyCashIsSavedWithItsVoucherAndTheDayReportPrints()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                        ClickCell(b.gEX, 0, 0)
+                                                        b.ButA.PerformClick()
+                                                        WhenShown(Of Frm04PettyCash)(Sub(p)
+                                                                                         p.BtNew.PerformClick()
+                                                                                         p.TxtText.Text = "Ice"
+                                                                                         p.TxtPrice.Text = "2.5"
+                                                                                         WhenShown(Of FrmXmessage)(Sub(m) m.ButYes.PerformClick())
+                                                                                         p.BtSave.PerformClick()
+                                                                                         p.BtClose.PerformClick()
+                                                                                     End Sub)
+                                                        b.ButPetty.PerformClick()
+                                                        WhenShown(Of FrmXmessage)(Sub(m) m.ButNo.PerformClick())
+                                                        b.ButPrintDay.PerformClick()
+                                                        b.ButBack.PerformClick()
+                                                    End Sub)
+                      t.ButBill.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Petty = Query("SELECT text, price, Cashier FROM PettyCash").Rows(0)
+        Assert.Equal("Ice 2.5 Ben", String.Join(" ", Petty.ItemArray))
+        Assert.Equal({"PRD", "PRO", "PRI", "Pet", "PRDay"}, Printed)
     End Sub
 End Class
