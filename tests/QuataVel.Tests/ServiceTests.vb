@@ -161,4 +161,50 @@ Public Class ServiceTests
         Assert.Equal("Ice 2.5 Ben", String.Join(" ", Petty.ItemArray))
         Assert.Equal({"PRD", "PRO", "PRI", "Pet", "PRDay"}, Printed)
     End Sub
+
+    <Fact>
+    Public Sub DuringHappyHourAnItemTakesItsHappyHourPrice()
+        StartWithMenu()
+        Execute("UPDATE zOption SET use = 1, day1 = 1, day2 = 1, day3 = 1, day4 = 1, day5 = 1, day6 = 1, day7 = 1, xfrom = @p0, [to] = @p1, changeDay = @p2",
+                Format(Now.AddMinutes(-30), "HH:mm"), Format(Now.AddMinutes(30), "HH:mm"), Format(Now.AddHours(12), "HH:mm:ss"))
+        Execute("INSERT INTO HappyHour (id, HHText, Price) VALUES (1, 'Beer', 2)")
+        FillUserFelder()
+        FillHappyH()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd, o.But2, o.ButAdd))
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal({2.0, 5.0}, Sales().Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("sellprice"))))
+    End Sub
+
+    <Fact>
+    Public Sub AnItemNotOnTheMenuIsSoldAtItsCostPlusTheMarkUp()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           Press(o.BtnNotInMenu, o.ButAcc00, o.Butt1, o.Butt0, o.ButtAdd)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Line = Query("SELECT sellNR, sellin, sellprice FROM Sales").Rows(0)
+        Assert.Equal("10001 10 20", String.Join(" ", Line.ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub AQuickCashSaleIsBilledAtOnce()
+        StartWithMenu()
+        Execute("UPDATE zOption SET payCash = 1")
+        FillUserFelder()
+        AsCashier(Sub(t)
+                      WhenShown(Of Frm03Order)(Sub(o)
+                                                   Press(o.But1, o.ButAdd)
+                                                   o.ButOrder.PerformClick()
+                                               End Sub)
+                      t.ButPayCash.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Line = Sales().Rows(0)
+        Assert.Equal("Cash X 1", Line("tablename") & " " & Line("tablecolor") & " " & Line("billnr"))
+        Assert.Contains("PRI", Printed)
+    End Sub
 End Class
