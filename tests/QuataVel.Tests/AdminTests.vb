@@ -1,0 +1,73 @@
+Imports QuataVel
+
+Public Class AdminTests
+
+    ''' <summary>Logs the boss in from the login screen and runs action on the admin screen.</summary>
+    Private Sub AsBoss(action As Action(Of Frm05AdminMain))
+        WhenShown(Of Frm00Login)(Sub(f)
+                                     WhenShown(Of Frm05AdminMain)(Sub(a)
+                                                                      action(a)
+                                                                      a.ButLogOff.PerformClick()
+                                                                  End Sub)
+                                     f.TxtPW.Text = "1234"
+                                     f.ButOK.PerformClick()
+                                 End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            ClickCell(f.DGV1, 0, 0)
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+    End Sub
+
+    <Fact>
+    Public Sub BusinessSettingsAreSavedAndReadBack()
+        StartWithBoss()
+        Dim Said As String = ""
+        AsBoss(Sub(a)
+                   a.ButSetting.PerformClick()
+                   a.TxtCurr.Text = "USD"
+                   a.TxtService.Text = "10"
+                   WhenMessage(Sub(m) Said = m)
+                   a.ButSave.PerformClick()
+               End Sub)
+        Assert.Contains("F4", Said)
+        Assert.Equal("USD 10", Curr & " " & ServCharge)
+        Assert.Equal("USD", Query("SELECT Curr FROM zOption").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ANewWaiterIsSavedAndListedForLogin()
+        StartWithBoss()
+        Dim Listed As String = ""
+        AsBoss(Sub(a)
+                   a.ButtUser.PerformClick()
+                   WhenShown(Of Frm05User)(Sub(u)
+                                               u.TxtID.Text = "5"
+                                               u.TxtName1.Text = "Fritz"
+                                               Press(u.ButUsSave)
+                                           End Sub)
+                   a.ButUsNew.PerformClick()
+                   Listed = String.Join(",", a.DGVuser.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("nameengl").Value))
+               End Sub)
+        Assert.Equal("Anna,Fritz", Listed)
+        Assert.Equal("Fritz", U2T.Rows(0)("nameengl"))
+    End Sub
+
+    <Fact>
+    Public Sub TheLastBossCannotBeDeleted()
+        StartWithBoss()
+        Dim Said As String = ""
+        AsBoss(Sub(a)
+                   a.ButtUser.PerformClick()
+                   ClickCell(a.DGVuser, 0, 1)
+                   WhenShown(Of FrmXmessage)(Sub(m)
+                                                 Said = m.LblTop.Text
+                                                 m.ButOnlyYes.PerformClick()
+                                             End Sub)
+                   a.ButUsDelete.PerformClick()
+               End Sub)
+        Assert.Equal("Onli1Boss", Said)
+        Assert.Equal(1, Query("SELECT * FROM User").Rows.Count)
+    End Sub
+End Class
