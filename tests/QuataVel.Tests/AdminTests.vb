@@ -70,4 +70,44 @@ Public Class AdminTests
         Assert.Equal("Onli1Boss", Said)
         Assert.Equal(1, Query("SELECT * FROM User").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub TheTrialKeepsPrintersOnScreenAndSavesAllowedPorts()
+        StartWithBoss()
+        Dim Said As String = ""
+        AsBoss(Sub(a)
+                   WhenShown(Of Frm09Port)(Sub(p)
+                                               ClickCell(p.PrintG1, 1, 1)
+                                               p.CmbPort.Text = "Kitchen laser"
+                                               WhenShown(Of FrmXmessage)(Sub(m)
+                                                                             Said = m.LblTop.Text
+                                                                             m.ButOnlyYes.PerformClick()
+                                                                         End Sub)
+                                               p.BtnSave.PerformClick()
+                                               ClickCell(p.PrintG1, 1, 1)
+                                               p.CmbPort.Text = "not print"
+                                               p.BtnSave.PerformClick()
+                                               p.BtnClose.PerformClick()
+                                           End Sub)
+                   a.ButSetting.PerformClick()
+                   a.ButPrinter.PerformClick()
+               End Sub)
+        Assert.Equal("Tvnotsave", Said)
+        Assert.Equal("not print", PrinterT.Rows(1)("Port"))
+    End Sub
+
+    <Fact>
+    Public Sub ThePrintedBillWordingIsSavedInThePrintDatabase()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   WhenShown(Of Frm05PrintSprache)(Sub(p)
+                                                       p.TBInvRec.Text = "Rechnung"
+                                                       p.BTsave.PerformClick()
+                                                       p.ButClose.PerformClick()
+                                                   End Sub)
+                   a.ButSetting.PerformClick()
+                   a.ButPrintSprache.PerformClick()
+               End Sub)
+        Assert.Equal("Rechnung", GetCaptionPr("English", "Bill_head"))
+    End Sub
 End Class
