@@ -8,7 +8,7 @@ Public Class Frm00ProgressBar
         Me.Text = Titel
         Label1.Text = aktVersion
         ProgressBar1.Minimum = 0
-        ProgressBar1.Maximum = 11
+        ProgressBar1.Maximum = 12
         ProgressBar1.Value = 0
         ' SQLconn1 stays open over all the Fill subs (ModOpenDB header), and Frm000Welcom writes
         ' through it too.
@@ -24,6 +24,7 @@ Public Class Frm00ProgressBar
         FillHappyH() : NextStep()
         FillLadyBoys() : NextStep()
         FillAcc() : NextStep()
+        FillSales() : NextStep()
         SQLconn1.Close()
         CloseConn1 = False
         FillPrinter() : NextStep()

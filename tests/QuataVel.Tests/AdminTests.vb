@@ -110,4 +110,37 @@ Public Class AdminTests
                End Sub)
         Assert.Equal("Rechnung", GetCaptionPr("English", "Bill_head"))
     End Sub
+
+    <Fact>
+    Public Sub ARenamedTableShowsOnTheTableScreen()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   a.ButTable.PerformClick()
+                   WhenShown(Of Frm05Tisch)(Sub(t)
+                                                t.TxtTable.Text = "Garden"
+                                                Press(t.ButTableSave)
+                                            End Sub)
+                   ClickCell(a.DGVtable, 0, 1)
+                   a.ButTableEdit.PerformClick()
+               End Sub)
+        Assert.Equal("Garden", TableT.Rows(0)("Name"))
+        Assert.Equal("Garden", Query("SELECT Name FROM TischNr WHERE tabNr = 1").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ANewMenuItemIsSavedAndOfferedForOrders()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   a.ButTab1.PerformClick()
+                   WhenShown(Of Frm05TabsEdit)(Sub(t)
+                                                   t.TxtID.Text = "7"
+                                                   t.TxtName1.Text = "Cola"
+                                                   t.TxtOut.Text = "2.5"
+                                                   Press(t.ButSave)
+                                               End Sub)
+                   a.ButTab1New.PerformClick()
+               End Sub)
+        Dim Item = New DataView(ST, "id = 7", "", DataViewRowState.CurrentRows)
+        Assert.Equal("Cola 2.5 B Tab1", Item(0)("english") & " " & Item(0)("priceout") & " " & Item(0)("makeby") & " " & Item(0)("Tabelle"))
+    End Sub
 End Class
