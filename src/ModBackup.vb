@@ -79,9 +79,8 @@ Module ModBackup
         Frm00ProgressBar.ProgressBar1.Refresh()
 
 
-        ' Only the first character of the path is tested. Any backup path whose drive letter is
-        ' not C also gets a second copy.
-        If Microsoft.VisualBasic.Left(Backuppfad, 1) <> "C" Then
+        ' A backup made outside the local backup folder also gets a second copy there.
+        If BackPfadNotC & "\" <> Backuppfad Then
 
             If IO.Directory.Exists(BackPfadNotC) = False Then
                 IO.Directory.CreateDirectory(BackPfadNotC)

@@ -70,6 +70,8 @@ Namespace Global.System.Data.SQLite
                 Return Inner.CommandText
             End Get
             Set(value As String)
+                ' An ATTACH names its file with a Windows path too.
+                If IO.Path.DirectorySeparatorChar = "/"c Then value = Text.RegularExpressions.Regex.Replace(value, "^(\s*ATTACH\s+')([^']*)", Function(m) m.Groups(1).Value & m.Groups(2).Value.Replace("\", "/"), Text.RegularExpressions.RegexOptions.IgnoreCase)
                 Inner.CommandText = value
             End Set
         End Property

@@ -2,24 +2,6 @@ Imports QuataVel
 
 Public Class AdminTests
 
-    ''' <summary>Logs the boss in from the login screen and runs action on the admin screen.</summary>
-    Private Sub AsBoss(action As Action(Of Frm05AdminMain))
-        WhenShown(Of Frm00Login)(Sub(f)
-                                     WhenShown(Of Frm05AdminMain)(Sub(a)
-                                                                      action(a)
-                                                                      a.ButLogOff.PerformClick()
-                                                                  End Sub)
-                                     f.TxtPW.Text = "1234"
-                                     f.ButOK.PerformClick()
-                                 End Sub)
-        WhenShown(Of Frm00selectPerson)(Sub(f)
-                                            ClickCell(f.DGV1, 0, 0)
-                                            f.Close()
-                                        End Sub)
-        Screens.Frm00selectPerson.ShowDialog()
-        Rethrow()
-    End Sub
-
     <Fact>
     Public Sub BusinessSettingsAreSavedAndReadBack()
         StartWithBoss()

@@ -22,7 +22,9 @@ Friend Module Program
     ''' location, then the connection strings, FillUserFelder and the start-up load.
     ''' </summary>
     Public Sub StartBehindLicenceCheck()
-        Dim Root As String = Path.Combine(Path.GetTempPath(), "quatavel-" & Guid.NewGuid().ToString("N"))
+        ' One folder for the whole run, made anew for each start: modules keep paths they first read.
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "quatavel-tests-" & Process.GetCurrentProcess().Id)
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
         Dim Data As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "data")
         For Each Item In {"FGSsoftware/POS/Restaurant.Rdb|restaurant", "FGSsoftware/POS/Container.Rdb|container", "FGSsoftware/Common/FGSlang.dll|fgslang",
                           "FGSsoftware/POS/config/FGSprint.dll|fgsprint", "WinRes/pfsr.dll|pfsr"}
@@ -36,6 +38,7 @@ Friend Module Program
             End Using
         Next
         OrtEigDat = Root
+        BackPfadNotC = OrtEigDat & "\FGSsoftware\POS\Backup"
         PAWo = "JET_PASSWORD_PLACEHOLDER"
         DbPw = "DB_PASSWORD_PLACEHOLDER"
         Owner1 = "Test Restaurant"
@@ -80,6 +83,54 @@ Friend Module Program
                                    End Sub)
         StartBehindLicenceCheck()
     End Sub
+
+    ''' <summary>What showed on screen through Frm20Print, by PRwas.</summary>
+    Public ReadOnly Printed As New List(Of String)
+
+    ''' <summary>The boss has set up a beer (item 1, 3.50) and a soup (item 2, 5.00).</summary>
+    Public Sub StartWithMenu()
+        StartWithBoss()
+        Execute("INSERT INTO Tab1 (id, english, thai, priceout, makeby) VALUES (1, 'Beer', 'Beer', 3.5, 'B')")
+        Execute("INSERT INTO Tab2 (id, english, thai, priceout, makeby) VALUES (2, 'Soup', 'Soup', 5, 'K')")
+        FillArtikel()
+        Printed.Clear()
+        WhenShown(Of Frm20Print)(Sub(p)
+                                     Printed.Add(PRwas)
+                                     p.BtnClose.PerformClick()
+                                 End Sub, every:=True)
+    End Sub
+
+    ''' <summary>On the order screen of table 1, group A: keys, then the order is sent.</summary>
+    Public Sub OrderOnTable1(t As Frm02SelectTable, keys As Action(Of Frm03Order))
+        ClickCell(t.gEX, 0, 0)
+        WhenShown(Of Frm03Order)(Sub(o)
+                                     keys(o)
+                                     o.ButOrder.PerformClick()
+                                 End Sub)
+        t.ButA.PerformClick()
+    End Sub
+
+    ''' <summary>Bills table 1, group A, and takes 20 in cash; gives the change shown.</summary>
+    Public Function PayTable1InCash(t As Frm02SelectTable) As String
+        Dim Change As String = ""
+        WhenShown(Of Frm04SelectBill)(Sub(b)
+                                          ClickCell(b.gEX, 0, 0)
+                                          b.ButA.PerformClick()
+                                          WhenShown(Of Frm04EndBill1)(Sub(e1)
+                                                                          WhenShown(Of Frm04EndBill2)(Sub(e2) e2.ButCash.PerformClick())
+                                                                          WhenShown(Of Frm04Rechner)(Sub(r)
+                                                                                                         Press(r.Button2, r.Button0)
+                                                                                                         Change = r.TxtRest.Text
+                                                                                                         Press(r.ButPrint)
+                                                                                                     End Sub)
+                                                                          ClickCell(e1.DGV1, 0, 0)
+                                                                      End Sub)
+                                          b.ButMoneyIN.PerformClick()
+                                          b.ButBack.PerformClick()
+                                      End Sub)
+        t.ButBill.PerformClick()
+        Return Change
+    End Function
 
     ''' <summary>Adds a user row and reloads the user tables, as Frm05User does on saving.</summary>
     Public Sub AddUser(name As String, pin As String, bill As Integer, admin As Integer, Optional key As String = "")
@@ -145,6 +196,24 @@ Friend Module Program
             Pressed.Focus()
             Pressed.PerformClick()
         Next
+    End Sub
+
+    ''' <summary>Logs the boss in from the login screen and runs action on the admin screen.</summary>
+    Public Sub AsBoss(action As Action(Of Frm05AdminMain))
+        WhenShown(Of Frm00Login)(Sub(f)
+                                     WhenShown(Of Frm05AdminMain)(Sub(a)
+                                                                      action(a)
+                                                                      a.ButLogOff.PerformClick()
+                                                                  End Sub)
+                                     f.TxtPW.Text = "1234"
+                                     f.ButOK.PerformClick()
+                                 End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            ClickCell(f.DGV1, 0, 0)
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
     End Sub
 
     ''' <summary>Clicks a control that has no PerformClick, such as a picture.</summary>

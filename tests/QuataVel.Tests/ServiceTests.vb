@@ -1,30 +1,6 @@
 Imports QuataVel
 
 Public Class ServiceTests
-    Private ReadOnly Printed As New List(Of String)
-
-    ''' <summary>The boss has set up a beer (item 1, 3.50) and a soup (item 2, 5.00).</summary>
-    Private Sub StartWithMenu()
-        StartWithBoss()
-        Execute("INSERT INTO Tab1 (id, english, thai, priceout, makeby) VALUES (1, 'Beer', 'Beer', 3.5, 'B')")
-        Execute("INSERT INTO Tab2 (id, english, thai, priceout, makeby) VALUES (2, 'Soup', 'Soup', 5, 'K')")
-        FillArtikel()
-        WhenShown(Of Frm20Print)(Sub(p)
-                                     Printed.Add(PRwas)
-                                     p.BtnClose.PerformClick()
-                                 End Sub, every:=True)
-    End Sub
-
-    ''' <summary>On the order screen of table 1, group A: keys, then the order is sent.</summary>
-    Private Sub OrderOnTable1(t As Frm02SelectTable, keys As Action(Of Frm03Order))
-        ClickCell(t.gEX, 0, 0)
-        WhenShown(Of Frm03Order)(Sub(o)
-                                     keys(o)
-                                     o.ButOrder.PerformClick()
-                                 End Sub)
-        t.ButA.PerformClick()
-    End Sub
-
     Private Function Sales(Optional where As String = "1 = 1") As DataTable
         Return Query("SELECT sellNR, sellTxt2, sellprice, tablename, tablecolor, billnr, paywith, del FROM Sales WHERE " & where & " ORDER BY ID")
     End Function
@@ -34,25 +10,8 @@ Public Class ServiceTests
         StartWithMenu()
         Dim Change As String = ""
         AsCashier(Sub(t)
-                      OrderOnTable1(t, Sub(o)
-                                           Press(o.But1, o.ButAdd, o.But2, o.ButAdd)
-                                       End Sub)
-                      WhenShown(Of Frm04SelectBill)(Sub(b)
-                                                        ClickCell(b.gEX, 0, 0)
-                                                        b.ButA.PerformClick()
-                                                        WhenShown(Of Frm04EndBill1)(Sub(e1)
-                                                                                        WhenShown(Of Frm04EndBill2)(Sub(e2) e2.ButCash.PerformClick())
-                                                                                        WhenShown(Of Frm04Rechner)(Sub(r)
-                                                                                                                       Press(r.Button2, r.Button0)
-                                                                                                                       Change = r.TxtRest.Text
-                                                                                                                       Press(r.ButPrint)
-                                                                                                                   End Sub)
-                                                                                        ClickCell(e1.DGV1, 0, 0)
-                                                                                    End Sub)
-                                                        b.ButMoneyIN.PerformClick()
-                                                        b.ButBack.PerformClick()
-                                                    End Sub)
-                      t.ButBill.PerformClick()
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd, o.But2, o.ButAdd))
+                      Change = PayTable1InCash(t)
                       t.ButBack.PerformClick()
                   End Sub)
         Dim Lines = Sales()
