@@ -241,11 +241,11 @@ Friend Module Program
     ''' Runs action on the first visible form of type T, from the message loop that shows it;
     ''' with every, on each one shown until the test ends.
     ''' </summary>
-    Public Sub WhenShown(Of T As Form)(action As Action(Of T), Optional every As Boolean = False)
+    Public Sub WhenShown(Of T As Form)(action As Action(Of T), Optional every As Boolean = False, Optional match As Func(Of T, Boolean) = Nothing)
         Dim Poll As New Timer With {.Interval = 50}
         Pending.Add(Poll)
         AddHandler Poll.Tick, Sub()
-                                  Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                  Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
                                   If Shown Is Nothing Then Return
                                   If Not every Then Poll.Stop()
                                   Try

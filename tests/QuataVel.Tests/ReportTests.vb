@@ -30,4 +30,38 @@ Public Class ReportTests
         Assert.Contains("QuataVel.Rep01.rdlc", Shown)
         Assert.Contains(vbTab & "1" & vbTab & "Ben" & vbTab & "8.5" & vbTab & "A", Shown)
     End Sub
+
+    ''' <summary>Picks folder in the folder dialog that opens next.</summary>
+    Private Sub ChooseFolder(folder As String)
+        Directory.CreateDirectory(folder)
+        Screens.Frm01selectDatabase.FolderBrowserDialog1.SelectedPath = folder
+        WhenShown(Of Form)(Sub(d)
+                               d.Controls.Cast(Of Control).Concat(d.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control))) _
+                                   .OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub, every:=True, match:=Function(d) Not d.GetType().Namespace.StartsWith("QuataVel"))
+    End Sub
+
+    <Fact>
+    Public Sub TheBackupIsCopiedToTheChosenFolderAndTheSalesExportToAccess()
+        Dim Folder = Path.Combine(Path.GetTempPath(), "quatavel-backup-" & Guid.NewGuid().ToString("N"))
+        Dim Said As New List(Of String)
+        AfterASaleOnTheReportPage(Sub(a)
+                                      ChooseFolder(Folder)
+                                      WhenShown(Of FrmXmessage)(Sub(m)
+                                                                    Said.Add(m.LblTop.Text)
+                                                                    m.ButOnlyYes.PerformClick()
+                                                                End Sub, every:=True)
+                                      a.ButBackup.PerformClick()
+                                      a.ButAccess.PerformClick()
+                                  End Sub)
+        Assert.Contains(Said, Function(m) m.StartsWith("Backup4"))
+        Dim Copy = Directory.GetFiles(Folder, "Restaurant.Rdb", SearchOption.AllDirectories).Single()
+        Assert.Contains("_FGSbackup", Copy)
+        Dim Export = Directory.GetFiles(Folder, "*(Rest).mdb").Single()
+        Dim Rows As New DataSet
+        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Export)
+            Call New System.Data.SQLite.SQLiteDataAdapter("SELECT sellTxt, sellprice FROM salesData ORDER BY ID", Conn).Fill(Rows, "Rows")
+        End Using
+        Assert.Equal({"Beer 3.5", "Soup 5"}, Rows.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+    End Sub
 End Class
