@@ -28,7 +28,7 @@ Public Class ReportTests
                                       a.ButDailyIncome01.PerformClick()
                                   End Sub)
         Assert.Contains("QuataVel.Rep01.rdlc", Shown)
-        Assert.Contains(vbTab & "1" & vbTab & "Ben" & vbTab & "8.5" & vbTab & "A", Shown)
+        Assert.Contains(Shown.Split(vbLf), Function(l) l.StartsWith(Schichtw) AndAlso l.Contains("Ben" & vbTab & "8.5" & vbTab & "A"))
     End Sub
 
     ''' <summary>Picks folder in the folder dialog that opens next.</summary>
@@ -63,5 +63,53 @@ Public Class ReportTests
             Call New System.Data.SQLite.SQLiteDataAdapter("SELECT sellTxt, sellprice FROM salesData ORDER BY ID", Conn).Fill(Rows, "Rows")
         End Using
         Assert.Equal({"Beer 3.5", "Soup 5"}, Rows.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+    End Sub
+
+    ''' <summary>What the report viewer of a report form shows once it opens; the form is closed.</summary>
+    Private Function ShownIn(Of T As Form)(Optional viewer As Func(Of T, Control) = Nothing) As Func(Of String)
+        Dim Shown As String = Nothing
+        WhenShown(Of T)(Sub(p)
+                            Shown = If(viewer Is Nothing, p.Controls.Find("ReportViewer1", True)(0), viewer(p)).Controls(0).Text
+                            p.Close()
+                        End Sub)
+        Return Function() Shown
+    End Function
+
+    <Fact>
+    Public Sub TheTimeFramesPerDayPerAccountAndStaffReportsShowThePeriod()
+        Dim Frames, PerAccount, Staff As Func(Of String)
+        AfterASaleOnTheReportPage(Sub(a)
+                                      Frames = ShownIn(Of FrmPrint12)()
+                                      a.ButTimeFrame12.PerformClick()
+                                      PerAccount = ShownIn(Of FrmPrint05)()
+                                      a.ButperDayAcc05.PerformClick()
+                                      Staff = ShownIn(Of FrmPrint00)()
+                                      a.ButperStaff10.PerformClick()
+                                  End Sub)
+        Dim Hour = Now.Hour \ 3
+        Dim Row = Frames().Split(vbLf).First(Function(l) l.StartsWith(Schichtw & vbTab)).TrimEnd().Split(vbTab)
+        Assert.Equal("8.5 2", Row(1 + Hour * 2) & " " & Row(2 + Hour * 2))
+        Assert.Contains("8.5", PerAccount())
+        Assert.Contains("Ben", Staff())
+    End Sub
+
+    <Fact>
+    Public Sub AReopenedBillGoesBackToItsTableAsOpenSales()
+        Dim Said As New List(Of String)
+        AfterASaleOnTheReportPage(Sub(a)
+                                      WhenShown(Of FrmPrint20)(Sub(j)
+                                                                   WhenShown(Of FrmXmessage)(Sub(m)
+                                                                                                 Said.Add(m.LblTop.Text)
+                                                                                                 m.ButOnlyYes.PerformClick()
+                                                                                             End Sub, every:=True)
+                                                                   ClickCell(j.DGVbills, 0, 0)
+                                                                   j.ButReopen.PerformClick()
+                                                                   j.ButClose.PerformClick()
+                                                               End Sub)
+                                      a.ButReprintb20.PerformClick()
+                                  End Sub)
+        Assert.Contains(Said, Function(m) m.StartsWith("OpBill1 - 1 - OpBill4"))
+        Dim Lines = Query("SELECT billnr, paywith, tablename FROM Sales")
+        Assert.All(Lines.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("0 x 1", String.Join(" ", r.ItemArray)))
     End Sub
 End Class
