@@ -2,12 +2,43 @@ Imports QuataVel
 
 Public Class ReportTests
 
-    ''' <summary>A beer and a soup are sold and paid on table 1, then the boss opens the report page.</summary>
+    ''' <summary>
+    ''' Anna clocks in, a beer and a soup are sold and paid on table 1, ice is bought from petty
+    ''' cash and a beer stays open on table 2; then the boss opens the report page.
+    ''' </summary>
     Private Sub AfterASaleOnTheReportPage(action As Action(Of Frm05AdminMain))
         StartWithMenu()
+        WhenShown(Of Frm01SelPersonTime)(Sub(t)
+                                             ClickCell(t.DGV1, 0, 0)
+                                             t.BtCancel.PerformClick()
+                                         End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            ClickOn(f.PictureBox1)
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
         AsCashier(Sub(t)
                       OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd, o.But2, o.ButAdd))
                       PayTable1InCash(t)
+                      WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                        WhenShown(Of Frm04PettyCash)(Sub(p)
+                                                                                         p.BtNew.PerformClick()
+                                                                                         p.TxtText.Text = "Ice"
+                                                                                         p.TxtPrice.Text = "2.5"
+                                                                                         WhenShown(Of FrmXmessage)(Sub(m) m.ButNo.PerformClick())
+                                                                                         p.BtSave.PerformClick()
+                                                                                         p.BtClose.PerformClick()
+                                                                                     End Sub)
+                                                        b.ButPetty.PerformClick()
+                                                        b.ButBack.PerformClick()
+                                                    End Sub)
+                      t.ButBill.PerformClick()
+                      ClickCell(t.gEX, 1, 0)
+                      WhenShown(Of Frm03Order)(Sub(o)
+                                                   Press(o.But1, o.ButAdd)
+                                                   o.ButOrder.PerformClick()
+                                               End Sub)
+                      t.ButA.PerformClick()
                       t.ButBack.PerformClick()
                   End Sub)
         AsBoss(Sub(a)
@@ -111,5 +142,34 @@ Public Class ReportTests
         Assert.Contains(Said, Function(m) m.StartsWith("OpBill1 - 1 - OpBill4"))
         Dim Lines = Query("SELECT billnr, paywith, tablename FROM Sales")
         Assert.All(Lines.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("0 x 1", String.Join(" ", r.ItemArray)))
+    End Sub
+
+    <Fact>
+    Public Sub EveryReportOfThePageShowsTheDataOfThePeriod()
+        Dim Shown As New Dictionary(Of String, String)
+        Dim Pressed As String = ""
+        AfterASaleOnTheReportPage(Sub(a)
+                                      WhenShown(Of Form)(Sub(p)
+                                                             Shown(Pressed) = p.Name & " " & p.Controls.Find("ReportViewer1", True)(0).Controls(0).Text
+                                                             p.Close()
+                                                         End Sub, every:=True, match:=Function(f) f.Name.StartsWith("FrmPrint"))
+                                      WhenShown(Of FrmXmessage)(Sub(m)
+                                                                    Shown(Pressed) = m.LblTop.Text
+                                                                    m.ButOnlyYes.PerformClick()
+                                                                End Sub, every:=True)
+                                      For Each Report In {a.ButPetcash02, a.ButBillNr03, a.ButperDay04, a.ButperMonth06, a.Butpermenu07, a.Butperacc08, a.ButAccounting09,
+                                                          a.Butpertable11, a.ButDailyOverview13, a.ButStaffTime15, a.ButMWST17, a.ButSalNoBill19, a.ButTab01}
+                                          Pressed = Report.Name
+                                          Report.PerformClick()
+                                      Next
+                                  End Sub)
+        Dim Expect As New Dictionary(Of String, String) From {
+            {"ButPetcash02", "Ice"}, {"ButBillNr03", "8.5"}, {"ButperDay04", "8.5"}, {"ButperMonth06", "8.5"}, {"Butpermenu07", "Soup"},
+            {"Butperacc08", "Soup"}, {"ButAccounting09", "Soup"}, {"Butpertable11", "8.5"}, {"ButDailyOverview13", "Ben"},
+            {"ButStaffTime15", "Anna"}, {"ButMWST17", "8.5"}, {"ButSalNoBill19", "Beer"}, {"ButTab01", "Beer"}}
+        For Each Report In Expect
+            Assert.True(Shown.ContainsKey(Report.Key), Report.Key & " showed nothing")
+            Assert.True(Shown(Report.Key).StartsWith("FrmPrint") AndAlso Shown(Report.Key).Contains(Report.Value), Report.Key & ": " & Shown(Report.Key))
+        Next
     End Sub
 End Class
