@@ -31,7 +31,7 @@ Public Class FrmPrint12
             PrintSQL &= ", Sum(CASE WHEN " & Bounds & " THEN sellprice - sellprice * PromPerc / 100 ELSE 0 END) AS Sum" & Chr(65 + Frame) &
                 ", Sum(CASE WHEN " & Bounds & " THEN 1 ELSE 0 END) AS Ord" & Chr(65 + Frame)
         Next
-        PrintSQL &= " FROM Sales WHERE del = '' AND SellDatum Between @RepStart And @RepEnd GROUP BY SellDatum ORDER BY SellDatum"
+        PrintSQL &= " FROM Sales WHERE del = '' AND billNr > 0 AND SellDatum Between @RepStart And @RepEnd GROUP BY SellDatum ORDER BY SellDatum"
         Dim DA As New SQLite.SQLiteDataAdapter(PrintSQL, SQLconn4)
         DA.SelectCommand.Parameters.AddWithValue("@RepStart", RepStart)
         DA.SelectCommand.Parameters.AddWithValue("@RepEnd", RepEnd)
