@@ -125,4 +125,20 @@ Public Class AdminTests
         Dim Item = New DataView(ST, "id = 7", "", DataViewRowState.CurrentRows)
         Assert.Equal("Cola 2.5 B Tab1", Item(0)("english") & " " & Item(0)("priceout") & " " & Item(0)("makeby") & " " & Item(0)("Tabelle"))
     End Sub
+
+    <Fact>
+    Public Sub ARenamedMenuCategoryIsKeptInThePrintDatabase()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   WhenShown(Of Frm05ChangeMenuTab)(Sub(c)
+                                                        c.ButTab1.PerformClick()
+                                                        c.TxtTab.Text = "Drinks"
+                                                        c.ButSave.PerformClick()
+                                                        c.Close()
+                                                    End Sub)
+                   a.ButTab1.PerformClick()
+                   ClickOn(a.LblMenuChange)
+               End Sub)
+        Assert.Equal("Drinks", GetCaptionPr(PrLayout, "Tab1"))
+    End Sub
 End Class
