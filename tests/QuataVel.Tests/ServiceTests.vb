@@ -166,4 +166,27 @@ Public Class ServiceTests
         Assert.Equal("Cash X 1", Line("tablename") & " " & Line("tablecolor") & " " & Line("billnr"))
         Assert.Contains("PRI", Printed)
     End Sub
+
+    <Fact>
+    Public Sub ABillIsReprintedByItsNumberAndAnUnknownNumberIsRefused()
+        StartWithMenu()
+        Dim Said As String = ""
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      PayTable1InCash(t)
+                      WhenShown(Of FrmXcalculator)(Sub(c)
+                                                       WhenShown(Of FrmXmessage)(Sub(m)
+                                                                                     Said = m.LblTop.Text
+                                                                                     m.ButOnlyYes.PerformClick()
+                                                                                 End Sub)
+                                                       Press(c.Button9, c.BtOK)
+                                                       Press(c.BtClear, c.Button1, c.BtOK)
+                                                   End Sub)
+                      t.ButRepBill.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal("MS23", Said)
+        Assert.Equal({"PRD", "PRO", "PRI", "PRI", "PRI"}, Printed)
+        Assert.Equal(1, Billnummer)
+    End Sub
 End Class
