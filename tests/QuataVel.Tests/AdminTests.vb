@@ -141,4 +141,18 @@ Public Class AdminTests
                End Sub)
         Assert.Equal("Drinks", GetCaptionPr(PrLayout, "Tab1"))
     End Sub
+
+    <Fact>
+    Public Sub AHappyHourPriceIsSetForAMenuItem()
+        StartWithMenu()
+        AsBoss(Sub(a)
+                   a.ButHappy.PerformClick()
+                   a.ButHHnew.PerformClick()
+                   a.TxtIdHH.Text = "1"
+                   Raise(a.TxtIdHH, "OnLostFocus", EventArgs.Empty)
+                   a.TxtHHprice.Text = "2"
+                   a.ButHHsave.PerformClick()
+               End Sub)
+        Assert.Equal("1 Beer 2", String.Join(" ", HappyHT.Rows(0).ItemArray))
+    End Sub
 End Class
