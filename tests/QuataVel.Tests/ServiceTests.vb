@@ -189,4 +189,36 @@ Public Class ServiceTests
         Assert.Equal({"PRD", "PRO", "PRI", "PRI", "PRI"}, Printed)
         Assert.Equal(1, Billnummer)
     End Sub
+
+    <Fact>
+    Public Sub APaidBillsMethodIsCorrectedAndASubBillPreviewed()
+        StartWithMenu()
+        Dim Previewed As Boolean
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      PayTable1InCash(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But2, o.ButAdd))
+                      WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                        ClickCell(b.gEX, 0, 0)
+                                                        WhenShown(Of Frm04ShowDetailBill)(Sub(d)
+                                                                                              Previewed = d.PPC1.Document IsNot Nothing
+                                                                                              d.BtCancel.PerformClick()
+                                                                                          End Sub)
+                                                        Raise(b.DBGridA, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                                                        WhenShown(Of FrmXmessage)(Sub(m)
+                                                                                      WhenShown(Of Frm04EndBill1)(Sub(e1)
+                                                                                                                      WhenShown(Of Frm04EndBill2)(Sub(e2) e2.ButVisa.PerformClick())
+                                                                                                                      ClickCell(e1.DGV1, 0, 0)
+                                                                                                                  End Sub)
+                                                                                      ClickOn(m.LblDown)
+                                                                                  End Sub)
+                                                        b.ButMoneyIN.PerformClick()
+                                                        b.ButBack.PerformClick()
+                                                    End Sub)
+                      t.ButBill.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.True(Previewed)
+        Assert.Equal("1 B", String.Join(" ", Query("SELECT billnr, paywith FROM Sales WHERE sellTxt2 = 'Beer'").Rows(0).ItemArray))
+    End Sub
 End Class
