@@ -172,4 +172,21 @@ Public Class ReportTests
             Assert.True(Shown(Report.Key).StartsWith("FrmPrint") AndAlso Shown(Report.Key).Contains(Report.Value), Report.Key & ": " & Shown(Report.Key))
         Next
     End Sub
+
+    <Fact>
+    Public Sub AVoidedBillIsMarkedDeletedWithWhoAndWhen()
+        AfterASaleOnTheReportPage(Sub(a)
+                                      WhenShown(Of FrmPrint20)(Sub(j)
+                                                                   WhenShown(Of FrmXmessage)(Sub(m) If m.ButYes.Visible Then m.ButYes.PerformClick() Else m.ButOnlyYes.PerformClick(), every:=True)
+                                                                   ClickCell(j.DGVbills, 0, 0)
+                                                                   j.ButDelete.PerformClick()
+                                                                   j.ButClose.PerformClick()
+                                                               End Sub)
+                                      a.ButReprintb20.PerformClick()
+                                  End Sub)
+        Dim Marks = Query("SELECT DISTINCT del FROM Sales WHERE billnr = 1").Rows
+        Assert.Equal(1, Marks.Count)
+        Assert.Equal(Schichtw & " ", Marks(0)(0).ToString.Substring(0, 9))
+        Assert.EndsWith(" Anna #1", Marks(0)(0).ToString)
+    End Sub
 End Class
