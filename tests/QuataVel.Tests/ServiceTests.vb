@@ -221,4 +221,18 @@ Public Class ServiceTests
         Assert.True(Previewed)
         Assert.Equal("1 B", String.Join(" ", Query("SELECT billnr, paywith FROM Sales WHERE sellTxt2 = 'Beer'").Rows(0).ItemArray))
     End Sub
+
+    <Fact>
+    Public Sub AnItemIsPickedFromItsMenuCategory()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           ClickOn(o.PBchangeScreen)
+                                           ClickCell(o.DGVtab2, 0, 1)
+                                           Press(o.ButAdd)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal("2 Soup 5", String.Join(" ", Query("SELECT sellNR, sellTxt2, sellprice FROM Sales").Rows(0).ItemArray))
+    End Sub
 End Class
