@@ -155,4 +155,21 @@ Public Class AdminTests
                End Sub)
         Assert.Equal("1 Beer 2", String.Join(" ", HappyHT.Rows(0).ItemArray))
     End Sub
+
+    <Fact>
+    Public Sub ARenamedAccountIsWhatTheReportsRead()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   WhenShown(Of Fr05ChangeAcc)(Sub(c)
+                                                   ClickCell(c.DGVAcc, 0, 1)
+                                                   c.TxtAccount.Text = "Drinks"
+                                                   Press(c.ButSave)
+                                                   c.Close()
+                                               End Sub)
+                   a.ButSetting.PerformClick()
+                   a.ButAccounts.PerformClick()
+               End Sub)
+        Dim Account As New DataView(AccT, "AccNr = 8000", "", DataViewRowState.CurrentRows)
+        Assert.Equal("Drinks", Account(0)("AccTxt"))
+    End Sub
 End Class
