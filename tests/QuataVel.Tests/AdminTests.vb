@@ -172,4 +172,25 @@ Public Class AdminTests
         Dim Account As New DataView(AccT, "AccNr = 8000", "", DataViewRowState.CurrentRows)
         Assert.Equal("Drinks", Account(0)("AccTxt"))
     End Sub
+
+    <Fact>
+    Public Sub ADrinkExtraIsSavedFromTheItemScreen()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   a.ButTab1.PerformClick()
+                   WhenShown(Of Frm05TabsEdit)(Sub(t)
+                                                   WhenShown(Of Frm05Extr1)(Sub(x)
+                                                                                x.ButNew.PerformClick()
+                                                                                x.Txt1Sprache.Text = "Ice"
+                                                                                Press(x.ButSave)
+                                                                                x.Close()
+                                                                            End Sub)
+                                                   Press(t.ButExtr)
+                                                   t.Close()
+                                               End Sub)
+                   a.ButTab1New.PerformClick()
+               End Sub)
+        Assert.Equal("1 Ice Ice", String.Join(" ", Query("SELECT id, Langu1, Langu2 FROM ExtrDrink").Rows(0).ItemArray))
+        Assert.Equal(1, DrinkExT.Rows.Count)
+    End Sub
 End Class
