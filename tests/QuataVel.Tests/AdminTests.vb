@@ -193,4 +193,18 @@ Public Class AdminTests
         Assert.Equal("1 Ice Ice", String.Join(" ", Query("SELECT id, Langu1, Langu2 FROM ExtrDrink").Rows(0).ItemArray))
         Assert.Equal(1, DrinkExT.Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub BarFineCaptionsAreSavedInThePrintDatabase()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   WhenShown(Of Frm05Barfine)(Sub(f)
+                                                  f.TBfine1.Text = "Short"
+                                                  f.ButSave.PerformClick()
+                                              End Sub)
+                   a.ButSetting.PerformClick()
+                   Raise(a.GBfine, "OnDoubleClick", EventArgs.Empty)
+               End Sub)
+        Assert.Equal("Short Short", Fine1 & " " & GetCaptionPr(PrLayout, "Fine1"))
+    End Sub
 End Class
