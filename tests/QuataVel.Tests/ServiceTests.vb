@@ -235,4 +235,24 @@ Public Class ServiceTests
                   End Sub)
         Assert.Equal("2 Soup 5", String.Join(" ", Query("SELECT sellNR, sellTxt2, sellprice FROM Sales").Rows(0).ItemArray))
     End Sub
+
+    <Fact>
+    Public Sub ADatedItemTakesTheChosenDateAndTheNextDayOnTheNextPress()
+        StartWithMenu()
+        Execute("INSERT INTO Tab3 (id, english, thai, priceout, makeby, DateStamp) VALUES (3, 'Room', 'Room', 50, 'O', 1)")
+        FillArtikel()
+        Dim First As Date
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           WhenShown(Of Frm03Kalender)(Sub(k)
+                                                                           First = Datum
+                                                                           k.ButOK.PerformClick()
+                                                                       End Sub)
+                                           Press(o.But3, o.ButAdd, o.ButAdd)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal({"Room " & Format(First, "dd.MM.yy"), "Room " & Format(First.AddDays(1), "dd.MM.yy")},
+                     Query("SELECT sellTxt2 FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim()))
+    End Sub
 End Class
