@@ -255,4 +255,19 @@ Public Class ServiceTests
         Assert.Equal({"Room " & Format(First, "dd.MM.yy"), "Room " & Format(First.AddDays(1), "dd.MM.yy")},
                      Query("SELECT sellTxt2 FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim()))
     End Sub
+
+    <Fact>
+    Public Sub AKitchenWaitMessageIsSentWithTheOrder()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           Press(o.But2, o.ButAdd)
+                                           ClickOn(o.PictureBox2)
+                                           Press(o.K1W)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal({"2 Soup", "100001 01Wait/k"}, Query("SELECT sellNR, sellTxt2 FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        Assert.Equal({"PRK", "PRO"}, Printed)
+    End Sub
 End Class
