@@ -9,6 +9,7 @@ Imports QuataVel
 Friend Module Program
     Private Failure As Exception
     Private ReadOnly Pending As New List(Of Timer)
+    Private ReadOnly Standing As New List(Of Timer)
 
     ''' <summary>The program's default form instances (My.Forms).</summary>
     Public ReadOnly Property Screens As Global.QuataVel.My.MyProject.MyForms
@@ -22,6 +23,9 @@ Friend Module Program
     ''' location, then the connection strings, FillUserFelder and the start-up load.
     ''' </summary>
     Public Sub StartBehindLicenceCheck()
+        ' Handlers that an earlier test left standing for every screen of a kind are dropped.
+        Standing.ForEach(Sub(t) t.Stop())
+        Standing.Clear()
         ' One folder for the whole run, made anew for each start: modules keep paths they first read.
         Dim Root As String = Path.Combine(Path.GetTempPath(), "quatavel-tests-" & Process.GetCurrentProcess().Id)
         If Directory.Exists(Root) Then Directory.Delete(Root, True)
@@ -216,6 +220,26 @@ Friend Module Program
         Rethrow()
     End Sub
 
+    ''' <summary>
+    ''' The admin "Dora" logs in with her waiter-lock key, picks the tables in Frm00LoginAddimat
+    ''' and action runs on the table screen; action must leave it.
+    ''' </summary>
+    Public Sub AsAdminAtTables(action As Action(Of Frm02SelectTable))
+        Execute("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin, Addimat) VALUES (3, 'Dora', 'Dora', '5', 1, 1, 'K-7')")
+        FillUsers()
+        WhenShown(Of Frm00LoginAddimat)(Sub(l)
+                                            WhenShown(Of Frm02SelectTable)(action)
+                                            l.ButTable.PerformClick()
+                                        End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            AddiLog = "K-7"
+                                            f.AddiLogin()
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick, such as a picture.</summary>
     Public Sub ClickOn(target As Control)
         Raise(target, "OnClick", EventArgs.Empty)
@@ -243,7 +267,7 @@ Friend Module Program
     ''' </summary>
     Public Sub WhenShown(Of T As Form)(action As Action(Of T), Optional every As Boolean = False, Optional match As Func(Of T, Boolean) = Nothing)
         Dim Poll As New Timer With {.Interval = 50}
-        Pending.Add(Poll)
+        If every Then Standing.Add(Poll) Else Pending.Add(Poll)
         AddHandler Poll.Tick, Sub()
                                   Dim Shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
                                   If Shown Is Nothing Then Return
@@ -275,7 +299,7 @@ Friend Module Program
         Poll.Start()
     End Sub
 
-    ''' <summary>Drops the handlers still waiting for a screen, and throws what one threw.</summary>
+    ''' <summary>Drops the handlers still waiting for one screen, and throws what one threw.</summary>
     Public Sub Rethrow()
         Pending.ForEach(Sub(t) t.Stop())
         Pending.Clear()

@@ -274,43 +274,47 @@ Public Class ServiceTests
     <Fact>
     Public Sub AnAdminEditsThenDeletesAPettyCashEntry()
         StartWithMenu()
-        Execute("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin, Addimat) VALUES (2, 'Dora', 'Dora', '5', 1, 1, 'K-7')")
-        FillUsers()
         Dim Edited As Double
-        WhenShown(Of Frm00LoginAddimat)(Sub(l)
-                                            WhenShown(Of Frm02SelectTable)(Sub(t)
-                                                                               WhenShown(Of Frm04SelectBill)(Sub(b)
-                                                                                                                 WhenShown(Of Frm04PettyCash)(Sub(p)
-                                                                                                                                                  WhenShown(Of FrmXmessage)(Sub(m) m.ButNo.PerformClick(), every:=True)
-                                                                                                                                                  p.BtNew.PerformClick()
-                                                                                                                                                  p.TxtText.Text = "Ice"
-                                                                                                                                                  p.TxtPrice.Text = "2.5"
-                                                                                                                                                  p.BtSave.PerformClick()
-                                                                                                                                                  Raise(p.DGVpetty, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-                                                                                                                                                  p.ButEdit.PerformClick()
-                                                                                                                                                  p.TxtPrice.Text = "3"
-                                                                                                                                                  p.BtSave.PerformClick()
-                                                                                                                                                  Edited = CDbl(Query("SELECT price FROM PettyCash").Rows(0)(0))
-                                                                                                                                                  Raise(p.DGVpetty, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-                                                                                                                                                  p.BtDelete.PerformClick()
-                                                                                                                                                  p.BtClose.PerformClick()
-                                                                                                                                              End Sub)
-                                                                                                                 b.ButPetty.PerformClick()
-                                                                                                                 b.ButBack.PerformClick()
-                                                                                                             End Sub)
-                                                                               t.ButBill.PerformClick()
-                                                                               t.ButBack.PerformClick()
-                                                                           End Sub)
-                                            l.ButTable.PerformClick()
-                                        End Sub)
-        WhenShown(Of Frm00selectPerson)(Sub(f)
-                                            AddiLog = "K-7"
-                                            f.AddiLogin()
-                                            f.Close()
-                                        End Sub)
-        Screens.Frm00selectPerson.ShowDialog()
-        Rethrow()
+        AsAdminAtTables(Sub(t)
+                            WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                              WhenShown(Of Frm04PettyCash)(Sub(p)
+                                                                                               WhenShown(Of FrmXmessage)(Sub(m) m.ButNo.PerformClick(), every:=True)
+                                                                                               p.BtNew.PerformClick()
+                                                                                               p.TxtText.Text = "Ice"
+                                                                                               p.TxtPrice.Text = "2.5"
+                                                                                               p.BtSave.PerformClick()
+                                                                                               Raise(p.DGVpetty, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                                                                                               p.ButEdit.PerformClick()
+                                                                                               p.TxtPrice.Text = "3"
+                                                                                               p.BtSave.PerformClick()
+                                                                                               Edited = CDbl(Query("SELECT price FROM PettyCash").Rows(0)(0))
+                                                                                               Raise(p.DGVpetty, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                                                                                               p.BtDelete.PerformClick()
+                                                                                               p.BtClose.PerformClick()
+                                                                                           End Sub)
+                                                              b.ButPetty.PerformClick()
+                                                              b.ButBack.PerformClick()
+                                                          End Sub)
+                            t.ButBill.PerformClick()
+                            t.ButBack.PerformClick()
+                        End Sub)
         Assert.Equal(3.0, Edited)
         Assert.Equal(0, Query("SELECT * FROM PettyCash").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OnlyAnAdminChangesThePriceOfALine()
+        StartWithMenu()
+        Dim ChangePrice As Action(Of Frm02SelectTable) = Sub(t)
+                                                             OrderOnTable1(t, Sub(o)
+                                                                                  Press(o.But1)
+                                                                                  o.ButChangePrice.PerformClick()
+                                                                                  Press(o.Butt3, o.ButtAdd, o.ButAdd)
+                                                                              End Sub)
+                                                             t.ButBack.PerformClick()
+                                                         End Sub
+        AsCashier(ChangePrice)
+        AsAdminAtTables(ChangePrice)
+        Assert.Equal({3.5, 3.0}, Query("SELECT sellprice FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
     End Sub
 End Class
