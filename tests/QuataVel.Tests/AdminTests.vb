@@ -207,4 +207,19 @@ Public Class AdminTests
                End Sub)
         Assert.Equal("Short Short", Fine1 & " " & GetCaptionPr(PrLayout, "Fine1"))
     End Sub
+
+    <Fact>
+    Public Sub AnEditedUserKeepsTheirIdAndGetsTheNewName()
+        StartWithBoss()
+        AsBoss(Sub(a)
+                   a.ButtUser.PerformClick()
+                   ClickCell(a.DGVuser, 0, 1)
+                   WhenShown(Of Frm05User)(Sub(u)
+                                               u.TxtName1.Text = "Annabel"
+                                               Press(u.ButUsSave)
+                                           End Sub)
+                   a.ButUsEdit.PerformClick()
+               End Sub)
+        Assert.Equal("1 Annabel 1234 1", String.Join(" ", Query("SELECT id, nameengl, passwort, Boss FROM User").Rows(0).ItemArray))
+    End Sub
 End Class
