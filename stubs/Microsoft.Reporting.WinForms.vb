@@ -5,13 +5,10 @@
 Namespace Global.Microsoft.Reporting.WinForms
 
     Public Enum DisplayMode
-        Normal
         PrintLayout
     End Enum
 
     Public Enum ZoomMode
-        FullPage
-        PageWidth
         Percent
     End Enum
 
