@@ -317,4 +317,74 @@ Public Class ServiceTests
         AsAdminAtTables(ChangePrice)
         Assert.Equal({3.5, 3.0}, Query("SELECT sellprice FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
     End Sub
+
+    <Fact>
+    Public Sub AnExtraPickedOnTheOrderScreenIsAddedToTheItemsText()
+        StartWithMenu()
+        Execute("UPDATE Tab2 SET extras = 1")
+        Execute("INSERT INTO ExtrFood (id, Langu1, Langu2) VALUES (1, 'No onion', 'No onion')")
+        FillArtikel()
+        FillExtras()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           Press(o.But2)
+                                           ClickCell(o.Gextras, 0, 1)
+                                           Press(o.ButAdd)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Assert.Equal("Soup/ No onion", Sales().Rows(0)("sellTxt2"))
+    End Sub
+
+    <Fact>
+    Public Sub InTheBarEditionALadyDrinkCarriesHerNameAndTheLadyPrice()
+        StartWithMenu()
+        ' What modLimit.Main sets for the lady-bar edition (ProgKind "L").
+        ProgKind = "L"
+        ProgArt = "B"
+        Ladyboy = "Lady"
+        Execute("UPDATE zOption SET Lady1 = 4")
+        Execute("INSERT INTO DrinkPerson (id, namethai, nameengl, OffDut, TimeRec, PriVouch) VALUES (7, 'Mia', 'Mia', 0, 0, 0)")
+        FillUserFelder()
+        FillLadyBoys()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o)
+                                           WhenShown(Of Frm03LadyBoys)(Sub(l) ClickCell(l.DGVlb, 0, 0))
+                                           Press(o.But1, o.ButLD1)
+                                       End Sub)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Line = Query("SELECT sellTxt2, sellprice, LadyArt, LadyNr, LadyName FROM Sales").Rows(0)
+        Assert.Equal("LD Beer Mia / # 7|4|1|7|Mia", String.Join("|", Line.ItemArray).Replace(" |", "|"))
+    End Sub
+
+    <Fact>
+    Public Sub TheCashDrawerOpensOnItsPrinter()
+        StartWithMenu()
+        AsBoss(Sub(a)
+                   WhenShown(Of Frm09Port)(Sub(p)
+                                               ClickCell(p.PrintG1, 10, 1)
+                                               p.CmbPort.Text = "SCREEN"
+                                               p.BtnSave.PerformClick()
+                                               p.BtnClose.PerformClick()
+                                           End Sub)
+                   a.ButSetting.PerformClick()
+                   a.ButPrinter.PerformClick()
+               End Sub)
+        Dim Jobs = Function() Process.Start(New ProcessStartInfo("lpstat", "-W completed -o SCREEN") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+        Dim Before = Jobs()
+        AsCashier(Sub(t)
+                      WhenShown(Of Frm04SelectBill)(Sub(b)
+                                                        Press(b.ButCashDrawer)
+                                                        b.ButBack.PerformClick()
+                                                    End Sub)
+                      t.ButBill.PerformClick()
+                      t.ButBack.PerformClick()
+                  End Sub)
+        For Attempt = 1 To 50
+            If Jobs() > Before Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(Before + 1, Jobs())
+    End Sub
 End Class
