@@ -152,8 +152,14 @@ Public Class AdminTests
                    Raise(a.TxtIdHH, "OnLostFocus", EventArgs.Empty)
                    a.TxtHHprice.Text = "2"
                    a.ButHHsave.PerformClick()
+                   a.CBfreitag.Checked = True
+                   a.MTBvon.Text = "17:00"
+                   a.MTBbis.Text = "19:00"
+                   Press(a.ButHHtimeSave)
                End Sub)
         Assert.Equal("1 Beer 2", String.Join(" ", HappyHT.Rows(0).ItemArray))
+        Assert.Equal("0 1 0 17:00 19:00 1", String.Join(" ", Query("SELECT day5, day6, day7, xfrom, [to], use FROM zOption").Rows(0).ItemArray))
+        Assert.Equal("17:00 19:00", Format(HHvon, "HH:mm") & " " & Format(HHbis, "HH:mm"))
     End Sub
 
     <Fact>
@@ -221,5 +227,78 @@ Public Class AdminTests
                    a.ButUsEdit.PerformClick()
                End Sub)
         Assert.Equal("1 Annabel 1234 1", String.Join(" ", Query("SELECT id, nameengl, passwort, Boss FROM User").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub AUserWhoIsNoBossIsDeletedOnceConfirmed()
+        StartWithBoss()
+        AddUser("Ben", "77", 1, 0)
+        AsBoss(Sub(a)
+                   a.ButtUser.PerformClick()
+                   ClickCell(a.DGVuser, 1, 1)
+                   WhenShown(Of FrmXmessage)(Sub(m) m.ButYes.PerformClick())
+                   a.ButUsDelete.PerformClick()
+               End Sub)
+        Assert.Equal("Anna", String.Join(",", Query("SELECT nameengl FROM User").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub TheKeyHeldToTheReaderIsGivenToTheUserEdited()
+        StartWithBoss()
+        AddUser("Ben", "77", 1, 0)
+        AsBoss(Sub(a)
+                   a.ButtUser.PerformClick()
+                   ClickCell(a.DGVuser, 1, 1)
+                   WhenShown(Of Frm05User)(Sub(u)
+                                               ' What VirtualComPort reports while a key is held to the reader.
+                                               AddiLog = "K-1234"
+                                               ClickOn(u.PictureBox1)
+                                               AddiLog = ""
+                                               Press(u.ButUsSave)
+                                           End Sub)
+                   a.ButUsEdit.PerformClick()
+               End Sub)
+        Assert.Equal("K-1234", Query("SELECT Addimat FROM User WHERE nameengl = 'Ben'").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ALadyAddedInTheBarEditionIsOfferedForLadyDrinks()
+        StartWithBoss()
+        ProgKind = "L"
+        AsBoss(Sub(a)
+                   a.ButLadys.PerformClick()
+                   a.ButDPNew.PerformClick()
+                   ' Her number may not be a user's (Anna is 1).
+                   a.TxtIDdp.Text = "7"
+                   a.TxtSprache1.Text = "Mia"
+                   Press(a.ButDPsave)
+               End Sub)
+        Assert.Equal("7 Mia Mia", String.Join(" ", LadyT.Rows.Cast(Of DataRow).Select(Function(r) r("id") & " " & r("nameengl") & " " & r("namethai"))))
+    End Sub
+
+    <Fact>
+    Public Sub ThePickedLogoIsCopiedBesideTheDataAndKept()
+        StartWithBoss()
+        Dim Picture = Path.Combine(Path.GetTempPath(), "quatavel-logo-" & Guid.NewGuid().ToString("N") & ".bmp")
+        Using Image As New Bitmap(20, 10)
+            Image.Save(Picture, Imaging.ImageFormat.Bmp)
+        End Using
+        AsBoss(Sub(a)
+                   ' Mono's file dialog: the name is typed, then Open is pressed.
+                   Dim Part = Function(name As String) CType(GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Screens.Frm01selectDatabase.c1), Control)
+                   WhenShown(Of Form)(Sub(d)
+                                          Part("fileNameComboBox").Text = Picture
+                                          CType(Part("openSaveButton"), Button).PerformClick()
+                                      End Sub, match:=Function(d) Not d.GetType().Namespace.StartsWith("QuataVel"))
+                   WhenShown(Of Frm05Logo)(Sub(l)
+                                               l.ButSearch.PerformClick()
+                                               l.ButClose.PerformClick()
+                                           End Sub)
+                   a.ButSetting.PerformClick()
+                   a.ButLogo.PerformClick()
+               End Sub)
+        Dim Kept = OrtEigDat & "\FGSsoftware\POS\" & Path.GetFileName(Picture)
+        Assert.Equal(Kept, Query("SELECT Logo FROM zOption").Rows(0)(0))
+        Assert.True(File.Exists(Kept.Replace("\", "/")))
     End Sub
 End Class
