@@ -4,10 +4,12 @@ Public Class ReportTests
 
     ''' <summary>
     ''' Anna clocks in, a beer and a soup are sold and paid on table 1, ice is bought from petty
-    ''' cash and a beer stays open on table 2; then the boss opens the report page.
+    ''' cash and a beer stays open on table 2; then the boss opens the report page. The beer has a
+    ''' happy-hour price, out of its hours.
     ''' </summary>
     Private Sub AfterASaleOnTheReportPage(action As Action(Of Frm05AdminMain))
         StartWithMenu()
+        Execute("INSERT INTO HappyHour (id, HHText, Price) VALUES (1, 'Beer', 2)")
         WhenShown(Of Frm01SelPersonTime)(Sub(t)
                                              ClickCell(t.DGV1, 0, 0)
                                              t.BtCancel.PerformClick()
@@ -158,7 +160,7 @@ Public Class ReportTests
                                                                     m.ButOnlyYes.PerformClick()
                                                                 End Sub, every:=True)
                                       For Each Report In {a.ButPetcash02, a.ButBillNr03, a.ButperDay04, a.ButperMonth06, a.Butpermenu07, a.Butperacc08, a.ButAccounting09,
-                                                          a.Butpertable11, a.ButDailyOverview13, a.ButStaffTime15, a.ButMWST17, a.ButSalNoBill19, a.ButTab01}
+                                                          a.Butpertable11, a.ButDailyOverview13, a.ButStaffTime15, a.ButKundenzaehler16, a.ButMWST17, a.ButSalNoBill19, a.ButTab01, a.ButHappyH}
                                           Pressed = Report.Name
                                           Report.PerformClick()
                                       Next
@@ -166,7 +168,8 @@ Public Class ReportTests
         Dim Expect As New Dictionary(Of String, String) From {
             {"ButPetcash02", "Ice"}, {"ButBillNr03", "8.5"}, {"ButperDay04", "8.5"}, {"ButperMonth06", "8.5"}, {"Butpermenu07", "Soup"},
             {"Butperacc08", "Soup"}, {"ButAccounting09", "Soup"}, {"Butpertable11", "8.5"}, {"ButDailyOverview13", "Ben"},
-            {"ButStaffTime15", "Anna"}, {"ButMWST17", "8.5"}, {"ButSalNoBill19", "Beer"}, {"ButTab01", "Beer"}}
+            {"ButStaffTime15", "Anna"}, {"ButKundenzaehler16", "8.5"}, {"ButMWST17", "8.5"}, {"ButSalNoBill19", "Beer"}, {"ButTab01", "Beer"},
+            {"ButHappyH", "Beer" & vbTab & "2"}}
         For Each Report In Expect
             Assert.True(Shown.ContainsKey(Report.Key), Report.Key & " showed nothing")
             Assert.True(Shown(Report.Key).StartsWith("FrmPrint") AndAlso Shown(Report.Key).Contains(Report.Value), Report.Key & ": " & Shown(Report.Key))
