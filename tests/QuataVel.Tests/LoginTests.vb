@@ -218,4 +218,27 @@ Public Class LanguageAndLicenceTests
         Rethrow()
         Assert.Contains("# 519", Said)
     End Sub
+
+    ''' <summary>In a process of its own: German is picked on the login screen, then Exit.</summary>
+    Public Shared Sub ExitAfterPickingGerman()
+        StartWithBoss()
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            WhenShown(Of Frm05ChangeLangu)(Sub(l) l.ButtonDeu.PerformClick())
+                                            ClickOn(f.PictureBox2)
+                                            f.cmdEnde.PerformClick()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+    End Sub
+
+    <Fact>
+    Public Sub ExitEndsTheProgramAndKeepsTheLanguageForTheNextStart()
+        Dim Root = InOwnProcess(Of LanguageAndLicenceTests)(NameOf(ExitAfterPickingGerman))
+        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Root & "/FGSsoftware/Common/FGSlang.dll")
+            Conn.Open()
+            Dim Language = New System.Data.SQLite.SQLiteCommand("SELECT lang FROM tlang", Conn).ExecuteReader()
+            Language.Read()
+            Assert.Equal("de", Language("lang"))
+        End Using
+    End Sub
 End Class

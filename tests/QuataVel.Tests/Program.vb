@@ -299,6 +299,31 @@ Friend Module Program
         Poll.Start()
     End Sub
 
+    ''' <summary>
+    ''' Runs a job that ends the program (End) in a process of its own: this test assembly started
+    ''' again, running the shared method named of T. Gives the data folder that start leaves.
+    ''' </summary>
+    Public Function InOwnProcess(Of T)(method As String) As String
+        Dim Child = Process.Start(New ProcessStartInfo("mono", """" & Reflection.Assembly.GetExecutingAssembly().Location & """ " & GetType(T).FullName & " " & method) With {.UseShellExecute = False})
+        Assert.True(Child.WaitForExit(300000), method & " did not end the program")
+        ' End gives 0, or 255 when Mono's finalizer fails to destroy VirtualComPort's window.
+        Assert.NotEqual(3, Child.ExitCode)
+        Return Path.Combine(Path.GetTempPath(), "quatavel-tests-" & Child.Id)
+    End Function
+
+    ''' <summary>
+    ''' The start of a process of its own (InOwnProcess): the job must end it; if it returns or
+    ''' fails, the process ends with 3.
+    ''' </summary>
+    Public Sub Main(args() As String)
+        Try
+            Reflection.Assembly.GetExecutingAssembly().GetType(args(0)).GetMethod(args(1)).Invoke(Nothing, Nothing)
+        Catch ex As Exception
+            Console.Error.WriteLine(ex)
+        End Try
+        Environment.Exit(3)
+    End Sub
+
     ''' <summary>Drops the handlers still waiting for one screen, and throws what one threw.</summary>
     Public Sub Rethrow()
         Pending.ForEach(Sub(t) t.Stop())

@@ -65,7 +65,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>Picks folder in the folder dialog that opens next.</summary>
-    Private Sub ChooseFolder(folder As String)
+    Private Shared Sub ChooseFolder(folder As String)
         Directory.CreateDirectory(folder)
         Screens.Frm01selectDatabase.FolderBrowserDialog1.SelectedPath = folder
         WhenShown(Of Form)(Sub(d)
@@ -78,6 +78,7 @@ Public Class ReportTests
     Public Sub TheBackupIsCopiedToTheChosenFolderAndTheSalesExportToAccess()
         Dim Folder = Path.Combine(Path.GetTempPath(), "quatavel-backup-" & Guid.NewGuid().ToString("N"))
         Dim Said As New List(Of String)
+        Dim NewPeriodOffered As Boolean = True
         AfterASaleOnTheReportPage(Sub(a)
                                       ChooseFolder(Folder)
                                       WhenShown(Of FrmXmessage)(Sub(m)
@@ -85,9 +86,12 @@ Public Class ReportTests
                                                                     m.ButOnlyYes.PerformClick()
                                                                 End Sub, every:=True)
                                       a.ButBackup.PerformClick()
+                                      NewPeriodOffered = a.ButJes.Visible
                                       a.ButAccess.PerformClick()
                                   End Sub)
         Assert.Contains(Said, Function(m) m.StartsWith("Backup4"))
+        ' A beer is still open and Anna has not clocked out: no new period is offered.
+        Assert.False(NewPeriodOffered)
         Dim Copy = Directory.GetFiles(Folder, "Restaurant.Rdb", SearchOption.AllDirectories).Single()
         Assert.Contains("_FGSbackup", Copy)
         Dim Export = Directory.GetFiles(Folder, "*(Rest).mdb").Single()
@@ -191,5 +195,40 @@ Public Class ReportTests
         Assert.Equal(1, Marks.Count)
         Assert.Equal(Schichtw & " ", Marks(0)(0).ToString.Substring(0, 9))
         Assert.EndsWith(" Anna #1", Marks(0)(0).ToString)
+    End Sub
+
+    ''' <summary>
+    ''' In a process of its own: a beer is sold and paid, Anna has clocked in and out and ice was
+    ''' bought from petty cash; the boss backs up, then starts a new period.
+    ''' </summary>
+    Public Shared Sub NewPeriodAfterTheBackup()
+        StartWithMenu()
+        Execute("INSERT INTO StaffTime (ZeitID, ZeitName, ZeitDatum, ZeitIn, ZeitOut) VALUES (1, 'Anna', @p0, '08:00', '16:00')", Schichtw)
+        Execute("INSERT INTO PettyCash (id, Date, text, price) VALUES (1, @p0, 'Ice', 2.5)", ZeitW)
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      PayTable1InCash(t)
+                      t.ButBack.PerformClick()
+                  End Sub)
+        AsBoss(Sub(a)
+                   ChooseFolder(Path.Combine(Path.GetTempPath(), "quatavel-backup-" & Guid.NewGuid().ToString("N")))
+                   WhenShown(Of FrmXmessage)(Sub(m) If m.ButYes.Visible Then m.ButYes.PerformClick() Else m.ButOnlyYes.PerformClick(), every:=True)
+                   a.ButReport.PerformClick()
+                   a.ButBackup.PerformClick()
+                   a.ButJes.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANewPeriodDeletesSalesPettyCashAndStaffTimeThenEnds()
+        Dim Root = InOwnProcess(Of ReportTests)(NameOf(NewPeriodAfterTheBackup))
+        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Root & "/FGSsoftware/POS/Restaurant.Rdb")
+            Conn.Open()
+            ' Left: sales, petty cash, staff time; kept: the users and the bill numbering.
+            Dim Counts = New System.Data.SQLite.SQLiteCommand("SELECT (SELECT count(*) FROM Sales) || ' ' || (SELECT count(*) FROM PettyCash) || ' ' || " &
+                                                              "(SELECT count(*) FROM StaffTime) || ' ' || (SELECT count(*) FROM User) || ' ' || (SELECT count(*) > 0 FROM RegNr)", Conn).ExecuteReader()
+            Counts.Read()
+            Assert.Equal("0 0 0 2 1", Counts(0))
+        End Using
     End Sub
 End Class
