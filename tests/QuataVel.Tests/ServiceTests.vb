@@ -66,10 +66,12 @@ Public Class ServiceTests
         Assert.Equal(1, Listed)
     End Sub
 
-    <Fact>
-    Public Sub WithVatAddedAndADiscountTheBillSumsBoth()
+    <Theory>
+    <InlineData("vatincl = 1, vat1 = 10, PromCard = 1, PromPerc = 20", "4.40")>
+    <InlineData("vatincl = 0, vat1 = 10, LocTax = 10, charg = 10", "6.00")>
+    Public Sub TheBillSumsDiscountVatLocalTaxAndServiceCharge(settings As String, expected As String)
         StartWithMenu()
-        Execute("UPDATE zOption SET vatincl = 1, vat1 = 10, PromCard = 1, PromPerc = 20")
+        Execute("UPDATE zOption SET " & settings)
         FillUserFelder()
         Dim Total As String = ""
         AsCashier(Sub(t)
@@ -88,8 +90,8 @@ Public Class ServiceTests
                       t.ButBill.PerformClick()
                       t.ButBack.PerformClick()
                   End Sub)
-        ' 5.00 less 20 % is 4.00, plus 10 % VAT.
-        Assert.Equal("4.40", Total)
+        ' 5.00 less 20 % is 4.00, plus 10 % VAT; or, VAT included, plus 10 % local tax and 10 % service.
+        Assert.Equal(expected, Total)
     End Sub
 
     <Fact>
