@@ -92,14 +92,15 @@ End Class
 Public Class KeyAndCardTests
 
     <Fact>
-    Public Sub ABossKeyAsksWhereToGoAndOpensTheAdminScreen()
+    Public Sub AnAdminsKeyAsksWhereToGoAndOpensTheAdminScreenWithoutTheBossesButtons()
         StartWithBoss()
         AddUser("Dora", "5", 1, 1, "K-42")
         Dim Seen As String = ""
         WhenShown(Of Frm00LoginAddimat)(Sub(f)
                                             Seen = f.LblLogger.Text
                                             WhenShown(Of Frm05AdminMain)(Sub(a)
-                                                                             Seen &= " " & a.Name
+                                                                             ' An admin, not the boss: no settings, users or reports.
+                                                                             Seen &= " " & a.Name & " " & (a.ButSetting.Visible Or a.ButtUser.Visible Or a.ButReport.Visible)
                                                                              a.ButLogOff.PerformClick()
                                                                          End Sub)
                                             f.ButAdmin.PerformClick()
@@ -111,7 +112,7 @@ Public Class KeyAndCardTests
                                         End Sub)
         Screens.Frm00selectPerson.ShowDialog()
         Rethrow()
-        Assert.Equal("Dora Frm05AdminMain", Seen)
+        Assert.Equal("Dora Frm05AdminMain False", Seen)
     End Sub
 
     <Fact>
