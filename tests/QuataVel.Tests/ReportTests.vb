@@ -164,7 +164,7 @@ Public Class ReportTests
                                                                     m.ButOnlyYes.PerformClick()
                                                                 End Sub, every:=True)
                                       For Each Report In {a.ButPetcash02, a.ButBillNr03, a.ButperDay04, a.ButperMonth06, a.Butpermenu07, a.Butperacc08, a.ButAccounting09,
-                                                          a.Butpertable11, a.ButDailyOverview13, a.ButStaffTime15, a.ButKundenzaehler16, a.ButMWST17, a.ButSalNoBill19, a.ButTab01, a.ButHappyH}
+                                                          a.Butpertable11, a.ButDailyOverview13, a.ButStaffTime15, a.ButKundenzaehler16, a.ButMWST17, a.ButSalNoBill19, a.ButTab01, a.ButHappyH, a.ButPetty21}
                                           Pressed = Report.Name
                                           Report.PerformClick()
                                       Next
@@ -173,7 +173,7 @@ Public Class ReportTests
             {"ButPetcash02", "Ice"}, {"ButBillNr03", "8.5"}, {"ButperDay04", "8.5"}, {"ButperMonth06", "8.5"}, {"Butpermenu07", "Soup"},
             {"Butperacc08", "Soup"}, {"ButAccounting09", "Soup"}, {"Butpertable11", "8.5"}, {"ButDailyOverview13", "Ben"},
             {"ButStaffTime15", "Anna"}, {"ButKundenzaehler16", "8.5"}, {"ButMWST17", "8.5"}, {"ButSalNoBill19", "Beer"}, {"ButTab01", "Beer"},
-            {"ButHappyH", "Beer" & vbTab & "2"}}
+            {"ButHappyH", "Beer" & vbTab & "2"}, {"ButPetty21", "2.5"}}
         For Each Report In Expect
             Assert.True(Shown.ContainsKey(Report.Key), Report.Key & " showed nothing")
             Assert.True(Shown(Report.Key).StartsWith("FrmPrint") AndAlso Shown(Report.Key).Contains(Report.Value), Report.Key & ": " & Shown(Report.Key))

@@ -339,7 +339,7 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub InTheBarEditionALadyDrinkCarriesHerNameAndTheLadyPrice()
+    Public Sub InTheBarEditionALadyDrinkCarriesHerNameAndTheLadyPriceAndIsCounted()
         StartWithMenu()
         ' What modLimit.Main sets for the lady-bar edition (ProgKind "L").
         ProgKind = "L"
@@ -354,10 +354,22 @@ Public Class ServiceTests
                                            WhenShown(Of Frm03LadyBoys)(Sub(l) ClickCell(l.DGVlb, 0, 0))
                                            Press(o.But1, o.ButLD1)
                                        End Sub)
+                      PayTable1InCash(t)
                       t.ButBack.PerformClick()
                   End Sub)
+        Dim Report As String = ""
+        AsBoss(Sub(a)
+                   WhenShown(Of FrmPrint14)(Sub(p)
+                                                Report = p.ReportViewer1.Controls(0).Text
+                                                p.Close()
+                                            End Sub)
+                   a.ButReport.PerformClick()
+                   a.ButLadyDrinks14.PerformClick()
+               End Sub)
         Dim Line = Query("SELECT sellTxt2, sellprice, LadyArt, LadyNr, LadyName FROM Sales").Rows(0)
         Assert.Equal("LD Beer Mia / # 7|4|1|7|Mia", String.Join("|", Line.ItemArray).Replace(" |", "|"))
+        ' The lady-drinks report counts her drink.
+        Assert.Contains("7" & vbTab & "Mia" & vbTab & "1" & vbTab & "1", Report)
     End Sub
 
     <Fact>
