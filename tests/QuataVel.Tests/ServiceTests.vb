@@ -339,20 +339,26 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub InTheBarEditionALadyDrinkCarriesHerNameAndTheLadyPriceAndIsCounted()
+    Public Sub InTheBarEditionLadyDrinksAndFinesCarryHerNameWithVouchersAndAreCounted()
         StartWithMenu()
         ' What modLimit.Main sets for the lady-bar edition (ProgKind "L").
         ProgKind = "L"
         ProgArt = "B"
         Ladyboy = "Lady"
-        Execute("UPDATE zOption SET Lady1 = 4")
-        Execute("INSERT INTO DrinkPerson (id, namethai, nameengl, OffDut, TimeRec, PriVouch) VALUES (7, 'Mia', 'Mia', 0, 0, 0)")
+        Execute("UPDATE zOption SET Lady1 = 4, BarFin1 = 10")
+        ' Mia gets a printed voucher for each drink and fine.
+        Execute("INSERT INTO DrinkPerson (id, namethai, nameengl, OffDut, TimeRec, PriVouch) VALUES (7, 'Mia', 'Mia', 0, 0, 1)")
         FillUserFelder()
         FillLadyBoys()
+        Dim FineDay As Date
         AsCashier(Sub(t)
                       OrderOnTable1(t, Sub(o)
-                                           WhenShown(Of Frm03LadyBoys)(Sub(l) ClickCell(l.DGVlb, 0, 0))
-                                           Press(o.But1, o.ButLD1)
+                                           WhenShown(Of Frm03LadyBoys)(Sub(l) ClickCell(l.DGVlb, 0, 0), every:=True)
+                                           WhenShown(Of Frm03Kalender)(Sub(k)
+                                                                           FineDay = Datum
+                                                                           k.ButOK.PerformClick()
+                                                                       End Sub)
+                                           Press(o.But1, o.ButLD1, o.ButFin1)
                                        End Sub)
                       PayTable1InCash(t)
                       t.ButBack.PerformClick()
@@ -366,8 +372,9 @@ Public Class ServiceTests
                    a.ButReport.PerformClick()
                    a.ButLadyDrinks14.PerformClick()
                End Sub)
-        Dim Line = Query("SELECT sellTxt2, sellprice, LadyArt, LadyNr, LadyName FROM Sales").Rows(0)
-        Assert.Equal("LD Beer Mia / # 7|4|1|7|Mia", String.Join("|", Line.ItemArray).Replace(" |", "|"))
+        Dim Lines = Query("SELECT sellTxt2, sellprice, LadyArt, LadyNr, LadyName FROM Sales ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray).Replace(" |", "|"))
+        Assert.Equal({"LD Beer Mia / # 7|4|1|7|Mia", "Fine1 " & Format(FineDay, "dd.MM.yyyy") & " Mia / # 7|10|3|7|Mia"}, Lines)
+        Assert.Equal(2, Printed.Where(Function(p) p = "PRLady").Count())
         ' The lady-drinks report counts her drink.
         Assert.Contains("7" & vbTab & "Mia" & vbTab & "1" & vbTab & "1", Report)
     End Sub
