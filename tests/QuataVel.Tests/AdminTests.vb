@@ -110,6 +110,28 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub ATableWithAnOpenOrderIsNeitherRenamedNorCleared()
+        StartWithMenu()
+        AsCashier(Sub(t)
+                      OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
+                      t.ButBack.PerformClick()
+                  End Sub)
+        Dim Said As New List(Of String)
+        AsBoss(Sub(a)
+                   a.ButTable.PerformClick()
+                   WhenShown(Of FrmXmessage)(Sub(m)
+                                                 Said.Add(m.LblTop.Text)
+                                                 m.ButOnlyYes.PerformClick()
+                                             End Sub, every:=True)
+                   ClickCell(a.DGVtable, 0, 1)
+                   a.ButTableEdit.PerformClick()
+                   a.ButTableDel.PerformClick()
+               End Sub)
+        Assert.Equal({"OpBill5 - OpBill6", "OpBill5 - OpBill6"}, Said)
+        Assert.Equal("1", Query("SELECT Name FROM TischNr WHERE tabNr = 1").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub ANewMenuItemIsSavedAndOfferedForOrders()
         StartWithBoss()
         AsBoss(Sub(a)
