@@ -235,11 +235,6 @@ Public Class LanguageAndLicenceTests
     <Fact>
     Public Sub ExitEndsTheProgramAndKeepsTheLanguageForTheNextStart()
         Dim Root = InOwnProcess(Of LanguageAndLicenceTests)(NameOf(ExitAfterPickingGerman))
-        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Root & "/FGSsoftware/Common/FGSlang.dll")
-            Conn.Open()
-            Dim Language = New System.Data.SQLite.SQLiteCommand("SELECT lang FROM tlang", Conn).ExecuteReader()
-            Language.Read()
-            Assert.Equal("de", Language("lang"))
-        End Using
+        Assert.Equal("de", Query("SELECT lang FROM tlang", Root & "/FGSsoftware/Common/FGSlang.dll").Rows(0)(0))
     End Sub
 End Class

@@ -163,10 +163,10 @@ Friend Module Program
         End Using
     End Sub
 
-    ''' <summary>The rows a query gives on the restaurant database.</summary>
-    Public Function Query(sql As String) As DataTable
+    ''' <summary>The rows a query gives on the restaurant database, or on the database file named.</summary>
+    Public Function Query(sql As String, Optional database As String = Nothing) As DataTable
         Dim Result As New DataSet
-        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+        Using Conn As New System.Data.SQLite.SQLiteConnection(If(database Is Nothing, SQLconn1.ConnectionString, "Data Source=" & database))
             Dim Adapter As New System.Data.SQLite.SQLiteDataAdapter(sql, Conn)
             Adapter.Fill(Result, "Rows")
         End Using

@@ -95,11 +95,8 @@ Public Class ReportTests
         Dim Copy = Directory.GetFiles(Folder, "Restaurant.Rdb", SearchOption.AllDirectories).Single()
         Assert.Contains("_FGSbackup", Copy)
         Dim Export = Directory.GetFiles(Folder, "*(Rest).mdb").Single()
-        Dim Rows As New DataSet
-        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Export)
-            Call New System.Data.SQLite.SQLiteDataAdapter("SELECT sellTxt, sellprice FROM salesData ORDER BY ID", Conn).Fill(Rows, "Rows")
-        End Using
-        Assert.Equal({"Beer 3.5", "Soup 5", "Beer 3.5"}, Rows.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        Dim Rows = Query("SELECT sellTxt, sellprice FROM salesData ORDER BY ID", Export)
+        Assert.Equal({"Beer 3.5", "Soup 5", "Beer 3.5"}, Rows.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
     End Sub
 
     ''' <summary>What the report viewer of a report form shows once it opens; the form is closed.</summary>
@@ -222,13 +219,9 @@ Public Class ReportTests
     <Fact>
     Public Sub ANewPeriodDeletesSalesPettyCashAndStaffTimeThenEnds()
         Dim Root = InOwnProcess(Of ReportTests)(NameOf(NewPeriodAfterTheBackup))
-        Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & Root & "/FGSsoftware/POS/Restaurant.Rdb")
-            Conn.Open()
-            ' Left: sales, petty cash, staff time; kept: the users and the bill numbering.
-            Dim Counts = New System.Data.SQLite.SQLiteCommand("SELECT (SELECT count(*) FROM Sales) || ' ' || (SELECT count(*) FROM PettyCash) || ' ' || " &
-                                                              "(SELECT count(*) FROM StaffTime) || ' ' || (SELECT count(*) FROM User) || ' ' || (SELECT count(*) > 0 FROM RegNr)", Conn).ExecuteReader()
-            Counts.Read()
-            Assert.Equal("0 0 0 2 1", Counts(0))
-        End Using
+        ' Left: sales, petty cash, staff time; kept: the users and the bill numbering.
+        Dim Counts = Query("SELECT (SELECT count(*) FROM Sales), (SELECT count(*) FROM PettyCash), (SELECT count(*) FROM StaffTime), (SELECT count(*) FROM User), " &
+                           "(SELECT count(*) > 0 FROM RegNr)", Root & "/FGSsoftware/POS/Restaurant.Rdb").Rows(0)
+        Assert.Equal("0 0 0 2 1", String.Join(" ", Counts.ItemArray))
     End Sub
 End Class
