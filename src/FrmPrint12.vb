@@ -23,12 +23,16 @@ Public Class FrmPrint12
         ReportViewer1.LocalReport.SetParameters(prms2)
         ReportViewer1.LocalReport.SetParameters(prms3)
 
-        ' Sales.time is "HH:mm:ss", so the frames compare as text on the hour. The price is net of
-        ' the line's discount, as in the other sales reports.
+        ' Sales.time is "HH:mm:ss", so the frames compare as text on the hour. Each line is valued
+        ' as in the other sales reports: the price net of its discount, plus local tax and service
+        ' charge on that, plus VAT on the whole unless VatInc is 0 or 2.
+        Dim Net As String = "(sellprice - sellprice * PromPerc / 100)"
+        Dim Amount As String = "(" & Net & " + " & Net & " * local / 100 + " & Net & " * service / 100)"
+        If Not (VatInc = 0 Or VatInc = 2) Then Amount = "(" & Amount & " + " & Amount & " * (VAT / 100))"
         PrintSQL = "SELECT SellDatum"
         For Frame As Integer = 0 To 7
             Dim Bounds As String = "time >= '" & Format(Frame * 3, "00") & "' AND time < '" & Format(Frame * 3 + 3, "00") & "'"
-            PrintSQL &= ", Sum(CASE WHEN " & Bounds & " THEN sellprice - sellprice * PromPerc / 100 ELSE 0 END) AS Sum" & Chr(65 + Frame) &
+            PrintSQL &= ", Sum(CASE WHEN " & Bounds & " THEN " & Amount & " ELSE 0 END) AS Sum" & Chr(65 + Frame) &
                 ", Sum(CASE WHEN " & Bounds & " THEN 1 ELSE 0 END) AS Ord" & Chr(65 + Frame)
         Next
         PrintSQL &= " FROM Sales WHERE del = '' AND billNr > 0 AND SellDatum Between @RepStart And @RepEnd GROUP BY SellDatum ORDER BY SellDatum"

@@ -79,8 +79,10 @@ Module ModBackup
         Frm00ProgressBar.ProgressBar1.Refresh()
 
 
-        ' A backup made outside the local backup folder also gets a second copy there.
-        If BackPfadNotC & "\" <> Backuppfad Then
+        ' Only the first character of the path is tested. Any backup path whose drive letter is
+        ' not C also gets a second copy.
+        ' The second test keeps a backup made in the local backup folder from being copied onto itself.
+        If Microsoft.VisualBasic.Left(Backuppfad, 1) <> "C" AndAlso BackPfadNotC & "\" <> Backuppfad Then
 
             If IO.Directory.Exists(BackPfadNotC) = False Then
                 IO.Directory.CreateDirectory(BackPfadNotC)

@@ -116,12 +116,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(index As Integer) As Object
-            Get
-                Return Inner(index)
-            End Get
-        End Property
-
         Public Function Read() As Boolean
             Return Inner.Read()
         End Function

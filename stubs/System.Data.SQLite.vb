@@ -10,13 +10,6 @@ Namespace Global.System.Data.SQLite
         Friend ReadOnly Inner As New Native.SqliteConnection
         Private Password As String
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(connectionString As String)
-            Me.ConnectionString = connectionString
-        End Sub
-
         Public Property ConnectionString As String
             Get
                 Return Inner.ConnectionString
@@ -50,7 +43,6 @@ Namespace Global.System.Data.SQLite
     End Class
 
     Public Class SQLiteCommand
-        Implements IDisposable
         Friend ReadOnly Inner As Native.SqliteCommand
 
         Public Sub New()
@@ -94,7 +86,7 @@ Namespace Global.System.Data.SQLite
             Return New SQLiteDataReader(Inner.ExecuteReader())
         End Function
 
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Sub Dispose()
             Inner.Dispose()
         End Sub
     End Class
@@ -109,12 +101,6 @@ Namespace Global.System.Data.SQLite
         Default Public ReadOnly Property Item(name As String) As Object
             Get
                 Return Inner(name)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As Object
-            Get
-                Return Inner(index)
             End Get
         End Property
 

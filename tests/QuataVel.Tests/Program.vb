@@ -35,7 +35,7 @@ Friend Module Program
             Dim Parts = Item.Split("|"c)
             Dim File = Path.Combine(Root, Parts(0))
             Directory.CreateDirectory(Path.GetDirectoryName(File))
-            Using Conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & File)
+            Using Conn As New System.Data.SQLite.SQLiteConnection With {.ConnectionString = "Data Source=" & File}
                 Conn.Open()
                 Dim Cmd As New System.Data.SQLite.SQLiteCommand(IO.File.ReadAllText(Path.Combine(Data, Parts(1) & ".sql")), Conn)
                 Cmd.ExecuteNonQuery()
@@ -138,7 +138,7 @@ Friend Module Program
 
     ''' <summary>Adds a user row and reloads the user tables, as Frm05User does on saving.</summary>
     Public Sub AddUser(name As String, pin As String, bill As Integer, admin As Integer, Optional key As String = "")
-        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+        Using Conn As New System.Data.SQLite.SQLiteConnection With {.ConnectionString = SQLconn1.ConnectionString}
             Conn.Open()
             Dim Cmd As New System.Data.SQLite.SQLiteCommand("INSERT INTO User (id, namethai, nameengl, passwort, bill, admin, Addimat) VALUES ((SELECT max(id) + 1 FROM User), @n, @n, @p, @b, @a, @k)", Conn)
             Cmd.Parameters.AddWithValue("@n", name)
@@ -153,7 +153,7 @@ Friend Module Program
 
     ''' <summary>Runs SQL with parameters @p0, @p1, ... on the restaurant database.</summary>
     Public Sub Execute(sql As String, ParamArray values() As Object)
-        Using Conn As New System.Data.SQLite.SQLiteConnection(SQLconn1.ConnectionString)
+        Using Conn As New System.Data.SQLite.SQLiteConnection With {.ConnectionString = SQLconn1.ConnectionString}
             Conn.Open()
             Dim Cmd As New System.Data.SQLite.SQLiteCommand(sql, Conn)
             For i = 0 To values.Length - 1
@@ -166,7 +166,7 @@ Friend Module Program
     ''' <summary>The rows a query gives on the restaurant database, or on the database file named.</summary>
     Public Function Query(sql As String, Optional database As String = Nothing) As DataTable
         Dim Result As New DataSet
-        Using Conn As New System.Data.SQLite.SQLiteConnection(If(database Is Nothing, SQLconn1.ConnectionString, "Data Source=" & database))
+        Using Conn As New System.Data.SQLite.SQLiteConnection With {.ConnectionString = If(database Is Nothing, SQLconn1.ConnectionString, "Data Source=" & database)}
             Dim Adapter As New System.Data.SQLite.SQLiteDataAdapter(sql, Conn)
             Adapter.Fill(Result, "Rows")
         End Using

@@ -5,10 +5,14 @@ Public Class ReportTests
     ''' <summary>
     ''' Anna clocks in, a beer and a soup are sold and paid on table 1, ice is bought from petty
     ''' cash and a beer stays open on table 2; then the boss opens the report page. The beer has a
-    ''' happy-hour price, out of its hours.
+    ''' happy-hour price, out of its hours. Settings, if given, are set in zOption first.
     ''' </summary>
-    Private Sub AfterASaleOnTheReportPage(action As Action(Of Frm05AdminMain))
+    Private Sub AfterASaleOnTheReportPage(action As Action(Of Frm05AdminMain), Optional settings As String = Nothing)
         StartWithMenu()
+        If settings IsNot Nothing Then
+            Execute("UPDATE zOption SET " & settings)
+            FillUserFelder()
+        End If
         Execute("INSERT INTO HappyHour (id, HHText, Price) VALUES (1, 'Beer', 2)")
         WhenShown(Of Frm01SelPersonTime)(Sub(t)
                                              ClickCell(t.DGV1, 0, 0)
@@ -111,19 +115,23 @@ Public Class ReportTests
 
     <Fact>
     Public Sub TheTimeFramesPerDayPerAccountAndStaffReportsShowThePeriod()
-        Dim Frames, PerAccount, Staff As Func(Of String)
+        Dim Frames, PerDay, PerAccount, Staff As Func(Of String)
         AfterASaleOnTheReportPage(Sub(a)
                                       Frames = ShownIn(Of FrmPrint12)()
                                       a.ButTimeFrame12.PerformClick()
+                                      PerDay = ShownIn(Of FrmPrint00)()
+                                      a.ButperDay04.PerformClick()
                                       PerAccount = ShownIn(Of FrmPrint05)()
                                       a.ButperDayAcc05.PerformClick()
                                       Staff = ShownIn(Of FrmPrint00)()
                                       a.ButperStaff10.PerformClick()
-                                  End Sub)
+                                  End Sub, "charg = 10")
+        ' 8.50 plus 10 % service charge, in the frame of the sale and in the day's total.
         Dim Hour = Now.Hour \ 3
         Dim Row = Frames().Split(vbLf).First(Function(l) l.StartsWith(Schichtw & vbTab)).TrimEnd().Split(vbTab)
-        Assert.Equal("8.5 2", Row(1 + Hour * 2) & " " & Row(2 + Hour * 2))
-        Assert.Contains("8.5", PerAccount())
+        Assert.Equal("9.35 2", Row(1 + Hour * 2) & " " & Row(2 + Hour * 2))
+        Assert.Equal("9.35", PerDay().Split(vbLf).First(Function(l) l.StartsWith(Schichtw & vbTab)).TrimEnd().Split(vbTab).Last())
+        Assert.Contains("9.35", PerAccount())
         Assert.Contains("Ben", Staff())
     End Sub
 
@@ -144,7 +152,8 @@ Public Class ReportTests
                                   End Sub)
         Assert.Contains(Said, Function(m) m.StartsWith("OpBill1 - 1 - OpBill4"))
         Dim Lines = Query("SELECT billnr, paywith, tablename FROM Sales WHERE tablename = '1'")
-        Assert.All(Lines.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("0 x 1", String.Join(" ", r.ItemArray)))
+        ' The beer and the soup of the bill, both open again.
+        Assert.Equal({"0 x 1", "0 x 1"}, Lines.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
     <Fact>
