@@ -153,18 +153,8 @@ Public Class StaffTimeTests
     <Fact>
     Public Sub ClockingInThenOutWritesOneStaffTimeRow()
         StartWithBoss()
-        For Each Expected In {"in", "out"}
-            WhenShown(Of Frm01SelPersonTime)(Sub(t)
-                                                 ClickCell(t.DGV1, 0, 0)
-                                                 t.BtCancel.PerformClick()
-                                             End Sub)
-            WhenShown(Of Frm00selectPerson)(Sub(f)
-                                                ClickOn(f.PictureBox1)
-                                                f.Close()
-                                            End Sub)
-            Screens.Frm00selectPerson.ShowDialog()
-            Rethrow()
-        Next
+        ClockInOrOut()
+        ClockInOrOut()
         SQLconn1.Open()
         sqlite_cmd = SQLconn1.CreateCommand()
         sqlite_cmd.CommandText = "SELECT ZeitName, ZeitIn, ZeitOut FROM StaffTime"

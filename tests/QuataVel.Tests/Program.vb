@@ -202,6 +202,20 @@ Friend Module Program
         Next
     End Sub
 
+    ''' <summary>The first person of the staff-time screen clocks in or out, from the person screen.</summary>
+    Public Sub ClockInOrOut()
+        WhenShown(Of Frm01SelPersonTime)(Sub(t)
+                                             ClickCell(t.DGV1, 0, 0)
+                                             t.BtCancel.PerformClick()
+                                         End Sub)
+        WhenShown(Of Frm00selectPerson)(Sub(f)
+                                            ClickOn(f.PictureBox1)
+                                            f.Close()
+                                        End Sub)
+        Screens.Frm00selectPerson.ShowDialog()
+        Rethrow()
+    End Sub
+
     ''' <summary>Logs the boss in from the login screen and runs action on the admin screen.</summary>
     Public Sub AsBoss(action As Action(Of Frm05AdminMain))
         WhenShown(Of Frm00Login)(Sub(f)
