@@ -105,6 +105,18 @@ Public Class ReportTests
         Return Function() Shown
     End Function
 
+    ''' <summary>
+    ''' The row of data source Source in a report's text whose field Key is Value, each field by its
+    ''' column name: DSReport keeps the columns of earlier reports, so positions vary, and a column
+    ''' keeps the case of the report that added it.
+    ''' </summary>
+    Private Shared Function RowOf(shown As String, source As String, key As String, value As String) As Dictionary(Of String, String)
+        Dim Lines = shown.Split(vbLf).Select(Function(l) l.TrimEnd(vbCr)).SkipWhile(Function(l) l <> "[" & source & "]").Skip(1).TakeWhile(Function(l) l <> "").ToList()
+        Dim Names = Lines(0).Split(vbTab)
+        Return Lines.Skip(1).Select(Function(l) Names.Zip(l.Split(vbTab), Function(n, v) New KeyValuePair(Of String, String)(n, v)).ToDictionary(Function(f) f.Key, Function(f) f.Value, StringComparer.OrdinalIgnoreCase)) _
+            .First(Function(r) r(key) = value)
+    End Function
+
     <Fact>
     Public Sub TheTimeFramesPerDayPerAccountAndStaffReportsShowThePeriod()
         Dim Frames, PerDay, PerAccount, Staff As Func(Of String)
@@ -119,10 +131,10 @@ Public Class ReportTests
                                       a.ButperStaff10.PerformClick()
                                   End Sub, "charg = 10")
         ' 8.50 plus 10 % service charge, in the frame of the sale and in the day's total.
-        Dim Hour = Now.Hour \ 3
-        Dim Row = Frames().Split(vbLf).First(Function(l) l.StartsWith(Schichtw & vbTab)).TrimEnd().Split(vbTab)
-        Assert.Equal("9.35 2", Row(1 + Hour * 2) & " " & Row(2 + Hour * 2))
-        Assert.Equal("9.35", PerDay().Split(vbLf).First(Function(l) l.StartsWith(Schichtw & vbTab)).TrimEnd().Split(vbTab).Last())
+        Dim Frame = Chr(65 + Now.Hour \ 3)
+        Dim Row = RowOf(Frames(), "DS12", "SellDatum", Schichtw)
+        Assert.Equal("9.35 2", Row("Sum" & Frame) & " " & Row("Ord" & Frame))
+        Assert.Equal("9.35", RowOf(PerDay(), "DS04", "SaveDate", Schichtw)("Total"))
         Assert.Contains("9.35", PerAccount())
         Assert.Contains("Ben", Staff())
     End Sub
