@@ -110,6 +110,13 @@ Public Class Fr05ChangeAcc
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
