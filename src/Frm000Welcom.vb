@@ -33,7 +33,7 @@ Public Class Frm000Welcom
     Private Sub TxtPW_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPW.KeyPress
         If ButStart.Focused Then Exit Sub
         Select Case Asc(e.KeyChar)
-            Case 48 To 57
+            Case 8, 48 To 57
             Case Else
                 e.Handled = True
                 TxtPW.Focus()
@@ -77,6 +77,8 @@ Public Class Frm000Welcom
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         sqlite_cmd = SQLconn1.CreateCommand
@@ -85,6 +87,7 @@ Public Class Frm000Welcom
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         FillUserFelder()
