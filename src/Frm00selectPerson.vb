@@ -221,7 +221,7 @@ Public Class Frm00selectPerson
             ' 104 = 664 gives 66-pixel rows.
             maxH = (maxH / 10)
         Else
-            maxH = (maxH / 10)
+            maxH = (maxH / Math.Max(10, Reihen1 + Reihen2))
         End If
 
         r200 = (maxH / 2)
@@ -230,9 +230,9 @@ Public Class Frm00selectPerson
         '-------------------------------------------------------
         GrR1 = (Reihen1 * maxH) + 5
         GrR2 = (Reihen2 * maxH) + 5
-        ' This places DGV2 at the bottom of a ten-row band starting at OffsBottom. For example,
-        ' 60-pixel rows, two rows and OffsBottom 104 give 8 * 60 + 104 = 584.
-        EG = ((10 - Reihen2) * maxH) + OffsBottom
+        ' This places DGV2 at the bottom of a band of at least ten rows starting at OffsBottom. For
+        ' example, 60-pixel rows, two rows and OffsBottom 104 give 8 * 60 + 104 = 584.
+        EG = ((Math.Max(10, Reihen1 + Reihen2) - Reihen2) * maxH) + OffsBottom
         DGV1.SetBounds(12, OffsBottom, GmitBar, GrR1)  ' Pos5=y
         DGV2.SetBounds(12, EG, GmitBar, GrR2)  ' Pos5=y
 
@@ -430,9 +430,10 @@ Public Class Frm00selectPerson
         ' This also runs after a failed save, so the connection is closed either way.
         SQLconn6.Close()
 
-        ' The End below stops the process at once, so FormClosing handlers, including
-        ' MainForm_FormClosing, do not run on this path.
+        ' The End below stops the process at once, so FormClosing handlers do not run on this
+        ' path; MainForm_FormClosing is called first to stop the timers and close the port.
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        MainForm_FormClosing(Me, New FormClosingEventArgs(CloseReason.UserClosing, False))
         End
     End Sub
 #End Region '...in other Windows..
@@ -524,10 +525,13 @@ Public Class Frm00selectPerson
         g.DrawLine(myPen2, 155, 155, 280, 155)
         myPen2.Dispose()
         g.FillEllipse(Brushes.Blue, 147, 147, 16, 16)
+        g.Dispose()
 
+        Dim oldImage As System.Drawing.Image = PictureBox1.Image
         PictureBox1.Image = bm
         ' The same bitmap also feeds the clock on Frm01SelPersonTime.
         Frm01SelPersonTime.PictureBox2.Image = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
@@ -693,6 +697,7 @@ Public Class Frm00selectPerson
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Timer1.Stop()
+            Timer2.Stop()
             Application.DoEvents()
             ' The pauses with DoEvents around closing the port let queued messages run first.
             Thread.Sleep(500)
