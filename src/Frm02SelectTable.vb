@@ -188,6 +188,7 @@ Public Class Frm02SelectTable
         aobj = gEX.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
 
         If aobj = "" Then
+            TBname = "" : LblTable.Text = ""
             TBcolor = "" : Lblchange.Text = "" : Exit Sub
         Else : TBname = aobj
         End If
@@ -197,8 +198,8 @@ Public Class Frm02SelectTable
 
         LblTable.Text = TBname
         ' Timer1 is not stopped on its tick. It keeps firing every 4 s, and each tick only hides
-        ' the hint again.
-        Timer1.Start()
+        ' the hint again. Stopping it first makes the hint stay the full 4 s.
+        Timer1.Stop()
         LblSelectabc.Visible = True
         Timer1.Start()
     End Sub
@@ -374,8 +375,10 @@ Public Class Frm02SelectTable
         LblTxtchange.Visible = False
 
         ButBack.Visible = True
-        ButBill.Visible = True
-        ButRepBill.Visible = True
+        If UserStatus >= 1 Then
+            ButBill.Visible = True
+            ButRepBill.Visible = True
+        End If
         ButCancel.Visible = False
         Lblchange.Text = ""
         LblTabOld.Text = ""
@@ -673,7 +676,13 @@ Public Class Frm02SelectTable
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-                Exit Try
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.SteelBlue
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
             SQLconn1.Close()
@@ -688,6 +697,8 @@ Public Class Frm02SelectTable
             gEX.Rows.Clear()
             SetEx()
             ResizeMich()
+            ClearAtoZ()
+            FillGridAtoF()
 
             LblTabOld.Text = ""
             LblColOld.Text = ""
