@@ -39,6 +39,7 @@ Partial Public Class Frm03Order
         Else
             OrdNr = 1
         End If
+        sqlR.Close()
         Dim myView As New DataView(OrderT)
         Dim sellin As String
         Dim sellprice As String
@@ -51,6 +52,7 @@ Partial Public Class Frm03Order
         numRows = myView.Count
         If numRows > 0 Then
             sqlite_cmd = SQLconn1.CreateCommand
+            Dim tr As SQLite.SQLiteTransaction = SQLconn1.BeginTransaction()
             With GOrder
                 With .Rows
                     iCount = 0
@@ -104,17 +106,25 @@ Partial Public Class Frm03Order
                         ' Every line sent in this pass gets the same KdNummer, so one send forms
                         ' one numbered order for the table.
                         sqlite_cmd.Parameters.AddWithValue("@KdNummer", CStr(OrdNr))
-                        ' A row that fails to insert is skipped, and the remaining rows are still
-                        ' written with the same order number.
+                        ' If a row fails to insert, no row of this send is kept and the order
+                        ' stays in the grid.
                         Try
                             sqlite_cmd.ExecuteNonQuery()
                         Catch ex As Exception
+                            tr.Rollback()
+                            SQLconn1.Close()
+                            DeleteTXT()
+                            Cursor.Current = Cursors.Default
+                            Wait = False
+                            MessageBox.Show(ex.Message)
+                            Exit Sub
                         End Try
                         iCount = iCount + 1
                     Next
                 End With
             End With
 
+            tr.Commit()
             SQLconn1.Close()
 
             DeleteTXT()
@@ -536,10 +546,10 @@ Partial Public Class Frm03Order
             ShowPrice.Text = Format(dPrice, "#,##0.00 " & Curr)
             Label1.Visible = True
             ButChangePrice.Visible = True
-            ' MEx1 and DEx1 are reset for each search, but Ex2 is not, so a True from an earlier
-            ' item carries over.
+            ' MEx1, DEx1 and Ex2 are reset for each search.
             MEx1 = False
             DEx1 = False
+            Ex2 = False
             ' Tab2 to Tab6 with shoExtr 1 set MEx1; Tab1 sets DEx1 instead.
             If SalView(0)("Tabelle").ToString = "Tab2" And SalView(0)("shoExtr") = 1 Then
                 MEx1 = True

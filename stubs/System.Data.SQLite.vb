@@ -37,6 +37,10 @@ Namespace Global.System.Data.SQLite
             Return New SQLiteCommand(Inner.CreateCommand())
         End Function
 
+        Public Function BeginTransaction() As SQLiteTransaction
+            Return New SQLiteTransaction(Inner.BeginTransaction())
+        End Function
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub
@@ -153,5 +157,21 @@ Namespace Global.System.Data.SQLite
         Public Function Fill(dataSet As DataSet, srcTable As String) As Integer
             Return Inner.Fill(dataSet, srcTable)
         End Function
+    End Class
+
+    Public Class SQLiteTransaction
+        Friend ReadOnly Inner As Native.SqliteTransaction
+
+        Friend Sub New(inner As Native.SqliteTransaction)
+            Me.Inner = inner
+        End Sub
+
+        Public Sub Commit()
+            Inner.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Inner.Rollback()
+        End Sub
     End Class
 End Namespace
