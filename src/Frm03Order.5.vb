@@ -268,8 +268,6 @@ Partial Public Class Frm03Order
     Public Sub CreateTableOrder()
         'create table for orders - datatable in RAM
         Dim pk(1) As DataColumn
-        pk(0) = OrderT.Columns("OrIdNr")
-        OrderT.PrimaryKey = pk
 
         ' Columns are added only on the first call. Later calls keep the existing columns and
         ' rows.
@@ -300,6 +298,8 @@ Partial Public Class Frm03Order
                 OrderT.Clear()
             End If
         End If
+        pk(0) = OrderT.Columns("OrIdNr")
+        OrderT.PrimaryKey = pk
     End Sub
     ''' <summary>
     ''' Resets the entry fields and flags of the current item so that nothing carries over to the
