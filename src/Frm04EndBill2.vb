@@ -1,6 +1,7 @@
 Public Class Frm04EndBill2
     Private Preis As Double
     Private Bill As Integer
+    Private SaveFailed As Boolean
     Private Sub Frm04EndBill2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Frm02SelectTable.Timer2.Stop()
         Me.Text = Titel
@@ -18,6 +19,7 @@ Public Class Frm04EndBill2
 
     Private Sub ButCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCash.Click
         SaveDB("A")
+        If SaveFailed Then Exit Sub
         ' The designer back colour is not DarkBlue, so the calculator opens only if the caller
         ' changed it.
         If Me.BackColor = Color.DarkBlue Then
@@ -36,34 +38,42 @@ Public Class Frm04EndBill2
     End Sub
     Private Sub ButVisa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButVisa.Click
         SaveDB("B")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButMaster.Click
         SaveDB("C")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButAmex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAmex.Click
         SaveDB("D")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButBarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBarter.Click
         SaveDB("E")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButCity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCity.Click
         SaveDB("F")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButCredit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCredit.Click
         SaveDB("K")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButCheque_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCheque.Click
         SaveDB("S")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     Private Sub ButOther_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOther.Click
         SaveDB("O")
+        If SaveFailed Then Exit Sub
         Me.Close()
     End Sub
     ''' <summary>
@@ -79,9 +89,12 @@ Public Class Frm04EndBill2
         sqlite_cmd.Parameters.AddWithValue("@cashier", CStr(EPerson))
         sqlite_cmd.Parameters.AddWithValue("@billnr", Bill)
         CreateTXT()
+        SaveFailed = False
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SaveFailed = True
+            MsgBox(ex.Message)
         End Try
         DeleteTXT()
         SQLconn1.Close()
