@@ -215,10 +215,11 @@ Public Class Frm04PettyCash
         SQLconn1.Open()
         CreateTXT()
         sqlite_cmd.CommandText = "delete from pettyCash where ((pettyCash.id)=" & Val(LblID.Text) & ")"
-        ' Any error from the statement is swallowed, so DeleteTXT and Close still run.
+        ' Any error from the statement is shown to the user, and DeleteTXT and Close still run.
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         DeleteTXT()
         SQLconn1.Close()
@@ -333,11 +334,15 @@ Public Class Frm04PettyCash
             CreateTXT()
 
             SQLconn1.Open()
-            ' Any error from the statement is swallowed, so the connection is still closed and
-            ' DeleteTXT still runs.
+            ' On an error from the statement the connection is closed, DeleteTXT runs, the error
+            ' is shown and the entry stays open.
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
@@ -501,11 +506,11 @@ Public Class Frm04PettyCash
     Private Sub TxtPrice_LostFocus(sender As Object, e As EventArgs) Handles TxtPrice.LostFocus
 
         If InStr(1, TxtPrice.Text, ",") > 0 Or InStr(1, TxtPrice.Text, ".") > 0 Then
-            ' With a single separator, Index is its position; "12.50" gives 3 and becomes "12" &
-            ' DeziTrenn & "50".
-            Dim Index As Integer = InStr(1, TxtPrice.Text, ",") Or InStr(1, TxtPrice.Text, ".")
+            ' Index is the position of the last separator; "12.50" gives 3 and becomes "12" &
+            ' DeziTrenn & "50". Separators before it are dropped.
+            Dim Index As Integer = Math.Max(InStrRev(TxtPrice.Text, ","), InStrRev(TxtPrice.Text, "."))
             Dim Laenge As Integer = Len(TxtPrice.Text)
-            TxtPrice.Text = Strings.Left(TxtPrice.Text, Index - 1) & DeziTrenn & Strings.Right(TxtPrice.Text, Laenge - Index)
+            TxtPrice.Text = Replace(Replace(Strings.Left(TxtPrice.Text, Index - 1), ",", ""), ".", "") & DeziTrenn & Strings.Right(TxtPrice.Text, Laenge - Index)
         End If
     End Sub
 
