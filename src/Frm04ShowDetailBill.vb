@@ -141,6 +141,9 @@ Public Class Frm04ShowDetailBill
                 e.Graphics.DrawString(XTxt, FontX, Brushes.Black, RightM, YPos, SF_Right)
             End If
         End With
+        FontX.Dispose()
+        SF_Right.Dispose()
+        SF_Center.Dispose()
     End Sub
 
     Private Sub BtPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtPrint.Click
