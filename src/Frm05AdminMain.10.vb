@@ -94,7 +94,10 @@ Partial Public Class Frm05AdminMain
         RBThisMonth.Checked = True
         DateTimePicker1.Text = GetFirstDayOfMonth(Now)
         RepStart = CType(GetGlobalDate(DateTimePicker1.Value).ToString, Integer)
-        ' RepEnd is taken from ZeitW directly, not from DateTimePicker2.
+        ' The end picker is reset to ZeitW, and RepEnd is also set directly in case the picker
+        ' already showed that date.
+        GetSchichtw()
+        DateTimePicker2.Text = ZeitW
         RepEnd = CType(GetGlobalDate(ZeitW).ToString, Integer)
 
 
@@ -292,9 +295,9 @@ Partial Public Class Frm05AdminMain
         PrintWas = "ButPetcash02"
 
         If VatInc = 0 Or VatInc = 2 Then ' 0 inkl  1=Ausser  2=Aus/inkl
-            PrintSQL = "SELECT savedate, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS SumOfsellprice, paywith, Cashier From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) ='')) GROUP BY  savedate, paywith, service, local, Cashier Having (((billNr) > 0))ORDER BY savedate, paywith"
+            PrintSQL = "SELECT savedate, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS SumOfsellprice, paywith, Cashier From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) ='')) and (((billNr) > 0)) GROUP BY  savedate, paywith, service, local, Cashier ORDER BY savedate, paywith"
         Else
-            PrintSQL = "SELECT savedate, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS SumOfsellprice, paywith, Cashier From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) ='')) GROUP BY  savedate, paywith, service, local, Cashier Having (((billNr) > 0))ORDER BY savedate, paywith"
+            PrintSQL = "SELECT savedate, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS SumOfsellprice, paywith, Cashier From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) ='')) and (((billNr) > 0)) GROUP BY  savedate, paywith, service, local, Cashier ORDER BY savedate, paywith"
         End If
 
         DSReport.Clear()
