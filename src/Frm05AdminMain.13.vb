@@ -82,9 +82,9 @@ Partial Public Class Frm05AdminMain
         If VatInc = 0 Or VatInc = 2 Then
             ' Here the range bounds are put inside quotes, while the other range reports insert
             ' them bare. A change to the format of RepStart and RepEnd has to suit both forms.
-            PrintSQL = "SELECT savedate, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS SumOfsellprice From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) = '')) GROUP BY savedate Having (((billNr) > 0))ORDER BY savedate"
+            PrintSQL = "SELECT savedate, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS SumOfsellprice From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) = '')) and (((billNr) > 0)) GROUP BY savedate ORDER BY savedate"
         Else
-            PrintSQL = "SELECT savedate, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS SumOfsellprice From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) = '')) GROUP BY savedate Having (((billNr) > 0))ORDER BY savedate"
+            PrintSQL = "SELECT savedate, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS SumOfsellprice From sales WHERE ((savedate) Between '" & RepStart & "' And '" & RepEnd & "') and (((del) = '')) and (((billNr) > 0)) GROUP BY savedate ORDER BY savedate"
         End If
         DSReport.Clear()
 
