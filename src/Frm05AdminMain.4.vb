@@ -518,7 +518,7 @@ Err:    CD = "06:00:00"
         sqlite_cmd.Parameters.AddWithValue("@street", If(Street, ""))
         sqlite_cmd.Parameters.AddWithValue("@plz", If(plz, ""))
         sqlite_cmd.Parameters.AddWithValue("@ort", If(Ort, ""))
-        sqlite_cmd.Parameters.AddWithValue("@email", If(ProgKind, ""))
+        sqlite_cmd.Parameters.AddWithValue("@email", If(Mail, ""))
         sqlite_cmd.Parameters.AddWithValue("@curr", TxtCurr.Text)
         sqlite_cmd.Parameters.AddWithValue("@changeDay", If(CD, ""))
         sqlite_cmd.Parameters.AddWithValue("@spName", TxtOutside.Text)
@@ -536,6 +536,10 @@ Err:    CD = "06:00:00"
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SQLconn1.Close()
+            DeleteTXT()
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         SQLconn1.Close()
         DeleteTXT()
