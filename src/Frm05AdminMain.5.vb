@@ -198,6 +198,7 @@ Partial Public Class Frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                MsgBox("Delete not possible")
             End Try
             SQLconn1.Close()
             DeleteTXT()
@@ -368,6 +369,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox("Delete not possible")
                 End Try
                 ' sqlite_cmd is shared by other writes. Clearing the parameter here keeps @GridBez
                 ' from being carried into the next command.
