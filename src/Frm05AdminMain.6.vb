@@ -84,11 +84,10 @@ Partial Public Class Frm05AdminMain
                               Format$(FDV(K)("priceout"), "0.00"), _
                               FDV(K)("shoExtr"), FDV(K)("extras2"))
                     With .Rows(K) : .Height = DGVHRowHight : End With
-                    ' On every fill of tab 2 this overwrites DGVTabNr with the lowest id, because
-                    ' the view is sorted by id. MarkerDGVTab2 therefore selects the first row,
-                    ' even after an edit has set DGVTabNr to another item. FillDGVTab3 and
-                    ' FillDGVTab4 leave DGVTabNr as it was.
-                    If K = 0 Then DGVTabNr = FDV(K)("ID")
+                    ' When no item is chosen (DGVTabNr is 0), this stores the lowest id, because
+                    ' the view is sorted by id, so MarkerDGVTab2 selects the first row. An id set
+                    ' by an edit is kept. FillDGVTab3 and FillDGVTab4 leave DGVTabNr as it was.
+                    If K = 0 AndAlso DGVTabNr = 0 Then DGVTabNr = FDV(K)("ID")
                     K += 1
                 Next
             End With
@@ -172,16 +171,19 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & DeleteID & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & DeleteID & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 SQLconn1.Close()
                 Call DeleteTXT()
@@ -339,16 +341,19 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & DeleteID & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & DeleteID & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 SQLconn1.Close()
                 Call DeleteTXT()
