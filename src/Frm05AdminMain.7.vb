@@ -26,27 +26,22 @@ Partial Public Class Frm05AdminMain
                 CreateTXT()
                 SQLconn1.Open()
 
-                sqlite_cmd.CommandText = "delete from Tab4 where ((Tab4.id)=" & vdeltabNr & ")"
-                ' Each delete has its own Try with an empty Catch, so an exception in one is
-                ' dropped and the next delete still runs. They share no transaction, so whatever
-                ' succeeded stays deleted.
+                ' The deletes share one Try, so an exception stops the remaining deletes and is
+                ' shown to the user. They share no transaction, so whatever succeeded stays
+                ' deleted.
                 Try
+                    sqlite_cmd.CommandText = "delete from Tab4 where ((Tab4.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                ' ExtrPerItem and HappyHour are matched by item id alone, without the tab table.
-                ' An id should therefore point to a single item across the tab tables.
-                sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
-                Try
+                    ' ExtrPerItem and HappyHour are matched by item id alone, without the tab table.
+                    ' An id should therefore point to a single item across the tab tables.
+                    sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
-                Try
+                    sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
 
                 SQLconn1.Close()
@@ -233,22 +228,17 @@ Partial Public Class Frm05AdminMain
                 CreateTXT()
                 SQLconn1.Open()
 
-                sqlite_cmd.CommandText = "delete from Tab5 where ((Tab5.id)=" & vdeltabNr & ")"
                 Try
+                    sqlite_cmd.CommandText = "delete from Tab5 where ((Tab5.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
-                Try
+                    sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
-                Try
+                    sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
 
                 SQLconn1.Close()
@@ -409,22 +399,17 @@ Partial Public Class Frm05AdminMain
                 CreateTXT()
                 SQLconn1.Open()
 
-                sqlite_cmd.CommandText = "delete from Tab6 where ((Tab6.id)=" & vdeltabNr & ")"
                 Try
+                    sqlite_cmd.CommandText = "delete from Tab6 where ((Tab6.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
-                Try
+                    sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                End Try
 
-                sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
-                Try
+                    sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & vdeltabNr & ")"
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
 
                 SQLconn1.Close()
