@@ -24,7 +24,7 @@ Partial Public Class Frm05AdminMain
             .TxtIn.Text = 0
             .TxtOut.Text = 0
             .RBvat1.Checked = True
-            If (ProgArt = "R") Or (ProgArt = "I") And (Frm05TabsEdit.LblTab.Text = "Tab2") Or (Frm05TabsEdit.LblTab.Text = "Tab3") Or (Frm05TabsEdit.LblTab.Text = "Tab4") Then
+            If ((ProgArt = "R") Or (ProgArt = "I")) And ((Frm05TabsEdit.LblTab.Text = "Tab2") Or (Frm05TabsEdit.LblTab.Text = "Tab3") Or (Frm05TabsEdit.LblTab.Text = "Tab4")) Then
                 .TxtAccount.Text = "Food"
                 .LblAccNr.Text = 0
             Else
@@ -206,6 +206,9 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -323,6 +326,7 @@ Partial Public Class Frm05AdminMain
             MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Blue
             FrmXmessage.ShowDialog()
             TxtIDdp.Focus()
+            Exit Sub
         End If
         ' If only one language name is typed, it is copied into the other, so both columns get a
         ' value.
@@ -334,6 +338,7 @@ Partial Public Class Frm05AdminMain
             MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Blue
             FrmXmessage.ShowDialog()
             TxtSprache1.Focus()
+            Exit Sub
         End If
 
         SQLconn1.Open()
@@ -349,13 +354,21 @@ Partial Public Class Frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
         Else
             ' A changed id is saved as a delete of the old row and an insert under the new id.
             ' Both run on the same command object, in that order.
             If TxtIDdp.Text <> LblnewDP.Text Then
+                Dim tr As SQLiteTransaction = SQLconn1.BeginTransaction()
                 sqlite_cmd = SQLconn1.CreateCommand
+                sqlite_cmd.Transaction = tr
                 sqlite_cmd.CommandText = "delete from DrinkPerson where id = " & Val(LblnewDP.Text) & ""
                 CreateTXT()
                 Try
@@ -368,7 +381,15 @@ Partial Public Class Frm05AdminMain
                 sqlite_cmd.Parameters.AddWithValue("@nameengl", Trim(TxtSprache1.Text))
                 Try
                     sqlite_cmd.ExecuteNonQuery()
+                    tr.Commit()
                 Catch ex As Exception
+                    tr.Rollback()
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
+                    Exit Sub
                 End Try
                 DeleteTXT()
 
@@ -383,6 +404,12 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
+                    Exit Sub
                 End Try
                 DeleteTXT()
 
