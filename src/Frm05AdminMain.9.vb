@@ -152,7 +152,7 @@ Partial Public Class Frm05AdminMain
     Private Sub TxtHHprice_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtHHprice.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter reformats the entry to two decimals and moves focus to Save.
-            TxtHHprice.Text = Format(Val(TxtHHprice.Text), "0.00")
+            TxtHHprice.Text = Format(Val(Replace(TxtHHprice.Text, ",", ".")), "0.00")
             ButHHsave.Focus()
         End If
     End Sub
@@ -221,11 +221,15 @@ Partial Public Class Frm05AdminMain
                 ' This write is bracketed by CreateTXT/DeleteTXT, like every write on this screen.
                 Call CreateTXT()
                 SQLconn1.Open()
+                sqlite_cmd = SQLconn1.CreateCommand
                 sqlite_cmd.CommandText = "delete from HappyHour where ((HappyHour.id)=" & RRid & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 Call DeleteTXT()
@@ -248,6 +252,7 @@ Partial Public Class Frm05AdminMain
             Exit Sub
         End If
         Dim RHprice As String = ChangeKomma(TxtHHprice.Text)
+        Dim SaveOK As Boolean = True
         SQLconn1.Open()
 
         ' Insert for a new record, update keyed on the old id in LblNewHH otherwise.
@@ -261,6 +266,11 @@ Partial Public Class Frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SaveOK = False
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
             End Try
             sqlite_cmd.Parameters.Clear()
             Call DeleteTXT()
@@ -275,6 +285,11 @@ Partial Public Class Frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SaveOK = False
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
             End Try
             sqlite_cmd.Parameters.Clear()
             Call DeleteTXT()
@@ -284,7 +299,7 @@ Partial Public Class Frm05AdminMain
         ' DeleteGroupBox4 then restores the 17-row height.
         FillHappyH()
         FillDGVhh()
-        DeleteGroupBox4()
+        If SaveOK Then DeleteGroupBox4()
     End Sub
 
     Private Sub LblMenuChange_Click(sender As Object, e As EventArgs) Handles LblMenuChange.Click
@@ -439,6 +454,7 @@ Partial Public Class Frm05AdminMain
 
     Private Sub ButJes_Click(sender As Object, e As EventArgs) Handles ButJes.Click
         Dim RegNull As Integer = 0
+        Dim DelErr As String = ""
         ' Holding Ctrl while clicking also clears RegNr. The prompt then adds the "bill number: 1"
         ' line.
         If My.Computer.Keyboard.CtrlKeyDown = True Then RegNull = 1
@@ -458,6 +474,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
                 Call DeleteTXT()
 
@@ -471,6 +488,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
 
                 sqlite_cmd = SQLconn1.CreateCommand
@@ -478,6 +496,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
 
                 sqlite_cmd = SQLconn1.CreateCommand
@@ -485,6 +504,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
                 Call DeleteTXT()
             Else
@@ -497,6 +517,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
 
                 sqlite_cmd = SQLconn1.CreateCommand
@@ -504,6 +525,7 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
 
                 sqlite_cmd = SQLconn1.CreateCommand
@@ -511,10 +533,18 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    DelErr = ex.Message
                 End Try
                 Call DeleteTXT()
             End If
             SQLconn1.Close()
+            If DelErr <> "" Then
+                Msg = DelErr
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
+            End If
             ' Compact runs only after SQLconn1 is closed.
             Call Compact()
             ClearGBoxBackup()
