@@ -83,7 +83,9 @@ Public Class Frm05AdressChange
                 SQLconn5.Open()
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                SQLconn5.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             SQLconn5.Close()
             CreateTXT()
@@ -101,7 +103,10 @@ Public Class Frm05AdressChange
                 SQLconn1.Open()
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
