@@ -36,6 +36,7 @@ Public Class Frm05Barfine
         ' whose id matches its key.
         Dim PrPrache As String = "PrintSprache." & PrLayout
         conn3.Open()
+        Try
         ' A box left empty is skipped, so that key keeps the wording it already had in the table.
         If TBframe.Text <> "" Then
             cmd.Connection = conn3
@@ -62,7 +63,9 @@ Public Class Frm05Barfine
             Aenderung = Aenderung + 1
             Fine2 = TBfine2.Text
         End If
-        conn3.Close()
+        Finally
+            conn3.Close()
+        End Try
         ' Aenderung counts the rows written in this save. Print texts are reloaded and the admin
         ' screen refreshed only when at least one was written.
         If Aenderung > 0 Then
