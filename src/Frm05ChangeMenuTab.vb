@@ -107,6 +107,10 @@ Public Class Frm05ChangeMenuTab
             conn3.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
+            cmd.Parameters.Clear()
+            conn3.Close()
+            Exit Sub
         End Try
         ' cmd is not declared here, so it is cleared for whoever uses it next.
         cmd.Parameters.Clear()
