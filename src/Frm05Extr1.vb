@@ -201,6 +201,10 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -226,6 +230,10 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = GetCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    FrmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -348,6 +356,7 @@ Public Class Frm05Extr1
             Txt2Sprache.Text = Txt1Sprache.Text
         End If      ' Benutzer muss immer einen Sprachtext eingeben
         Dim dub As Integer
+        Dim saveFailed As Boolean = False
         If Txt1Sprache.Text = "" Then
             Msg = GetCaption(idLang, "MS31") & " >> " & GetCaption(idLang, "k007") & " <<"
             MsgOK = GetCaption(idLang, "b017")
@@ -426,6 +435,8 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    saveFailed = True
+                    Msg = ex.Message
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -443,6 +454,8 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    saveFailed = True
+                    Msg = ex.Message
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -459,6 +472,8 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    saveFailed = True
+                    Msg = ex.Message
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -474,10 +489,18 @@ Public Class Frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    saveFailed = True
+                    Msg = ex.Message
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
             End If
+        End If
+        If saveFailed Then
+            MsgOK = GetCaption(idLang, "b017")
+            MsgFarbe = Color.Red
+            FrmXmessage.ShowDialog()
+            Exit Sub
         End If
         '-----------------------------Datatable aktl.
         If LblTab.Text = "Tab1" Then
