@@ -129,6 +129,7 @@ Public Class Frm05ExtrAll
                     Try
                         sqlite_cmd.ExecuteNonQuery()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                     SQLconn1.Close()
                     DeleteTXT()
@@ -192,6 +193,7 @@ Public Class Frm05ExtrAll
         Else
             ' LblID is 0 only after New, which leads to an insert. Edit puts the row id there,
             ' which leads to an update of that row.
+            Dim SaveOk As Boolean = True
             If LblID.Text = 0 Then 'Neue Extras
                 ' A new command per save keeps the parameters of an earlier save out of this one.
                 sqlite_cmd = SQLconn1.CreateCommand
@@ -206,6 +208,8 @@ Public Class Frm05ExtrAll
                 SQLconn1.Open()
                 Try : sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SaveOk = False
+                    MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
                 '********************************** schliessen sqliteDB ********************************
                 SQLconn1.Close()
@@ -222,6 +226,8 @@ Public Class Frm05ExtrAll
                 SQLconn1.Open()
                 Try : sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SaveOk = False
+                    MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
                 '********************************** schliessen sqliteDB ********************************
                 SQLconn1.Close()
@@ -234,8 +240,10 @@ Public Class Frm05ExtrAll
                 Frm05TabsEdit.CBEx2.Checked = True
             End If
             Frm05TabsEdit.FillDGVEx2()
-            GroupBoxDelete()
-            ButNew.Focus()
+            If SaveOk Then
+                GroupBoxDelete()
+                ButNew.Focus()
+            End If
         End If
     End Sub
 
