@@ -18,6 +18,7 @@ Public Class Frm05Logo
     End Sub
     Private Sub ButSearch_Click(sender As Object, e As System.EventArgs) Handles ButSearch.Click
         Dim LdDat As System.IO.Stream = Nothing
+        Dim oldLogo As String = Logo
         Frm01selectDatabase.c1.Title = GetCaption(idLang, "b006") & " Logo"
         Frm01selectDatabase.c1.InitialDirectory = OrtEigDat & "\FGSsoftware\POS"
         Frm01selectDatabase.c1.Filter = "Pictures (*.bmp;*.jpg;*gif;*tif)|*.bmp;*.jpg;*.gif;*.tif"
@@ -61,7 +62,8 @@ Public Class Frm05Logo
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MessageBox.Show("Cannot save the logo. Original error: " & ex.Message)
+                Logo = oldLogo
             End Try
             SQLconn1.Close()
             Call DeleteTXT()
@@ -77,12 +79,12 @@ Public Class Frm05Logo
         SQLconn1.Open()
         Try
             sqlite_cmd.ExecuteNonQuery()
+            Logo = ""
         Catch ex As Exception
-
+            MessageBox.Show("Cannot delete the logo. Original error: " & ex.Message)
         End Try
         SQLconn1.Close()
         Call DeleteTXT()
-        Logo = ""
         Call ShowLogo()
     End Sub
     Sub ShowLogo()
