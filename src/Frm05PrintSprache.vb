@@ -103,6 +103,7 @@ Public Class Frm05PrintSprache
             Dim pntPosition As New Point(CInt((RightM + 17 - intWidth) / 2), e.PageBounds.Top + 10)
             Dim rctBounds As New Rectangle(pntPosition.X, pntPosition.Y, intWidth, CInt(intWidth * dblProportion))
             e.Graphics.DrawImage(objImage, rctBounds)
+            img.Dispose()
             LineHeight = intHeight
             ' The header text starts 30 below the logo's height; without a logo file it starts at
             ' the inset top margin.
@@ -126,12 +127,14 @@ Public Class Frm05PrintSprache
 
         Dim Servic = EPerson
 
+        printFont.Dispose()
         printFont = New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
         LineHeight = printFont.GetHeight(e.Graphics)
         MyString = Owner1
         e.Graphics.DrawString(MyString, printFont, Brushes.DarkRed, CenterM, TopM, CenterFormat)
         TopM += (LineHeight * 1.5)
 
+        printFont.Dispose()
         printFont = New Font("Microsoft Sans Serif", 10)
         LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -148,6 +151,7 @@ Public Class Frm05PrintSprache
         e.Graphics.DrawString(MyString, printFont, Brushes.DarkRed, CenterM, TopM, CenterFormat)
         TopM = TopM + LineHeight * 2
 
+        printFont.Dispose()
         printFont = New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
         LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -155,6 +159,7 @@ Public Class Frm05PrintSprache
         e.Graphics.DrawString(MyString, printFont, Brushes.Black, CenterM, TopM, CenterFormat)
         TopM += (LineHeight)
 
+        printFont.Dispose()
         printFont = New Font("Microsoft Sans Serif", 10)
 
         LineHeight = printFont.GetHeight(e.Graphics)
@@ -206,6 +211,7 @@ Public Class Frm05PrintSprache
         ' Netto 0
         If netto10 > 0 Then
 
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -216,6 +222,7 @@ Public Class Frm05PrintSprache
             e.Graphics.DrawString(MyString, printFont, Brushes.Black, RightM, TopM, LeftFormat)
             TopM = TopM + (LineHeight * 1.5)
 
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10)
 
             MyString = "./. " & GetCaptionPr(PrLayout, "discount") & " " & netto10 & " %"
@@ -233,6 +240,7 @@ Public Class Frm05PrintSprache
         ' tax follows.
         If serv > 0 Or LocTax > 0 Then
 
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -247,6 +255,7 @@ Public Class Frm05PrintSprache
         End If
 
         If serv > 0 Then
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10)
 
             MyString = GetCaptionPr(PrLayout, "serv") & " " & serv & " %"
@@ -262,6 +271,7 @@ Public Class Frm05PrintSprache
         End If
 
         If LocTax > 0 Then
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10)
 
             MyString = GetCaptionPr(PrLayout, "locTax") & " " & LocTax & " %"
@@ -283,6 +293,7 @@ Public Class Frm05PrintSprache
         If VatInc = 0 And VatSum > 0 Then
             TopM = TopM + (LineHeight * 1.5)
 
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
             LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -299,6 +310,7 @@ Public Class Frm05PrintSprache
             Dim itemint = dv.Count
 
             If itemint > 1 Then
+                printFont.Dispose()
                 printFont = New Font("Microsoft Sans Serif", 10)
                 LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -343,6 +355,7 @@ Public Class Frm05PrintSprache
             ElseIf VatInc = 0 Then
                 If itemint = 1 Then
 
+                    printFont.Dispose()
                     printFont = New Font("Microsoft Sans Serif", 10)
                     LineHeight = printFont.GetHeight(e.Graphics)
                     MyString = GetCaptionPr(PrLayout, "inclVat") & " " & dv(0).Item("VAT").ToString & " %"
@@ -359,6 +372,7 @@ Public Class Frm05PrintSprache
 
         ElseIf VatInc = 1 And VatSum > 0 Then
 
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -376,6 +390,7 @@ Public Class Frm05PrintSprache
             VatI = 0
             If itemint > 0 Then
                 For i = 0 To (itemint - 1)
+                    printFont.Dispose()
                     printFont = New Font("Microsoft Sans Serif", 10)
                     LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -392,6 +407,7 @@ Public Class Frm05PrintSprache
 
                 TopM = TopM + LineHeight
 
+                printFont.Dispose()
                 printFont = New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
                 LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -405,6 +421,7 @@ Public Class Frm05PrintSprache
         Else
 
             TopM = TopM + LineHeight
+            printFont.Dispose()
             printFont = New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
             LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -418,6 +435,7 @@ WEITER:
 
         TopM = TopM + LineHeight * 2
 
+        printFont.Dispose()
         printFont = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
         LineHeight = printFont.GetHeight(e.Graphics)
 
@@ -433,6 +451,7 @@ WEITER:
 
 
 
+        printFont.Dispose()
         e.Graphics.Dispose()
 
     End Sub
@@ -539,6 +558,7 @@ WEITER:
         ' conn3 must be closed on entry. Each UPDATE takes effect on its own, so if one throws,
         ' earlier captions stay saved and the rest are not written.
         conn3.Open()
+        Try
         cmd.Parameters.Clear()
         ' A single parameter is reused, and only its Value and the CommandText change for each
         ' caption row.
@@ -598,8 +618,10 @@ WEITER:
             cmd.ExecuteNonQuery()
         End If
 
-        cmd.Parameters.Clear()
-        conn3.Close()
+        Finally
+            cmd.Parameters.Clear()
+            conn3.Close()
+        End Try
         FillPrintLangu()
         ' ShowRechnung attaches a fresh document, so the preview is drawn again using the captions
         ' as read after FillPrintLangu.
