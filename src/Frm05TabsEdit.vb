@@ -509,6 +509,13 @@ Public Class Frm05TabsEdit
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             ' DeleteTXT runs whether or not the command succeeded, because the command's exception
             ' is caught just above.
@@ -528,6 +535,13 @@ Public Class Frm05TabsEdit
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
         End If
