@@ -303,6 +303,13 @@ Public Class Frm05User
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
@@ -318,6 +325,13 @@ Public Class Frm05User
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                Msg = ex.Message
+                MsgOK = GetCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                FrmXmessage.ShowDialog()
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
