@@ -215,8 +215,11 @@ Public Class Frm09Port
         End If
 
         conn3.Open()            'database connect
-        cmd.ExecuteNonQuery()   'data save
-        conn3.Close()
+        Try
+            cmd.ExecuteNonQuery()   'data save
+        Finally
+            conn3.Close()
+        End Try
         cmd.Parameters.Clear()
         ' PrintG1Fill reads PrinterT, so FillPrinter must run first or the grid shows the old
         ' values.
