@@ -256,7 +256,7 @@ Public Class Frm20Print
                                 posi = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Mid(Mytext, 1, 30)
-                                posi = Len(strTeil1)
+                                posi = Len(strTeil1) + 1
                             End If
                             strTeilZW = Mid(Mytext, posi, 100)
                             e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -414,7 +414,7 @@ Public Class Frm20Print
                                 posi = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Mid(Mytext, 1, 30)
-                                posi = Len(strTeil1)
+                                posi = Len(strTeil1) + 1
                             End If
                             strTeilZW = Mid(Mytext, posi, 100)
                             e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -572,7 +572,7 @@ Public Class Frm20Print
                                 posi = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Mid(Mytext, 1, 30)
-                                posi = Len(strTeil1)
+                                posi = Len(strTeil1) + 1
                             End If
                             strTeilZW = Mid(Mytext, posi, 100)
                             e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -730,7 +730,7 @@ Public Class Frm20Print
                                 posi = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Mid(Mytext, 1, 30)
-                                posi = Len(strTeil1)
+                                posi = Len(strTeil1) + 1
                             End If
                             strTeilZW = Mid(Mytext, posi, 100)
                             e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -898,7 +898,7 @@ Public Class Frm20Print
                             posi = Len(strTeil1) + 1
                         Else
                             strTeil1 = Microsoft.VisualBasic.Left(Mytext, 25)
-                            posi = Len(strTeil1)
+                            posi = Len(strTeil1) + 1
                         End If
                         strTeil2 = "      " & Microsoft.VisualBasic.Mid(Mytext, posi, 50)
                         e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -949,7 +949,7 @@ startorder:
                             posi = Len(strTeil1) + 1
                         Else
                             strTeil1 = Microsoft.VisualBasic.Left(Mytext, 25)
-                            posi = Len(strTeil1)
+                            posi = Len(strTeil1) + 1
                         End If
                         strTeil2 = "      " & Microsoft.VisualBasic.Mid(Mytext, posi, 50)
                         e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -1027,6 +1027,7 @@ startorder:
             Dim MyRectangle As New Rectangle(MyLocation.X, MyLocation.Y, w, w * k)
             ' Draw the shape.
             e.Graphics.DrawImage(MyImage2, MyRectangle)
+            MyImage.Dispose()
             MyFontHeight = h
             MyTop = MyFontHeight + 30
         End If
@@ -1039,6 +1040,8 @@ startorder:
         Try
             sqlR = sqlite_cmd.ExecuteReader()
         Catch ex As Exception
+            SQLconn1.Close()
+            Exit Sub
         End Try
         sqlR.Read()
         If sqlR.HasRows Then
@@ -1129,7 +1132,7 @@ startorder:
                             posi = Len(strTeil1) + 1
                         Else
                             strTeil1 = Microsoft.VisualBasic.Left(Mytext, 25)
-                            posi = Len(strTeil1)
+                            posi = Len(strTeil1) + 1
                         End If
                         strTeil2 = "      " & Microsoft.VisualBasic.Mid(Mytext, posi, 50)
                         e.Graphics.DrawString(strTeil1, MyFont, Brushes.Black, MyLeft, MyTop)
@@ -1472,6 +1475,7 @@ closingbill:
             End If
             sqlite_cmd.Parameters.AddWithValue("@SaveDate", Schichtw)
             sqlite_cmd.Parameters.AddWithValue("@Cashier", CashierN)
+            SumCash = 0
             SQLconn1.Open()
             sqlR = sqlite_cmd.ExecuteReader()
             sqlR.Read()
@@ -1934,6 +1938,7 @@ closingpageday:
             End If
             sqlite_cmd.Parameters.AddWithValue("@SaveDate", Schichtw)
             sqlite_cmd.Parameters.AddWithValue("@Cashier", CashierN)
+            SumCash = 0
             SQLconn1.Open()
             sqlR = sqlite_cmd.ExecuteReader()
             sqlR.Read()
