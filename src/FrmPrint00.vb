@@ -768,7 +768,7 @@ Public Class FrmPrint00
         If VatInc = 0 Or VatInc = 2 Then
             ' One row per VAT rate, ordered by rate, with the same amount formula as CalcEndSum
             ' for VatInc 0 or 2.
-            PrintSQL = "SELECT VAT, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS Brutto From sales WHERE ((savedate) Between @RepStart And @RepEnd) and (((del) = '')) GROUP BY VAT Having (((billNr) > 0))ORDER BY VAT"
+            PrintSQL = "SELECT VAT, Sum((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100))) AS Brutto From sales WHERE ((savedate) Between @RepStart And @RepEnd) and (((del) = '')) and ((billNr) > 0) GROUP BY VAT ORDER BY VAT"
             ReportU = New SQLite.SQLiteDataAdapter(PrintSQL, SQLconn4)
             ReportU.SelectCommand.Parameters.AddWithValue("@RepStart", CStr(RepStart))
             ReportU.SelectCommand.Parameters.AddWithValue("@RepEnd", CStr(RepEnd))
@@ -778,7 +778,7 @@ Public Class FrmPrint00
         Else
             ' Same grouping as above, with VAT added on top, matching the other branch of
             ' CalcEndSum.
-            PrintSQL = "SELECT VAT, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS Brutto From sales WHERE ((savedate) Between @RepStart And @RepEnd) and (((del) = '')) GROUP BY VAT Having (((billNr) > 0))ORDER BY VAT"
+            PrintSQL = "SELECT VAT, Sum(((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))+((((sellprice-((sellprice*PromPerc)/100)))+(((sellprice-((sellprice*PromPerc)/100)))*(local)/100)+(((sellprice-((sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100)) AS Brutto From sales WHERE ((savedate) Between @RepStart And @RepEnd) and (((del) = '')) and ((billNr) > 0) GROUP BY VAT ORDER BY VAT"
             ReportU = New SQLite.SQLiteDataAdapter(PrintSQL, SQLconn4)
             ReportU.SelectCommand.Parameters.AddWithValue("@RepStart", CStr(RepStart))
             ReportU.SelectCommand.Parameters.AddWithValue("@RepEnd", CStr(RepEnd))
