@@ -122,7 +122,7 @@ Public Class FrmPrint14
         sqlR = sqlite_cmd.ExecuteReader
         sqlR.Read()
         If sqlR.HasRows Then
-            Sumanz = Sumanz & ", " & sqlR("Lanz") & " x " & Ladyboy & " Cocktails"
+            Sumanz = Sumanz & If(Sumanz = "", "", ", ") & sqlR("Lanz") & " x " & Ladyboy & " Cocktails"
         End If
         sqlR.Close()
 
@@ -130,7 +130,7 @@ Public Class FrmPrint14
         sqlR = sqlite_cmd.ExecuteReader
         sqlR.Read()
         If sqlR.HasRows Then
-            Sumanz = Sumanz & ", " & sqlR("Lanz") & " x  " & Bafi & " 1"
+            Sumanz = Sumanz & If(Sumanz = "", "", ", ") & sqlR("Lanz") & " x  " & Bafi & " 1"
         End If
         sqlR.Close()
 
@@ -138,7 +138,7 @@ Public Class FrmPrint14
         sqlR = sqlite_cmd.ExecuteReader
         sqlR.Read()
         If sqlR.HasRows Then
-            Sumanz = Sumanz & ", " & sqlR("Lanz") & " x  " & Bafi & " 2"
+            Sumanz = Sumanz & If(Sumanz = "", "", ", ") & sqlR("Lanz") & " x  " & Bafi & " 2"
         End If
         sqlR.Close()
 
@@ -146,7 +146,7 @@ Public Class FrmPrint14
         sqlR = sqlite_cmd.ExecuteReader
         sqlR.Read()
         If sqlR.HasRows Then
-            Sumanz = Sumanz & ", " & sqlR("Lanz") & " x  " & Massa
+            Sumanz = Sumanz & If(Sumanz = "", "", ", ") & sqlR("Lanz") & " x  " & Massa
         End If
         sqlR.Close()
         SQLconn4.Close()
