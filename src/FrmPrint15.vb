@@ -81,9 +81,10 @@ Public Class FrmPrint15
         ' SQLite literals. BETWEEN includes both ends.
         PrintSQL = "SELECT ZeitID, ZeitName, ZeitDatum, ZeitIn, ZeitOut From StaffTime " & _
             "WHERE (((ZeitDatum) Between " & RepStart & " And " & RepEnd & "))  " & _
-            "ORDER BY ZeitIn"
+            "ORDER BY substr(ZeitIn, 7, 4), substr(ZeitIn, 4, 2), substr(ZeitIn, 1, 2), substr(ZeitIn, 12)"
         DA = New SQLite.SQLiteDataAdapter(PrintSQL, SQLconn4)
         DA.Fill(DS, "ZWreport")
+        DA.SelectCommand.Dispose() : DA.Dispose()
         Dim Tabelle As DataView = New DataView(DT1)
         Dim Anzahl, WR As Integer
         Anzahl = 0 : WR = 0
@@ -176,9 +177,10 @@ Public Class FrmPrint15
 
         PrintSQL = "SELECT ZeitID,ZeitName, ZeitDatum, ZeitIn, ZeitOut From StaffTime " & _
                   "WHERE (((ZeitDatum) Between " & RepStart & " And " & RepEnd & "))  " & _
-                 "ORDER BY ZeitName, ZeitIn"
+                 "ORDER BY ZeitName, substr(ZeitIn, 7, 4), substr(ZeitIn, 4, 2), substr(ZeitIn, 1, 2), substr(ZeitIn, 12)"
         DA = New SQLite.SQLiteDataAdapter(PrintSQL, SQLconn4)
         DA.Fill(DS, "ZWreport")
+        DA.SelectCommand.Dispose() : DA.Dispose()
         Dim Tabelle As DataView = New DataView(DT1)
         Dim Anzahl, WR As Integer
         Anzahl = 0 : WR = 0

@@ -163,6 +163,10 @@ Namespace Global.System.Data.SQLite
         Public Function Fill(dataSet As DataSet, srcTable As String) As Integer
             Return Inner.Fill(dataSet, srcTable)
         End Function
+
+        Public Sub Dispose()
+            Inner.Dispose()
+        End Sub
     End Class
 
     Public Class SQLiteTransaction
