@@ -164,6 +164,10 @@ Public Class FrmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            DeleteTXT()
+            SQLconn1.Close()
+            ZeigeFehler(ex.Message)
+            Exit Sub
         End Try
         DeleteTXT()
         SQLconn1.Close()
@@ -176,6 +180,9 @@ Public Class FrmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SQLconn4.Close()
+            ZeigeFehler(ex.Message)
+            Exit Sub
         End Try
         SQLconn4.Close()
 
@@ -235,6 +242,11 @@ Public Class FrmPrint20
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                sqlR.Close()
+                SQLconn1.Close()
+                ZeigeFehler(ex.Message)
+                Exit Sub
             End Try
 
             DeleteTXT()
@@ -250,6 +262,9 @@ Public Class FrmPrint20
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn2.Close()
+                ZeigeFehler(ex.Message)
+                Exit Sub
             End Try
             SQLconn2.Close()
         End If
@@ -263,6 +278,9 @@ Public Class FrmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SQLconn4.Close()
+            ZeigeFehler(ex.Message)
+            Exit Sub
         End Try
         SQLconn4.Close()
         Msg = GetCaption(idLang, "billnr") & " #" & RegNu & " " & GetCaption(idLang, "o7")
@@ -277,6 +295,13 @@ Public Class FrmPrint20
             CreatePrintBill()
         End If
 
+    End Sub
+
+    Private Sub ZeigeFehler(ByVal Text As String)
+        Msg = Text
+        MsgOK = GetCaption(idLang, "b017")
+        MsgFarbe = Color.Red
+        FrmXmessage.ShowDialog()
     End Sub
 
     Sub FillGrid()
@@ -344,6 +369,7 @@ Public Class FrmPrint20
         End With
         ' The preview takes its layout from PrinterT row 6, while printing uses row 7.
         PrinterR = PrinterT.Rows(6)
+        RemoveHandler PRI.PrintPage, AddressOf ShowPrintBill
         PrLayout = PrinterR("PriLayout").ToString
 
         AddHandler PRI.PrintPage, AddressOf ShowPrintBill ' Anzeige Print to Preview    
@@ -409,6 +435,7 @@ Public Class FrmPrint20
                 Dim p01 As New Point(CInt((MyRightMargin + 17 - Bneu01) / 2), (e.PageBounds.Top) + 10)
                 Dim r1 As New Rectangle(p01.X, p01.Y, Bneu01, Bneu01 * verhaeltnis)
                 e.Graphics.DrawImage(i01, r1)
+                i1.Dispose()
                 ' Zeilenabstand briefly holds the logo height. It is reset from the font before
                 ' the next line is drawn.
                 Zeilenabstand = Hneu01 : YPos = Zeilenabstand + 30
@@ -423,6 +450,8 @@ Public Class FrmPrint20
             Try
                 sqlR = sqlite_cmd.ExecuteReader()
             Catch
+                SQLconn4.Close()
+                Exit Sub
             End Try
             sqlR.Read()
 
@@ -517,7 +546,7 @@ Public Class FrmPrint20
                             strNaechstesLeerzeichenPos = Len(strTeil1) + 1
                         Else
                             strTeil1 = Strings.Left(showText, 25)
-                            strNaechstesLeerzeichenPos = Len(strTeil1)
+                            strNaechstesLeerzeichenPos = Len(strTeil1) + 1
                         End If
 
                         strTeil2 = "      " & Mid(showText, strNaechstesLeerzeichenPos, 50)
@@ -806,6 +835,7 @@ Public Class FrmPrint20
 
 
         PriBill.DocumentName = PrTxt    ' Name für Anzeige Popup-Drucker
+        RemoveHandler PriBill.PrintPage, AddressOf PRIbill_PrintpagePaper
         AddHandler PriBill.PrintPage, AddressOf PRIbill_PrintpagePaper
 
         Printdialog.Document = PriBill
@@ -869,6 +899,7 @@ Public Class FrmPrint20
                 Dim p01 As New Point((MyRightMargin - Bneu01) / 2, YPos)
                 Dim r01 As New Rectangle(p01.X, p01.Y, Bneu01, Bneu01 * verhaeltnis)
                 e.Graphics.DrawImage(i01, r01)
+                i1.Dispose()
                 Zeilenabstand = Hneu01 : YPos = Zeilenabstand + iw
             End If
 
@@ -879,6 +910,8 @@ Public Class FrmPrint20
             Try
                 sqlR = sqlite_cmd.ExecuteReader()
             Catch
+                SQLconn4.Close()
+                Exit Sub
             End Try
             sqlR.Read()
 
@@ -959,7 +992,7 @@ Public Class FrmPrint20
                             strNaechstesLeerzeichenPos = Len(strTeil1) + 1
                         Else
                             strTeil1 = Strings.Left(showText, 25)
-                            strNaechstesLeerzeichenPos = Len(strTeil1)
+                            strNaechstesLeerzeichenPos = Len(strTeil1) + 1
                         End If
 
                         strTeil2 = "      " & Mid(showText, strNaechstesLeerzeichenPos, 50)
