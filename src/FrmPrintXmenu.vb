@@ -115,6 +115,7 @@ Public Class FrmPrintXmenu
         paperSize.Width = 306
         paperSize.Height = 8000
 
+        RemoveHandler Primenu.PrintPage, AddressOf Rollenprinter
         AddHandler Primenu.PrintPage, AddressOf Rollenprinter
         PPC1.Document = Primenu
         Primenu.DefaultPageSettings.PaperSize = paperSize
@@ -195,6 +196,7 @@ Public Class FrmPrintXmenu
         PrLangu = CStr(PrinterR("MenuNo"))
 
         PriMenuPaper.DocumentName = PrTxt
+        RemoveHandler PriMenuPaper.PrintPage, AddressOf PRIMenu_PrintpagePaper
         AddHandler PriMenuPaper.PrintPage, AddressOf PRIMenu_PrintpagePaper
         ps.Document = PriMenuPaper
         With pt
