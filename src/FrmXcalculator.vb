@@ -74,7 +74,7 @@ Public Class FrmXcalculator
 
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-
+        DGVbillNr1.Visible = False
         LblZahl.Text = LblZahl.Text + ActiveControl.Text
     End Sub
 
@@ -88,7 +88,7 @@ Public Class FrmXcalculator
         LblZahl.Text = LblZahl.Text + ActiveControl.Text
     End Sub
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-
+        DGVbillNr1.Visible = False
         LblZahl.Text = LblZahl.Text + ActiveControl.Text
 
     End Sub
@@ -102,7 +102,7 @@ Public Class FrmXcalculator
         LblZahl.Text = LblZahl.Text + ActiveControl.Text
     End Sub
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
-
+        DGVbillNr1.Visible = False
         LblZahl.Text = LblZahl.Text + ActiveControl.Text
 
     End Sub
