@@ -86,13 +86,14 @@ Module ModAccessDB
 
         FillAccessDB()
 
-
+        CreatedNewDB = True
         Exit Function
 
 E_Handle:
         If Err.Number <> 0 Then
 
             MsgBox("Error Creating Database." & vbCr & Err.Number & vbCr & Err.Description)
+            conn6.Close()
 
             tbl = Nothing
             cat = Nothing
