@@ -118,6 +118,7 @@ Module ModContainer
     ''' Copies sales rows up to the cutoff into the archive, then deletes them from the live table.
     ''' </summary>
     Public Sub FillContSales()
+        LastOrderID = 0
         sqlite_cmd = SQLconn1.CreateCommand
         sqlite_cmd.CommandText = "SELECT max(sales.ID) AS LastDBID FROM sales"
         sqlR = sqlite_cmd.ExecuteReader
@@ -204,6 +205,8 @@ Module ModContainer
         Dim aendtxt As String = GetCaption(idLang, "clean1")
         Frm00ProgressBar.ProgressBar1.Maximum = anz
         SQLconn2.Open()
+        Dim contTrans As SQLite.SQLiteTransaction = SQLconn2.BeginTransaction()
+        Dim insertFailed As Boolean = False
         sqlite_cmd = SQLconn2.CreateCommand
         zaehl = 0
         aend = 300
@@ -268,6 +271,7 @@ Module ModContainer
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                insertFailed = True
             End Try
 
             zaehl = zaehl + 1
@@ -281,15 +285,22 @@ Module ModContainer
             Frm00ProgressBar.ProgressBar1.Value = zaehl
             Frm00ProgressBar.Refresh()
         Next
-        SQLconn2.Close()
+        If insertFailed Then
+            contTrans.Rollback()
+            SQLconn2.Close()
+            Exit Sub
+        End If
         sqlite_cmd = SQLconn1.CreateCommand
-        ' This runs only after the copy loop has finished and SQLconn2 is closed. Rows leave the
-        ' live table once their archive inserts have been attempted.
+        ' This runs only after the copy loop has finished and every archive insert has succeeded.
+        ' The archive rows are committed only once the live rows have been deleted.
         sqlite_cmd.CommandText = "DELETE FROM sales WHERE sales.id <= '" & LastOrderID & "'"
         Try
             sqlite_cmd.ExecuteNonQuery()
+            contTrans.Commit()
         Catch ex As Exception
+            contTrans.Rollback()
         End Try
+        SQLconn2.Close()
     End Sub
 
     Public Sub FillContPetty()
@@ -456,6 +467,7 @@ Module ModContainer
                     Frm00ProgressBar.ProgressBar1.Value = loe
                     Frm00ProgressBar.Refresh()
                 End While
+                sqlR.Close()
                 sqlite_cmd = SQLconn1.CreateCommand
                 ' The delete runs only when the select returned rows, after every row has been
                 ' offered to the archive.
@@ -465,6 +477,7 @@ Module ModContainer
                 Catch ex As Exception
                 End Try
             End If
+            sqlR.Close()
         End If
         ' Close also covers the paths where SQLconn2 was never opened. Closing a closed connection
         ' does nothing.
