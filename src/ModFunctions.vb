@@ -211,12 +211,13 @@ Module ModFunctions
     End Function
 
     Public Function CompactDB(SourceFilename As String, NewFilename As String, Optional bDeleteSource As Boolean = False) As Boolean
+        Dim objJetEngine As Object = Nothing
         Try
             Dim SourceFileConnString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & SourceFilename & "';" & _
               "Persist Security Info=True;Jet OLEDB:Database Password=<jet-db-password>"
             ' JRO.JetEngine is created by ProgID through late binding, so the JRO COM component
             ' must be registered on the machine.
-            Dim objJetEngine = Activator.CreateInstance(Type.GetTypeFromProgID("JRO.JetEngine"))
+            objJetEngine = Activator.CreateInstance(Type.GetTypeFromProgID("JRO.JetEngine"))
 
             objJetEngine.GetType().InvokeMember("CompactDatabase", Reflection.BindingFlags.InvokeMethod, Nothing, objJetEngine, _
             New [Object]() {SourceFileConnString, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='backup.mdb';Jet OLEDB:Database Password=<jet-db-password>;Jet OLEDB:Engine Type=5"})
@@ -234,6 +235,10 @@ Module ModFunctions
 
             Return File.Exists(NewFilename)
         Catch ex As Exception
+            If objJetEngine IsNot Nothing Then
+                Marshal.ReleaseComObject(objJetEngine)
+                objJetEngine = Nothing
+            End If
             MessageBox.Show(ex.Message.ToString, "Info")
             Return False
         End Try
@@ -480,6 +485,7 @@ Module ModFunctions
             DNR = sqlR("AnzahlvonRegNr")
             sqlR.Close()
         Else
+            sqlR.Close()
             ANR = 0
             DNR = 0
         End If
@@ -605,7 +611,7 @@ Suchen:
     Public Function StringToDate(ByVal givenString As String) As DateTime
         ' This is the inverse of GetGlobalDate. Text not in exactly yyyyMMdd form throws
         ' FormatException.
-        Dim dat As Date = DateTime.ParseExact(givenString, "yyyyMMdd", System.Globalization.CultureInfo.CurrentCulture)
+        Dim dat As Date = DateTime.ParseExact(givenString, "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         Return dat
     End Function
 End Module
