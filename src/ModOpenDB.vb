@@ -379,7 +379,7 @@ Module ModOpenDB
             & "From sales WHERE (((sales.sellNR)<100000)) GROUP BY sales.billNr, sales.VAT HAVING (((sales.billnr)=" & Billnummer & "))"
         Else
             SQL = "SELECT sales.billNr, sales.VAT, Sum((((sales.sellprice-((sales.sellprice*PromPerc)/100)))+(((sales.sellprice-((sales.sellprice*PromPerc)/100)))*(local)/100)+(((sales.sellprice-((sales.sellprice*PromPerc)/100)))*(service)/100)))*(VAT/100) AS STEU " _
-            & "From sales GROUP BY sales.billNr, sales.VAT HAVING (((sales.billnr)=" & Billnummer & "))"
+            & "From sales WHERE (((sales.sellNR)<100000)) GROUP BY sales.billNr, sales.VAT HAVING (((sales.billnr)=" & Billnummer & "))"
         End If
         VatA = New SQLite.SQLiteDataAdapter(SQL, SQLconn1)
         VatA.MissingSchemaAction = MissingSchemaAction.AddWithKey
