@@ -41,6 +41,7 @@ Partial Module ModPrint
             ElseIf PrDokImg.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 ' PageSettings must be assigned before Margins. Otherwise the zero margins land on
                 ' whatever page settings psdlg held before.
@@ -97,6 +98,7 @@ Partial Module ModPrint
             ElseIf PrKass.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrKass.PrinterSettings
@@ -143,6 +145,7 @@ Partial Module ModPrint
             ElseIf PrTKass.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrTKass.PrinterSettings
@@ -182,6 +185,7 @@ Partial Module ModPrint
             ElseIf Prumsa.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = Prumsa.PrinterSettings
@@ -230,6 +234,7 @@ Partial Module ModPrint
                 ElseIf BestBonn.PrinterSettings.PrinterName = "SCREEN" Then
                     PrintForm = New Frm20Print
                     PrintForm.ShowDialog()
+                    PrintForm.Dispose()
                 Else 'Papierbreite einstellen 
                     With psdlg
                         .PrinterSettings = BestBonn.PrinterSettings
@@ -271,6 +276,7 @@ Partial Module ModPrint
             ElseIf PrEKB.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrEKB.PrinterSettings
@@ -311,6 +317,7 @@ Partial Module ModPrint
             ElseIf PrKKr.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else  'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrKKr.PrinterSettings
@@ -356,6 +363,7 @@ Partial Module ModPrint
             ElseIf PrKKr.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else  'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrKKr.PrinterSettings
@@ -398,6 +406,7 @@ Partial Module ModPrint
             ElseIf PrKKr.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else  'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrKKr.PrinterSettings
@@ -450,6 +459,7 @@ Partial Module ModPrint
                 If PrDay.PrinterSettings.PrinterName = "SCREEN" Then
                     PrintForm = New Frm20Print
                     PrintForm.ShowDialog()
+                    PrintForm.Dispose()
                 Else  'Papierbreite einstellen 
                     With psdlg
                         .PrinterSettings = PrDay.PrinterSettings
@@ -493,6 +503,7 @@ Partial Module ModPrint
             ElseIf PrDayEK.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrDayEK.PrinterSettings
@@ -526,11 +537,13 @@ Partial Module ModPrint
             PrLangu = PrinterR.Item("MenuNo")
             PrVKB.DocumentName = PrTxt
             ppdld.Document = PrVKB
-            ' There is no "not print" check here. That name falls through to the print path and is
-            ' used as a printer name.
-            If PrVKB.PrinterSettings.PrinterName = "SCREEN" Then
+            ' A "not print" name skips printing. Any other name except SCREEN is used as a printer
+            ' name.
+            If PrVKB.PrinterSettings.PrinterName = "not print" Then
+            ElseIf PrVKB.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else   'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = PrVKB.PrinterSettings
@@ -574,6 +587,7 @@ Partial Module ModPrint
             ElseIf Pricollie.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else 'Papierbreite einstellen 
                 With psdlg
                     .PrinterSettings = Pricollie.PrinterSettings
@@ -605,11 +619,13 @@ Partial Module ModPrint
             PrLayout = PrinterR.Item("PriLayout").ToString
             PrLangu = PrinterR.Item("MenuNo")
             PrDokImg.DocumentName = PrTxt
-            ' There is no "not print" check. Only SCREEN diverts, and any other name goes to
+            ' "not print" skips printing, SCREEN diverts, and any other name goes to
             ' Print.
-            If PrDokImg.PrinterSettings.PrinterName = "SCREEN" Then
+            If PrDokImg.PrinterSettings.PrinterName = "not print" Then
+            ElseIf PrDokImg.PrinterSettings.PrinterName = "SCREEN" Then
                 PrintForm = New Frm20Print
                 PrintForm.ShowDialog()
+                PrintForm.Dispose()
             Else
                 AddHandler PrDokImg.PrintPage, AddressOf BWK_PrintpagePaper
                 ' ppdld.Document and the handler are set only on this print path. On SCREEN, ppdld
