@@ -89,6 +89,7 @@ Partial Module ModPrint
                     ' The gap uses the height of whatever font the previous row left behind, so it
                     ' differs after a heading, after an item, or after the table line.
                     ptop += (height10 * 0.5)
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16, FontStyle.Bold)
                     height10 = font10.GetHeight(e.Graphics)
                     ' PrLangu = 2 selects sellTxt; any other value selects sellTxt2.
@@ -105,6 +106,7 @@ Partial Module ModPrint
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
                     ' Back to the x10 font, so the underline below uses the body size.
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x10)
                     height10 = font10.GetHeight(e.Graphics)
                     If PrWeite < 70 Then
@@ -117,6 +119,7 @@ Partial Module ModPrint
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
                 Else
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16)
                     If Wait = True Then
                         strText = "1 x " & Dataview(i)("sellNr").ToString
@@ -127,6 +130,7 @@ Partial Module ModPrint
                     height10 = font10.GetHeight(e.Graphics)
                     ptop += height10
 
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x12)
                     height10 = font10.GetHeight(e.Graphics)
 
@@ -144,7 +148,7 @@ Partial Module ModPrint
                             p30 = Len(strTeil1) + 1
                         Else
                             strTeil1 = Mid(strText, 1, Txtlaenge30)
-                            p30 = Len(strTeil1)
+                            p30 = Len(strTeil1) + 1
                         End If
                         ' Mid with length 100 keeps at most 100 characters of the rest.
                         strTeilZW = Mid(strText, p30, 100)
@@ -206,6 +210,7 @@ Partial Module ModPrint
                 End If
             Next
         End If
+        font10.Dispose()
 
     End Sub
 
@@ -284,6 +289,7 @@ Partial Module ModPrint
                 ' Course heading row, compared numerically as in PRD_Printpage.
                 If Dataview(i)("sellNr").ToString = 100001 Then
                     ptop += (height10 * 0.5)
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16, FontStyle.Bold)
                     height10 = font10.GetHeight(e.Graphics)
                     If PrLangu = 2 Then
@@ -296,6 +302,7 @@ Partial Module ModPrint
                     End If
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x10)
                     height10 = font10.GetHeight(e.Graphics)
                     If PrWeite < 70 Then
@@ -308,6 +315,7 @@ Partial Module ModPrint
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
                 Else
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16)
                     If Wait = True Then
                         strText = "1 x " & Dataview(i)("sellNr").ToString
@@ -318,6 +326,7 @@ Partial Module ModPrint
                     height10 = font10.GetHeight(e.Graphics)
                     ptop += height10
 
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x12)
                     height10 = font10.GetHeight(e.Graphics)
 
@@ -335,7 +344,7 @@ Partial Module ModPrint
                             p30 = Len(strTeil1) + 1
                         Else
                             strTeil1 = Mid(strText, 1, Txtlaenge30)
-                            p30 = Len(strTeil1)
+                            p30 = Len(strTeil1) + 1
                         End If
                         strTeilZW = Mid(strText, p30, 100)
                         e.Graphics.DrawString(strTeil1, font10, Brushes.Black, pleft, ptop)
@@ -390,6 +399,7 @@ Partial Module ModPrint
                 End If
             Next
         End If
+        font10.Dispose()
 
     End Sub
 
@@ -465,6 +475,7 @@ Partial Module ModPrint
             For i = 0 To Anz - 1
                 If Dataview(i)("sellNr").ToString = 100001 Then
                     ptop += (height10 * 0.5)
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16, FontStyle.Bold)
                     height10 = font10.GetHeight(e.Graphics)
                     If PrLangu = 2 Then
@@ -477,6 +488,7 @@ Partial Module ModPrint
                     End If
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x10)
                     height10 = font10.GetHeight(e.Graphics)
                     If PrWeite < 70 Then
@@ -489,6 +501,7 @@ Partial Module ModPrint
                     e.Graphics.DrawString(strText, font10, Brushes.Black, pleft, ptop)
                     ptop += height10
                 Else
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", 16)
                     If Wait = True Then
                         strText = "1 x " & Dataview(i)("sellNr").ToString
@@ -499,6 +512,7 @@ Partial Module ModPrint
                     height10 = font10.GetHeight(e.Graphics)
                     ptop += height10
 
+                    font10.Dispose()
                     font10 = New Font("Microsoft Sans Serif", x12)
                     height10 = font10.GetHeight(e.Graphics)
 
@@ -515,7 +529,7 @@ Partial Module ModPrint
                             p30 = Len(strTeil1) + 1
                         Else
                             strTeil1 = Mid(strText, 1, Txtlaenge30)
-                            p30 = Len(strTeil1)
+                            p30 = Len(strTeil1) + 1
                         End If
                         strTeilZW = Mid(strText, p30, 100)
                         e.Graphics.DrawString(strTeil1, font10, Brushes.Black, pleft, ptop)
@@ -570,6 +584,7 @@ Partial Module ModPrint
                 End If
             Next
         End If
+        font10.Dispose()
 
     End Sub
 End Module
