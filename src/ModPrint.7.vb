@@ -78,6 +78,7 @@ Partial Module ModPrint
         ' rowcash counts down as the loop guard while rowindex counts up as the row position, and
         ' both move at the end of each pass. Every loop in this handler follows the same pattern.
         Do While rowcash > 0
+            Fparagraph.Dispose()
             Fparagraph = New Font("Microsoft Sans Serif", x10, FontStyle.Bold)
             hText = Fparagraph.GetHeight(e.Graphics)
             txt = GetCaptionPr(PrLayout, "cashier") & ": " & dvCasher(rowindex)("Cashier").ToString 'cashier
@@ -126,6 +127,7 @@ Partial Module ModPrint
             Dim rowpay As Integer = dvPayWith.Count
             Dim rowindex1 As Integer = 0
             Do While rowpay > 0
+                Fparagraph.Dispose()
                 Fparagraph = New Font("Microsoft Sans Serif", x10)
                 hText = Fparagraph.GetHeight(e.Graphics)
                 ' Only the paywith column of PrDayPayWT is read. The printed subtotal is summed
@@ -145,6 +147,7 @@ Partial Module ModPrint
                 rowid = dvPay.Count
                 Dim i1 As Integer = 0
                 Do While rowid > 0
+                    Fparagraph.Dispose()
                     Fparagraph = New Font("Microsoft Sans Serif", x10)
                     hText = Fparagraph.GetHeight(e.Graphics)
 
@@ -164,6 +167,7 @@ Partial Module ModPrint
                     rowid -= 1
                 Loop
 
+                Fparagraph.Dispose()
                 Fparagraph = New Font("Microsoft Sans Serif", x10, FontStyle.Bold)
                 hText = Fparagraph.GetHeight(e.Graphics)
                 txt = "Sum " & daystring
@@ -211,6 +215,8 @@ Partial Module ModPrint
             sumVat = 0
             If sqlR.HasRows Then
                 sumVat = sqlR("SumOfsellin")
+                sqlR.Close()
+            Else
                 sqlR.Close()
             End If
 
