@@ -94,6 +94,7 @@ Partial Module ModPrint
             SalesListCount = SalesListView.Count
             ii = 0
             For d As Integer = 0 To SalesListCount - 1
+                fntZeile.Dispose()
                 fntZeile = New Font("Microsoft Sans Serif", x8)
                 fontheight = fntZeile.GetHeight(e.Graphics)
                 Count = SalesListView(ii).Item("CountsellNr").ToString
