@@ -182,7 +182,7 @@ Public Class ModWinsCard
     ''' </summary>
     Declare Function SCardConnect Lib "Winscard.dll" Alias "SCardConnectA" (ByVal hContext As Integer, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef szReaderName As String, ByVal dwShareMode As Integer, ByVal dwPrefProtocol As Integer, ByRef hCard As Integer, ByRef ActiveProtocol As Integer) As Integer
     Declare Function SCardDisconnect Lib "Winscard.dll" (ByVal hCard As Integer, ByVal Disposition As Integer) As Integer
-    Declare Function SCardListReaderGroups Lib "Winscard.dll" (ByVal hContext As Integer, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef mzGroups As String, ByRef pcchGroups As Integer) As Integer
+    Declare Function SCardListReaderGroups Lib "Winscard.dll" Alias "SCardListReaderGroupsA" (ByVal hContext As Integer, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef mzGroups As String, ByRef pcchGroups As Integer) As Integer
     Declare Function SCardBeginTransaction Lib "Winscard.dll" (ByVal hCard As Integer) As Integer
     Declare Function SCardEndTransaction Lib "Winscard.dll" (ByVal hCard As Integer, ByVal Disposition As Integer) As Integer
     ''' <summary>
