@@ -58,15 +58,15 @@ Public Class VirtualComPort
         If gComPort.PortName Is Nothing Then Exit Sub
         If gComPort.PortName.Length = 0 Then Exit Sub
 
-        ' Nothing happens while the lock's port is still listed. Otherwise the port is closed and
+        ' Nothing happens while the lock's port is still listed. Otherwise an open port is closed and
         ' the event is raised with its name, even if Close threw.
         If CInt(m.WParam) = DBT_DEVNODES_CHANGED Then
             ' Parse the Ports
             Dim ports As String = GetConnectedWaiterLockPorts()
             'Find the Device which means it wasn't removed
-            If ports.Contains(gComPort.PortName) Then
+            If (";" & ports).Contains(";" & gComPort.PortName & ";") Then
 
-            Else
+            ElseIf gComPort.IsOpen Then
                 Try
                     gComPort.Close()
                     Thread.Sleep(200)
@@ -248,15 +248,17 @@ Public Class VirtualComPort
     Private Function IsWaiterLock(ByVal portName As String) As Boolean
         Try
             Dim usbVid_PID As String = String.Empty
-            Dim searcher As ManagementObjectSearcher = _
+            Using searcher As ManagementObjectSearcher = _
                                  New ManagementObjectSearcher("select * from Win32_SerialPort")
-
-            For Each queryObj As ManagementObject In searcher.Get()
-                If queryObj("DeviceID").ToString.Equals(portName) Then
-                    usbVid_PID = queryObj("PNPDeviceID").ToString()
-                    If usbVid_PID.Contains(Addimat_VID_PID) Then Return True
-                End If
-            Next
+                Using results As ManagementObjectCollection = searcher.Get()
+                    For Each queryObj As ManagementObject In results
+                        If queryObj("DeviceID").ToString.Equals(portName) Then
+                            usbVid_PID = queryObj("PNPDeviceID").ToString()
+                            If usbVid_PID.Contains(Addimat_VID_PID) Then Return True
+                        End If
+                    Next
+                End Using
+            End Using
             Return False
 
         Catch ex As Exception
