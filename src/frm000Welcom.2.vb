@@ -36,7 +36,7 @@ Public Class frm000Welcom
         If ButStart.Focused = False Then
             Dim ch As Integer
             ch = Asc(e.KeyChar)
-            If ch >= 48 And ch <= 57 Then
+            If (ch >= 48 And ch <= 57) Or ch = 8 Then
             Else
                 e.Handled = True
                 txtPW.Focus()
@@ -86,6 +86,10 @@ Public Class frm000Welcom
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            sqlite_cmd.Dispose()
         End Try
 
 
@@ -99,6 +103,10 @@ Public Class frm000Welcom
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            sqlite_cmd.Dispose()
         End Try
 
 
