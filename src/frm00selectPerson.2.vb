@@ -213,10 +213,11 @@ Public Class frm00selectPerson
 
         DGV1Height = (Reihen1 * newHeight) + 5
         DGV2Height = (Reihen2 * newHeight) + 5
-        ' This keeps DGV2 at the bottom of a band ten rows high that starts at DGV1Top. For
+        ' This keeps DGV2 at the bottom of a band ten rows high that starts at DGV1Top, or just
+        ' below DGV1 if that is lower. For
         ' example, with a row height of 67, DGV1Top of 102 and 2 rows in DGV2, DGV2Top is 8 * 67 +
         ' 102 = 638.
-        DGV2Top = ((10 - Reihen2) * newHeight) + DGV1Top
+        DGV2Top = Math.Max(((10 - Reihen2) * newHeight) + DGV1Top, DGV1Top + DGV1Height)
 
         DGV1.SetBounds(12, DGV1Top, newWidth, DGV1Height)
         DGV2.SetBounds(12, DGV2Top, newWidth, DGV2Height)
@@ -429,6 +430,7 @@ Public Class frm00selectPerson
         ' End stops the process at once; no further form code, including MainForm_FormClosing,
         ' runs after it.
         Cursor.Current = Cursors.Default
+        MainForm_FormClosing(Me, New FormClosingEventArgs(CloseReason.UserClosing, False))
         End
     End Sub
 
@@ -525,10 +527,13 @@ Public Class frm00selectPerson
         SekundePen.Dispose()
 
         Graph.FillEllipse(Brushes.Blue, 147, 147, 16, 16)
+        Graph.Dispose()
 
+        Dim OldBM As Image = PictureBox1.Image
         PictureBox1.Image = BM
         ' The same bitmap is shown here and on frm01SelPersonTime, so both clocks always match.
         frm01SelPersonTime.PictureBox2.Image = BM
+        If OldBM IsNot Nothing Then OldBM.Dispose()
     End Sub
 
 
@@ -756,6 +761,7 @@ Public Class frm00selectPerson
             Cursor.Current = Cursors.WaitCursor
 
             Timer1.Stop()
+            Timer2.Stop()
 
             ' Do events to allow timer to stop
             Application.DoEvents()
