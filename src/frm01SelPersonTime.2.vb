@@ -150,7 +150,10 @@ Public Class frm01SelPersonTime
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                DeleteTXT()
+                SQLconn1.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             '-----
             DeleteTXT()
@@ -186,7 +189,10 @@ Public Class frm01SelPersonTime
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                DeleteTXT()
+                SQLconn1.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             '-----
             DeleteTXT()
