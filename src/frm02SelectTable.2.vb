@@ -166,6 +166,8 @@ Public Class frm02SelectTable
         ClearAtoZ()
         Dim Tmpname As Object = gEX.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         If Tmpname = "" Then
+            TBname = ""
+            lblTable.Text = ""
             TBcolor = ""
             lblchange.Text = ""
         Else
@@ -175,7 +177,7 @@ Public Class frm02SelectTable
             lblchange.Text = ""
             lblTable.Text = TBname
             ' Timer1 hides the group hint again after its 4000 ms interval.
-            Timer1.Start()
+            Timer1.Stop()
             lblSelectabc.Visible = True
             Timer1.Start()
         End If
@@ -690,12 +692,21 @@ Public Class frm02SelectTable
             ' CreateTXT runs before the update and DeleteTXT after it, on both success and
             ' failure.
             CreateTXT()
+            Dim moveErr As String = ""
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                moveErr = ex.Message
             End Try
             DeleteTXT()
             SQLconn1.Close()
+            If moveErr <> "" Then
+                Msg = moveErr
+                MsgOK = getCaption(idLang, "b017")
+                MsgFarbe = Color.SteelBlue
+                frmXmessage.ShowDialog()
+                Exit Sub
+            End If
             ' TBname is set to the destination before setEx. Because that table now has sales,
             ' setEx selects it again.
             TBname = lblTabNew.Text
@@ -704,6 +715,8 @@ Public Class frm02SelectTable
             gEX.Rows.Clear()
             setEx()
             ResizeMich()
+            ClearAtoZ()
+            fillGridAtoF()
             lblTabOld.Text = ""
             lblColOld.Text = ""
             lblTabNew.Text = ""
