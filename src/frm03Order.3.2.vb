@@ -342,14 +342,15 @@ Partial Public Class frm03Order
             Dim DelSale As New DataView(SalesT)
             ' Only the first sales row matching table, colour, item number and English text is
             ' marked, so one press cancels one of several identical lines.
-            DelSale.RowFilter = "tablename = '" + TBname + "' and tablecolor = '" + TBcolor + "' and sellNr  = '" & CStr(DelsellNr) + "' and selltxt2 = '" + gOrder.CurrentRow.Cells(9).Value.ToString + "'"
+            DelSale.RowFilter = "tablename = '" + TBname + "' and tablecolor = '" + TBcolor + "' and sellNr  = '" & CStr(DelsellNr) + "' and selltxt2 = '" + gOrder.CurrentRow.Cells(9).Value.ToString.Replace("'", "''") + "'"
             Dim dIndex As Integer = CInt(DelSale(0)("id"))
             sqlite_cmd = SQLconn1.CreateCommand
             getSchichtw()
 
             Dim dTime As String = Schichtw + " " + Format(Now(), "HH:mm:ss") + " " + EPerson
-            sqlite_cmd.CommandText = "Update sales set [del] = @del, Cashier = @Cashier, SaveDate = " & Schichtw & " where ((sales.id)=" & dIndex & ")"
+            sqlite_cmd.CommandText = "Update sales set [del] = @del, Cashier = @Cashier, SaveDate = @SaveDate where ((sales.id)=" & dIndex & ")"
             sqlite_cmd.Parameters.AddWithValue("@del", dTime)
+            sqlite_cmd.Parameters.AddWithValue("@SaveDate", Schichtw)
             sqlite_cmd.Parameters.AddWithValue("@Cashier", EPerson)
             CreateTXT()
             SQLconn1.Open()
@@ -401,6 +402,8 @@ Partial Public Class frm03Order
             CreateTXT()
             sqlite_cmd = SQLconn1.CreateCommand
             SQLconn1.Open()
+            Dim sentRows As New System.Collections.Generic.List(Of DataRow)
+            Dim insertError As String = ""
             With gOrder.Rows
                 tel = 0
                 For i As Integer = 0 To AnzOrder - 1
@@ -470,7 +473,9 @@ Partial Public Class frm03Order
                     ' An insert that throws is skipped, and the remaining lines are still written.
                     Try
                         sqlite_cmd.ExecuteNonQuery()
+                        sentRows.Add(Cust(tel).Row)
                     Catch ex As Exception
+                        insertError = ex.Message
                     End Try
                     tel = tel + 1
                 Next
@@ -478,6 +483,15 @@ Partial Public Class frm03Order
 
             SQLconn1.Close()
             DeleteTXT()
+            If insertError <> "" Then
+                For Each sentRow As DataRow In sentRows
+                    OrderT.Rows.Remove(sentRow)
+                Next
+                fillGridOrderLeo()
+                Cursor.Current = Cursors.Default
+                MsgBox(insertError)
+                Exit Sub
+            End If
         End If
 
         ' Slips print only if new lines were sent or a saved line was deleted.
