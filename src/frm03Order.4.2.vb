@@ -522,9 +522,6 @@ Partial Public Class frm03Order
 
     Sub CreateTableOrder()
         'The temporary table for storing the records from table S.Orders
-        Dim keys(1) As DataColumn
-        keys(0) = OrderT.Columns("OrIdNr")
-        OrderT.PrimaryKey = keys
         ' The columns are created only on the first call, with the same names and order as the
         ' gOrder grid.
         If OrderT.Columns.Count = 0 Then
@@ -554,6 +551,9 @@ Partial Public Class frm03Order
                 OrderT.Clear()
             End If
         End If
+        Dim keys(0) As DataColumn
+        keys(0) = OrderT.Columns("OrIdNr")
+        OrderT.PrimaryKey = keys
     End Sub
 
     ''' <summary>
