@@ -319,7 +319,7 @@ Partial Public Class frm03Order
         Dim PricePer As Double
         ' An empty entry is refused before any conversion, because converting "" to Double would
         ' throw.
-        If lblPrice.Text = "" Then
+        If lblPrice.Text = "" OrElse Not Double.TryParse(lblPrice.Text, PricePer) Then
             Msg = "?? " & getCaption(idLang, "price") & " ??"
             MsgOK = getCaption(idLang, "b017")
             MsgFarbe = Color.Red
