@@ -106,7 +106,7 @@ Partial Public Class frm03Order
 
         ' BarOrder leaves the order without a hostess prefix when no name was chosen. In that case
         ' nothing is added.
-        If lNr.Text = "" Then
+        If lblLadyName.Text = "" Then
             Exit Sub
         End If
 
@@ -263,9 +263,14 @@ Partial Public Class frm03Order
             Dim mylenThaiOrder, myZubaThaiOrder As String
             mylenThaiOrder = Len(ThaiOrder)
             ' The Thai text is split at its own first "/", not at the English position.
-            myZubaThaiOrder = Len(ThaiOrder) - Len(Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
-            lblThaiTxt.Text = Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
-            lblThaiZub.Text = Microsoft.VisualBasic.Right(ThaiOrder.ToString, myZubaThaiOrder)
+            If InStr(1, ThaiOrder, "/") > 0 Then
+                myZubaThaiOrder = Len(ThaiOrder) - Len(Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
+                lblThaiTxt.Text = Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
+                lblThaiZub.Text = Microsoft.VisualBasic.Right(ThaiOrder.ToString, myZubaThaiOrder)
+            Else
+                lblThaiTxt.Text = ThaiOrder
+                lblThaiZub.Text = ""
+            End If
         Else
             lblEngTxt.Text = EngOrder
             lblThaiTxt.Text = ThaiOrder
