@@ -1,6 +1,7 @@
 Public Class frm04EndBill2
     Dim Preis As Double
     Dim Bill As Integer
+    Dim Saved As Boolean
     ''' <summary>
     ''' Callers must set lblGesamt.Text and txtBillNr.Text before showing the form, because Load
     ''' reads both. The table timer stays stopped while this form is open.
@@ -22,6 +23,7 @@ Public Class frm04EndBill2
 
     Private Sub ButCash_Click(sender As Object, e As EventArgs) Handles ButCash.Click
         SaveDB("A")
+        If Not Saved Then Exit Sub
         If BackColor = Color.DarkBlue Then
             Me.Visible = False
             Me.Close()
@@ -39,41 +41,49 @@ Public Class frm04EndBill2
 
     Private Sub ButVisa_Click(sender As Object, e As EventArgs) Handles ButVisa.Click
         SaveDB("B")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButMaster_Click(sender As Object, e As EventArgs) Handles ButMaster.Click
         SaveDB("C")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButAmex_Click(sender As Object, e As EventArgs) Handles ButAmex.Click
         SaveDB("D")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButBarter_Click(sender As Object, e As EventArgs) Handles ButBarter.Click
         SaveDB("E")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButCity_Click(sender As Object, e As EventArgs) Handles ButCity.Click
         SaveDB("F")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButCredit_Click(sender As Object, e As EventArgs) Handles ButCredit.Click
         SaveDB("K")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButCheque_Click(sender As Object, e As EventArgs) Handles ButCheque.Click
         SaveDB("S")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
     Private Sub ButOther_Click(sender As Object, e As EventArgs) Handles ButOther.Click
         SaveDB("O")
+        If Not Saved Then Exit Sub
         Me.Close()
     End Sub
 
@@ -95,7 +105,10 @@ Public Class frm04EndBill2
         CreateTXT()
         Try
             sqlite_cmd.ExecuteNonQuery()
+            Saved = True
         Catch ex As System.Exception
+            Saved = False
+            MsgBox(ex.Message)
         End Try
         DeleteTXT()
         SQLconn1.Close()
