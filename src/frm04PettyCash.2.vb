@@ -230,6 +230,10 @@ Public Class frm04PettyCash
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            DeleteTXT()
+            SQLconn1.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
         DeleteTXT()
         SQLconn1.Close()
@@ -323,6 +327,10 @@ Public Class frm04PettyCash
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
@@ -485,11 +493,11 @@ Public Class frm04PettyCash
         Dim Bpunkt As Integer
         With txtPrice
             If InStr(1, .Text, ",", vbBinaryCompare) > 0 Or InStr(1, .Text, ".", vbBinaryCompare) > 0 Then
-                Apunkt = InStr(1, .Text, ",", vbBinaryCompare) Or InStr(1, .Text, ".", vbBinaryCompare)
+                Apunkt = Math.Max(InStrRev(.Text, ","), InStrRev(.Text, "."))
                 Bpunkt = Len(.Text)
                 ' For "12,5" the separator is at position 3 and the length is 4. That gives "12" &
                 ' DeziTrenn & "5".
-                .Text = Strings.Left(.Text, Apunkt - 1) & DeziTrenn & Strings.Right(.Text, Bpunkt - Apunkt)
+                .Text = Replace(Replace(Strings.Left(.Text, Apunkt - 1), ",", ""), ".", "") & DeziTrenn & Strings.Right(.Text, Bpunkt - Apunkt)
             End If
         End With
 
