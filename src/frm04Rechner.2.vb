@@ -139,6 +139,7 @@ Public Class frm04Rechner
         txtZahlt.Text = ""
         txtRest.BackColor = Color.Red
         txtRest.Text = ""
+        ButPrint.Visible = False
 
     End Sub
 
