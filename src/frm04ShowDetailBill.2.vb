@@ -52,15 +52,17 @@ Public Class frm04ShowDetailBill
         mydataviewKol.RowFilter = "tablename = '" & TBname & "' and tablecolor = '" & TBcolor & "' and sellNr < 100001"
 
 
-        Stax = mydataviewKol(0).Item("local")
-        Sserv = mydataviewKol(0).Item("service")
+        If mydataviewKol.Count > 0 Then
+            Stax = mydataviewKol(0).Item("local")
+            Sserv = mydataviewKol(0).Item("service")
+        End If
         Dim fontP As New Font("Microsoft Sans Serif", 12)
         Dim Height As Single = fontP.GetHeight(e.Graphics)
 
         rText = getCaptionPr(PrLayout, "table") & ": " & TBname & " / " & TBcolor
         e.Graphics.DrawString(rText, fontP, Brushes.Black, SL, ST)
         ST += Height
-        rText = getCaptionPr(PrLayout, "serv") & ": " & mydataviewKol(0).Item("servicename").ToString
+        rText = getCaptionPr(PrLayout, "serv") & ": " & If(mydataviewKol.Count > 0, mydataviewKol(0).Item("servicename").ToString, "")
         e.Graphics.DrawString(rText, fontP, Brushes.Black, SL, ST)
         ST += Height * 2
 
@@ -152,6 +154,9 @@ Public Class frm04ShowDetailBill
             rText = Format(Svat, "#,##0.00 " & Curr)
             e.Graphics.DrawString(rText, fontP, Brushes.Black, SR, ST, fntSnull)
         End If
+        fontP.Dispose()
+        fntSnull.Dispose()
+        FSc.Dispose()
     End Sub
 
     Private Sub BtPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtPrint.Click
