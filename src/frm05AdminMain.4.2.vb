@@ -455,7 +455,7 @@ Partial Public Class frm05AdminMain
         sqlite_cmd.Parameters.AddWithValue("@street", Street)
         sqlite_cmd.Parameters.AddWithValue("@plz", plz)
         sqlite_cmd.Parameters.AddWithValue("@ort", Ort)
-        sqlite_cmd.Parameters.AddWithValue("@email", ProgKind)
+        sqlite_cmd.Parameters.AddWithValue("@email", Mail)
         sqlite_cmd.Parameters.AddWithValue("@vat1", Vat1)
         sqlite_cmd.Parameters.AddWithValue("@vat2", Vat2)
         sqlite_cmd.Parameters.AddWithValue("@vat3", Vat3)
@@ -489,6 +489,10 @@ Partial Public Class frm05AdminMain
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SQLconn1.Close()
+            DeleteTXT()
+            MsgBox(ex.Message)
+            Exit Sub
 
         End Try
         SQLconn1.Close()
