@@ -110,9 +110,9 @@ Partial Public Class frm05AdminMain
                     With .Rows(zz)
                         .Height = l
                     End With
-                    ' Only in tab2, the first row's id overwrites DGVTabNr on every refill, so
-                    ' MarkerDGVTab2 always selects the first row here, whatever was edited before.
-                    If zz = 0 Then DGVTabNr = dvb(zz)("ID")
+                    ' Only in tab2, the first row's id is taken when no item is chosen yet
+                    ' (DGVTabNr = 0); otherwise MarkerDGVTab2 reselects the edited item.
+                    If zz = 0 AndAlso DGVTabNr = 0 Then DGVTabNr = dvb(zz)("ID")
                     zz = zz + 1
                 Next
             End With
@@ -192,18 +192,24 @@ Partial Public Class frm05AdminMain
             ' CreateTXT and DeleteTXT bracket the open connection and the three deletes.
             Call CreateTXT()
             SQLconn1.Open()
+            Dim tr As SQLiteTransaction = SQLconn1.BeginTransaction()
+            Try
             sqlite_cmd.CommandText = "delete from Tab2 " & _
                                      "where ((Tab2.id)=" & TabNr & ")"
-            ' Each delete has its own empty Catch, so a failing statement is skipped silently and
-            ' the next one still runs. The three deletes are separate statements with no enclosing
-            ' transaction.
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            ' The three deletes run in one transaction; if any fails, all are rolled back and
+            ' the error is shown.
+            sqlite_cmd.ExecuteNonQuery()
             sqlite_cmd.CommandText = "delete from ExtrPerItem " & _
                                      "where ((ExtrPerItem.ItemNr)=" & TabNr & ")"
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            sqlite_cmd.ExecuteNonQuery()
             sqlite_cmd.CommandText = "delete from HappyHour " & _
                                     "where ((HappyHour.id)=" & TabNr & ")"
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            sqlite_cmd.ExecuteNonQuery()
+            tr.Commit()
+            Catch ex As Exception
+                tr.Rollback()
+                MessageBox.Show(ex.Message)
+            End Try
 
             SQLconn1.Close()
             Call DeleteTXT()
@@ -386,16 +392,23 @@ Partial Public Class frm05AdminMain
         If JesNow = True Then
             Call CreateTXT()
             SQLconn1.Open()
+            Dim tr As SQLiteTransaction = SQLconn1.BeginTransaction()
+            Try
             sqlite_cmd.CommandText = "delete from Tab3 " & _
                                      "where ((Tab3.id)=" & TabNr & ")"
-            ' As in tab2, each delete swallows its own error and the next one still runs.
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            ' As in tab2, the deletes run in one transaction and an error is shown.
+            sqlite_cmd.ExecuteNonQuery()
             sqlite_cmd.CommandText = "delete from ExtrPerItem " & _
                                      "where ((ExtrPerItem.ItemNr)=" & TabNr & ")"
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            sqlite_cmd.ExecuteNonQuery()
             sqlite_cmd.CommandText = "delete from HappyHour " & _
                                      "where ((HappyHour.id)=" & TabNr & ")"
-            Try : sqlite_cmd.ExecuteNonQuery() : Catch ex As Exception : End Try
+            sqlite_cmd.ExecuteNonQuery()
+            tr.Commit()
+            Catch ex As Exception
+                tr.Rollback()
+                MessageBox.Show(ex.Message)
+            End Try
 
             SQLconn1.Close()
             Call DeleteTXT()
