@@ -136,10 +136,13 @@ Public Class Frm01SelPersonTime
             sqlite_cmd.CommandText = "update StaffTime set ZeitOut ='" & Format(Now, "dd.MM.yyyy HH:mm:ss") & "' where rowid= " & AnwesendRec(0).Item("rowid") & ""
             Call CreateTXT()
             Try
-                ' A failed write is ignored and the greeting is still shown.
+                ' A failed write is shown, and the greeting is not.
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Call DeleteTXT()
+                SQLconn1.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
 
             Call DeleteTXT()
@@ -174,7 +177,10 @@ Public Class Frm01SelPersonTime
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Call DeleteTXT()
+                SQLconn1.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
 
             Call DeleteTXT()
