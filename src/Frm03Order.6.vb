@@ -81,8 +81,9 @@ Partial Public Class Frm03Order
     End Sub
 
     Private Sub ButtAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtAdd.Click
-        ' An empty entry is refused with the shared message dialog, and nothing else changes.
-        If LblPrice.Text = "" Then
+        ' An empty or unreadable entry is refused with the shared message dialog, and nothing else
+        ' changes.
+        If LblPrice.Text = "" Or Not IsNumeric(LblPrice.Text) Then
             Msg = "?? " & GetCaption(idLang, "price") & " ??"
             MsgOK = GetCaption(idLang, "b017")
             MsgFarbe = Color.Red
@@ -541,9 +542,9 @@ Partial Public Class Frm03Order
         LblLadyArt.Text = 1
 
         Call BarOrder()
-        ' An empty lNr after BarOrder stops the line from being added. ButLD1, ButLD2 and the fine
-        ' buttons add without this check.
-        If lNr.Text = "" Then Exit Sub
+        ' No hostess chosen in BarOrder stops the line from being added. ButLD1, ButLD2 and the
+        ' fine buttons add without this check.
+        If LblLadyName.Text = "" Then Exit Sub
 
         LblLadyAnz.Text = 1
         AddNewOrder()
