@@ -23,10 +23,15 @@ Partial Public Class Frm03Order
             Ausdruck = Len(ThaiOrder)
             ' The Thai text is cut at its own first slash, not at the position found in the
             ' English text.
-            Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
-            LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
-            Zub = Q1
-            LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
+            If InStr(1, ThaiOrder, "/") > 0 Then
+                Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
+                LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
+                Zub = Q1
+                LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
+            Else
+                LblThaiTxt.Text = ThaiOrder
+                LblThaiZub.Text = ""
+            End If
         Else
             LblEngTxt.Text = EnGOrder
             LblThaiTxt.Text = ThaiOrder
@@ -71,10 +76,15 @@ Partial Public Class Frm03Order
             Zub = L1
             LblEngZub.Text = Strings.Right(EnGOrder.ToString, Zub)
             Ausdruck = Len(ThaiOrder)
-            Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
-            LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
-            Zub = Q1
-            LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
+            If InStr(1, ThaiOrder, "/") > 0 Then
+                Q1 = Len(ThaiOrder) - Len(Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
+                LblThaiTxt.Text = Mid(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
+                Zub = Q1
+                LblThaiZub.Text = Strings.Right(ThaiOrder.ToString, Zub)
+            Else
+                LblThaiTxt.Text = ThaiOrder
+                LblThaiZub.Text = ""
+            End If
         Else
             LblEngTxt.Text = EnGOrder
             LblThaiTxt.Text = ThaiOrder
