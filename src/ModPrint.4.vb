@@ -169,7 +169,7 @@ Partial Module ModPrint
                                     Print1neu = Len(strTeil1) + 1
                                 Else
                                     strTeil1 = Mid(stringtoprint, 1, Txtlaenge30)
-                                    Print1neu = Len(strTeil1)
+                                    Print1neu = Len(strTeil1) + 1
                                 End If
                                 ' The rest is taken from the original text and capped at 100
                                 ' characters; anything beyond that is never printed.
@@ -407,7 +407,7 @@ Partial Module ModPrint
                                     kkint = Len(strTeil1) + 1
                                 Else
                                     strTeil1 = Left(stringtoprint, 25)
-                                    kkint = Len(strTeil1)
+                                    kkint = Len(strTeil1) + 1
                                 End If
                                 ' The second line is indented six spaces and capped at 50
                                 ' characters, so at most two lines are printed per item.
@@ -476,7 +476,7 @@ Partial Module ModPrint
                                 kkint = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Left(stringtoprint, 25)
-                                kkint = Len(strTeil1)
+                                kkint = Len(strTeil1) + 1
                             End If
                             strTeil2 = "      " & Mid(stringtoprint, kkint, 50)
                             e.Graphics.DrawString(strTeil1, Schrift, Brushes.Black, leftMargin, topMargin)
