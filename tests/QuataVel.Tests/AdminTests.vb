@@ -5,6 +5,7 @@ Public Class AdminTests
     <Fact>
     Public Sub BusinessSettingsAreSavedAndReadBack()
         StartWithBoss()
+        Mail = "info@test.example"
         Dim Said As String = ""
         AsBoss(Sub(a)
                    a.ButSetting.PerformClick()
@@ -15,7 +16,7 @@ Public Class AdminTests
                End Sub)
         Assert.Contains("F4", Said)
         Assert.Equal("USD 10", Curr & " " & ServCharge)
-        Assert.Equal("USD", Query("SELECT Curr FROM zOption").Rows(0)(0))
+        Assert.Equal("USD info@test.example", String.Join(" ", Query("SELECT Curr, email FROM zOption").Rows(0).ItemArray))
     End Sub
 
     <Fact>
@@ -172,14 +173,16 @@ Public Class AdminTests
                    a.ButHHnew.PerformClick()
                    a.TxtIdHH.Text = "1"
                    Raise(a.TxtIdHH, "OnLostFocus", EventArgs.Empty)
-                   a.TxtHHprice.Text = "2"
+                   a.TxtHHprice.Focus()
+                   a.TxtHHprice.Text = "2,5"
+                   Raise(a.TxtHHprice, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    a.ButHHsave.PerformClick()
                    a.CBfreitag.Checked = True
                    a.MTBvon.Text = "17:00"
                    a.MTBbis.Text = "19:00"
                    Press(a.ButHHtimeSave)
                End Sub)
-        Assert.Equal("1 Beer 2", String.Join(" ", HappyHT.Rows(0).ItemArray))
+        Assert.Equal("1 Beer 2.5", String.Join(" ", HappyHT.Rows(0).ItemArray))
         Assert.Equal("0 1 0 17:00 19:00 1", String.Join(" ", Query("SELECT day5, day6, day7, xfrom, [to], use FROM zOption").Rows(0).ItemArray))
         Assert.Equal("17:00 19:00", Format(HHvon, "HH:mm") & " " & Format(HHbis, "HH:mm"))
     End Sub

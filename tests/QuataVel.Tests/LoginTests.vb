@@ -76,6 +76,11 @@ Public Class LoginTests
         Dim Opened As String = ""
         WhenShown(Of Frm02SelectTable)(Sub(t)
                                            Opened = t.LPerson.Text
+                                           ' An empty group picked to move from offers no billing.
+                                           t.ButChangeTab.PerformClick()
+                                           WhenShown(Of FrmXmessage)(Sub(m) m.ButOnlyYes.PerformClick())
+                                           t.ButA.PerformClick()
+                                           Opened &= " " & t.ButBill.Visible
                                            t.ButBack.PerformClick()
                                        End Sub)
         WhenShown(Of Frm00selectPerson)(Sub(f)
@@ -85,7 +90,7 @@ Public Class LoginTests
                                         End Sub)
         Screens.Frm00selectPerson.ShowDialog()
         Rethrow()
-        Assert.Equal("Carl", Opened)
+        Assert.Equal("Carl False", Opened)
     End Sub
 End Class
 

@@ -44,7 +44,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub AnOpenOrderMovesToAnotherTableAndItsSalesListShows()
         StartWithMenu()
-        Dim Listed As Integer
+        Dim Listed, Shown As Integer
         AsCashier(Sub(t)
                       OrderOnTable1(t, Sub(o) Press(o.But1, o.ButAdd))
                       t.ButChangeTab.PerformClick()
@@ -53,6 +53,7 @@ Public Class ServiceTests
                       ClickCell(t.gEX, 1, 0)
                       t.ButB.PerformClick()
                       t.ButChangeTab.PerformClick()
+                      Shown = t.DBGridB.RowCount
                       ClickCell(t.gEX, 1, 0)
                       WhenShown(Of Frm02ShowSales)(Sub(l)
                                                        Listed = l.DGV1.RowCount
@@ -63,7 +64,7 @@ Public Class ServiceTests
                   End Sub)
         Dim Line = Sales().Rows(0)
         Assert.Equal("2 B", Line("tablename") & " " & Line("tablecolor"))
-        Assert.Equal(1, Listed)
+        Assert.Equal({1, 1}, {Shown, Listed})
     End Sub
 
     <Theory>
