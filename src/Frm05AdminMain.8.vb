@@ -368,7 +368,6 @@ Partial Public Class Frm05AdminMain
             If TxtIDdp.Text <> LblnewDP.Text Then
                 Dim tr As SQLiteTransaction = SQLconn1.BeginTransaction()
                 sqlite_cmd = SQLconn1.CreateCommand
-                sqlite_cmd.Transaction = tr
                 sqlite_cmd.CommandText = "delete from DrinkPerson where id = " & Val(LblnewDP.Text) & ""
                 CreateTXT()
                 Try

@@ -78,12 +78,6 @@ Namespace Global.System.Data.SQLite
             End Get
         End Property
 
-        Public WriteOnly Property Transaction As SQLiteTransaction
-            Set(value As SQLiteTransaction)
-                Inner.Transaction = value.Inner
-            End Set
-        End Property
-
         Public Function CreateParameter() As Native.SqliteParameter
             Return Inner.CreateParameter()
         End Function
