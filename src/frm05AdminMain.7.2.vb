@@ -29,12 +29,17 @@ Partial Public Class frm05AdminMain
                 CreateTXT()          '-------------------------------------- L O G g i n g ------------------------------------------------
                 SQLconn1.Open()
                 ' The item row, its ExtrPerItem rows (matched on ItemNr) and its HappyHour rows
-                ' (matched on id) are deleted one after another on the same open connection. Each
-                ' delete has its own Try, so a failure in one still lets the later ones run.
+                ' (matched on id) are deleted one after another on the same open connection. If the
+                ' item delete fails, nothing else is deleted. After that, each delete has its own
+                ' Try, so a failure in one still lets the later ones run.
                 sqlite_cmd.CommandText = "delete from Tab4 where ((Tab4.id)=" & Nr & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & Nr & ")"
                 Try
@@ -224,6 +229,10 @@ Partial Public Class frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & Nr & ")"
                 Try
@@ -395,6 +404,10 @@ Partial Public Class frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & Nr & ")"
                 Try
