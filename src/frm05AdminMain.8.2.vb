@@ -23,7 +23,7 @@ Partial Public Class frm05AdminMain
             .TxtIn.Text = 0
             .TxtOut.Text = 0
             .RBvat1.Checked = True
-            If ProgArt = "R" And frm05TabsEdit.lblTab.Text = "Tab2" Or frm05TabsEdit.lblTab.Text = "Tab3" Or frm05TabsEdit.lblTab.Text = "Tab4" Then
+            If ProgArt = "R" And (frm05TabsEdit.lblTab.Text = "Tab2" Or frm05TabsEdit.lblTab.Text = "Tab3" Or frm05TabsEdit.lblTab.Text = "Tab4") Then
                 .TxtAccount.Text = "Food"
                 .lblAccNr.Text = 0
             Else
@@ -224,6 +224,7 @@ Partial Public Class frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    ShowDbError(ex.Message)
                 End Try
 
                 SQLconn1.Close()
@@ -393,6 +394,10 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                ShowDbError(ex.Message)
+                Exit Sub
             End Try
             DeleteTXT()
         Else
@@ -404,6 +409,8 @@ Partial Public Class frm05AdminMain
                 sqlite_cmd = SQLconn1.CreateCommand
                 sqlite_cmd.CommandText = "delete from DrinkPerson where id = " & Val(lblnewDP.Text) & ""
                 CreateTXT()
+                Dim trans As SQLiteTransaction = SQLconn1.BeginTransaction()
+                sqlite_cmd.Transaction = trans
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
@@ -419,7 +426,13 @@ Partial Public Class frm05AdminMain
                 sqlite_cmd.Parameters.AddWithValue("@nameengl", Trim(txtSprache1.Text))
                 Try
                     sqlite_cmd.ExecuteNonQuery()
+                    trans.Commit()
                 Catch ex As Exception
+                    trans.Rollback()
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    ShowDbError(ex.Message)
+                    Exit Sub
                 End Try
                 DeleteTXT()
             Else                                                '       update DrinkPerson
@@ -436,6 +449,10 @@ Partial Public Class frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    ShowDbError(ex.Message)
+                    Exit Sub
                 End Try
                 DeleteTXT()
             End If
@@ -528,11 +545,19 @@ L0:
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            ShowDbError(ex.Message)
         End Try
         SQLconn1.Close()
         DeleteTXT()
         fillUserFelder()
         FillDayTime()
+    End Sub
+
+    Private Sub ShowDbError(ByVal text As String)
+        Msg = text
+        MsgOK = getCaption(idLang, "b017") 'ok
+        MsgFarbe = Color.Red
+        frmXmessage.ShowDialog()
     End Sub
 
 End Class
