@@ -171,7 +171,7 @@ Partial Public Class frm05AdminMain
         If e.KeyCode = Keys.Enter Then
 
             ' Normalises the entry to two decimals before focus moves to Save.
-            txtHHprice.Text = Format(Val(txtHHprice.Text), "0.00")
+            txtHHprice.Text = Format(Val(Replace(txtHHprice.Text, ",", ".")), "0.00")
             ButHHsave.Focus()
         End If
     End Sub
@@ -281,7 +281,13 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = getCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                frmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
         Else
@@ -297,6 +303,13 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = getCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                frmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
         End If
@@ -456,6 +469,7 @@ Partial Public Class frm05AdminMain
     End Sub
     Private Sub ButJes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButJes.Click
         Dim nr% = 0
+        Dim delErr$ = ""
 
         ' Holding Ctrl while clicking also empties RegNr, and the confirmation adds the billNr
         ' caption with 1.
@@ -483,6 +497,7 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
 
             DeleteTXT()
@@ -498,6 +513,7 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
 
             sqlite_cmd = SQLconn1.CreateCommand
@@ -505,12 +521,14 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
             sqlite_cmd = SQLconn1.CreateCommand
             sqlite_cmd.CommandText = "delete from StaffTime"
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
             DeleteTXT()
         Else
@@ -523,23 +541,33 @@ Partial Public Class frm05AdminMain
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
             sqlite_cmd = SQLconn1.CreateCommand
             sqlite_cmd.CommandText = "delete from PettyCash"
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
             sqlite_cmd = SQLconn1.CreateCommand
             sqlite_cmd.CommandText = "delete from StaffTime"
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                delErr = ex.Message
             End Try
             DeleteTXT()
         End If
         ' The connection is closed before compact runs.
         SQLconn1.Close()
+        If delErr <> "" Then
+            Msg = delErr
+            MsgOK = getCaption(idLang, "b017")
+            MsgFarbe = Color.Red
+            frmXmessage.ShowDialog()
+            Exit Sub
+        End If
         compact()
         ClearGBoxBackup()
         lblWait.Text = getCaption(idLang, "delDB2")
