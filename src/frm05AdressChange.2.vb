@@ -65,7 +65,7 @@ Public Class frm05AdressChange
             sqlite_cmd.Parameters.AddWithValue("@street", Street)
             sqlite_cmd.Parameters.AddWithValue("@plz", plz)
             sqlite_cmd.Parameters.AddWithValue("@ort", Ort)
-            sqlite_cmd.Parameters.AddWithValue("@email", TaxId)
+            sqlite_cmd.Parameters.AddWithValue("@email", Mail)
             sqlite_cmd.Parameters.AddWithValue("@telefon", Telefon)
             Try
                 ' The password has to be set before Open, or the encrypted database cannot be
@@ -73,7 +73,11 @@ Public Class frm05AdressChange
                 SQLconn5.SetPassword(DbPw)
                 SQLconn5.Open()
                 sqlite_cmd.ExecuteNonQuery()
-            Catch ex As Exception : End Try
+            Catch ex As Exception
+                SQLconn5.Close()
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             ' Close runs whether or not the update succeeded.
             SQLconn5.Close()
 
@@ -91,7 +95,12 @@ Public Class frm05AdressChange
             Try
                 SQLconn1.Open()
                 sqlite_cmd.ExecuteNonQuery()
-            Catch ex As Exception : End Try
+            Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             SQLconn1.Close()
 
             DeleteTXT()
