@@ -44,6 +44,7 @@ Public Class frm05Barfine
         print = "PrintSprache." & PrLayout
         'änderungen
         conn3.Open()
+        Try
         ' An empty box skips its update, so a caption cannot be cleared here and the stored text
         ' stays.
         If TBframe.Text <> "" Then
@@ -71,7 +72,9 @@ Public Class frm05Barfine
             Aenderung = Aenderung + 1
             Fine2 = TBfine2.Text
         End If
-        conn3.Close()
+        Finally
+            conn3.Close()
+        End Try
 
         'reload Language
         If Aenderung > 0 Then
