@@ -152,6 +152,9 @@ Public Class frm05Extr1
             Call GroupBoxDelete()
             Exit Sub
         End If
+        If DGVExtr1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         GroupBox1.Text = ButEdit.Text
         GroupBox1.Visible = True
         ' The original id is kept in lblnew, separate from txtID, so the save step can tell an
@@ -165,6 +168,9 @@ Public Class frm05Extr1
     Private Sub DGVExtr1_DoubleClick(sender As Object, e As EventArgs) Handles DGVExtr1.DoubleClick
         If GroupBox1.Visible Then
             Call GroupBoxDelete()
+            Exit Sub
+        End If
+        If DGVExtr1.CurrentRow Is Nothing Then
             Exit Sub
         End If
         GroupBox1.Text = ButEdit.Text
@@ -207,6 +213,10 @@ Public Class frm05Extr1
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                Msg = ex.Message
+                MsgOK = getCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                frmXmessage.ShowDialog()
             End Try
             SQLconn1.Close()
             Call DeleteTXT()
@@ -233,6 +243,10 @@ Public Class frm05Extr1
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                Msg = ex.Message
+                MsgOK = getCaption(idLang, "b017")
+                MsgFarbe = Color.Red
+                frmXmessage.ShowDialog()
             End Try
             SQLconn1.Close()
             Call DeleteTXT()
@@ -342,6 +356,7 @@ Public Class frm05Extr1
             MsgFarbe = Color.Blue
             frmXmessage.ShowDialog()
             txtID.Focus()
+            Exit Sub
         End If
         ' A missing name is copied from the other language. For example, only Langu2 "Cola" gives
         ' "Cola" for both. The entry is rejected only when both names are empty.
@@ -429,6 +444,10 @@ Public Class frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 ' Parameters are cleared because the shared sqlite_cmd is also used by the delete
@@ -447,6 +466,10 @@ Public Class frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 sqlite_cmd.Parameters.Clear()
@@ -464,6 +487,10 @@ Public Class frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 sqlite_cmd.Parameters.Clear()
@@ -480,6 +507,10 @@ Public Class frm05Extr1
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
                 End Try
                 SQLconn1.Close()
                 sqlite_cmd.Parameters.Clear()
