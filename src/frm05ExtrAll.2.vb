@@ -138,7 +138,7 @@ Public Class frm05ExtrAll
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Titel)
         End Try
         SQLconn1.Close()
         DeleteTXT()
@@ -222,7 +222,10 @@ Public Class frm05ExtrAll
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message, MsgBoxStyle.Critical, Titel)
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
@@ -240,7 +243,10 @@ Public Class frm05ExtrAll
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                SQLconn1.Close()
+                DeleteTXT()
+                MsgBox(ex.Message, MsgBoxStyle.Critical, Titel)
+                Exit Sub
             End Try
             SQLconn1.Close()
             DeleteTXT()
