@@ -21,6 +21,7 @@ Public Class frm05Logo
 
     Private Sub ButSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSearch.Click
         Dim stream As Stream = Nothing
+        Dim oldLogo As String = Logo
         frm01selectDatabase.c1.Title = getCaption(idLang, "b006") & " Logo"
         frm01selectDatabase.c1.InitialDirectory = OrtEigDat & "\FGSsoftware\POS"
         frm01selectDatabase.c1.Filter = "Pictures (*.bmp;*.jpg;*gif;*tif)|*.bmp;*.jpg;*.gif;*.tif"
@@ -70,7 +71,8 @@ Public Class frm05Logo
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
+                Logo = oldLogo
             End Try
 
             SQLconn1.Close()
@@ -87,13 +89,13 @@ Public Class frm05Logo
         SQLconn1.Open()
         Try
             sqlite_cmd.ExecuteNonQuery()
+            Logo = ""
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         SQLconn1.Close()
         DeleteTXT()
-        Logo = ""
         ShowLogo()
     End Sub
     Public Sub ShowLogo()
