@@ -432,6 +432,13 @@ Public Class frm05TabsEdit
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = ModFunctions.getCaption(idLang, "b017")
+                MsgFarbe = Color.Blue
+                frmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
 
@@ -450,6 +457,13 @@ Public Class frm05TabsEdit
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                DeleteTXT()
+                SQLconn1.Close()
+                Msg = ex.Message
+                MsgOK = ModFunctions.getCaption(idLang, "b017")
+                MsgFarbe = Color.Blue
+                frmXmessage.ShowDialog()
+                Exit Sub
             End Try
             DeleteTXT()
 
@@ -487,9 +501,9 @@ Public Class frm05TabsEdit
     Private Sub ButExtr2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButExtr2.Click
         frm05ExtrAll.lblNum.Text = txtID.Text
         If idLang = "th" Then
-            frm05ExtrAll.lblText.Text = TxtName1.Text
-        Else
             frm05ExtrAll.lblText.Text = TxtName2.Text
+        Else
+            frm05ExtrAll.lblText.Text = TxtName1.Text
         End If
         frm05ExtrAll.ShowDialog()
     End Sub
