@@ -32,7 +32,7 @@ Public Class frm05Tisch
 
     Private Sub ButTableSave_Click(sender As System.Object, e As System.EventArgs) Handles ButTableSave.Click
         ' An empty name leaves the stored name unchanged.
-        If TxtTable.Text = "" Then Exit Sub
+        If Trim(TxtTable.Text) = "" Then Exit Sub
 
         sqlite_cmd = SQLconn1.CreateCommand
         sqlite_cmd.CommandText = "Update TischNr set Name = @name where GridBez  = @gridBez"
@@ -44,11 +44,14 @@ Public Class frm05Tisch
 
         Try
 
-            ' A failed update is ignored, and the dialog still closes and reloads both table
-            ' lists.
+            ' A failed update is reported, and the dialog stays open without reloading the
+            ' table lists.
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            SQLconn1.Close()
+            DeleteTXT()
+            Exit Sub
         End Try
 
         SQLconn1.Close()
