@@ -283,7 +283,13 @@ Public Class frm05User
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
+                    Exit Sub
                 End Try
                 SQLconn1.Close()
                 DeleteTXT()
@@ -311,6 +317,13 @@ Public Class frm05User
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
+                    Msg = ex.Message
+                    MsgOK = getCaption(idLang, "b017")
+                    MsgFarbe = Color.Red
+                    frmXmessage.ShowDialog()
+                    Exit Sub
                 End Try
 
                 SQLconn1.Close()
