@@ -224,8 +224,11 @@ Public Class frm09Port
                 & "where ((PriPort.PrID)=" & Val(lblID.Text) & ")"
         End If
         conn3.Open()
-        cmd.ExecuteNonQuery()
-        conn3.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            conn3.Close()
+        End Try
         cmd.Parameters.Clear()
         ' Reloads PrinterT before refilling the grid so the saved values show.
         FillPrinter()
