@@ -145,7 +145,10 @@ Public Class frmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            DeleteTXT()
+            SQLconn1.Close()
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         DeleteTXT()
         SQLconn1.Close()
@@ -160,7 +163,9 @@ Public Class frmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch Exc As Exception
-
+            SQLconn4.Close()
+            MsgBox(Exc.Message)
+            Exit Sub
         End Try
         SQLconn4.Close()
 
@@ -218,7 +223,11 @@ Public Class frmPrint20
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch Exc As Exception
-
+                DeleteTXT()
+                sqlR.Close()
+                SQLconn1.Close()
+                MsgBox(Exc.Message)
+                Exit Sub
             End Try
             DeleteTXT()
             sqlR.Close()
@@ -233,7 +242,9 @@ Public Class frmPrint20
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch Exc As Exception
-
+                SQLconn2.Close()
+                MsgBox(Exc.Message)
+                Exit Sub
             End Try
             SQLconn2.Close()
         End If
@@ -247,7 +258,9 @@ Public Class frmPrint20
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch Exc As Exception
-
+            SQLconn4.Close()
+            MsgBox(Exc.Message)
+            Exit Sub
         End Try
         SQLconn4.Close()
 
@@ -320,9 +333,10 @@ Public Class frmPrint20
         PrinterR = PrinterT.Rows(6)
         PrLayout = PrinterR.Item("PriLayout").ToString
 
-        ' Every call attaches ShowPrintBill again, so PRI collects one handler per call. The
-        ' Printed flag lets only the first handler draw a page; the others see Printed = 1 and
-        ' skip to ResizeMich.
+        ' ShowPrintBill is detached before it is attached, so PRI keeps a single handler. The
+        ' Printed flag lets it draw a page only while Printed = 0; otherwise it skips to
+        ' ResizeMich.
+        RemoveHandler PRI.PrintPage, AddressOf ShowPrintBill
         AddHandler PRI.PrintPage, AddressOf ShowPrintBill
 
         PPC1.Document = PRI
@@ -387,6 +401,7 @@ Public Class frmPrint20
                 Dim ptLogo As New Point(((L2 + 17 - w) / 2), e.PageBounds.Top + 10)
                 Dim orig As New Rectangle(ptLogo.X, ptLogo.Y, w, CInt(w * ImgR))
                 e.Graphics.DrawImage(imgLogo, orig)
+                imgLogo.Dispose()
                 fHeight = h
                 ' L1 restarts just below the logo, measured from the page top. fHeight briefly
                 ' holds the logo height and is reset with the next font.
@@ -402,7 +417,9 @@ Public Class frmPrint20
             Try
                 sqlR = sqlite_cmd.ExecuteReader()
             Catch ex As Exception
-
+                SQLconn4.Close()
+                e.Cancel = True
+                Exit Sub
             End Try
             sqlR.Read()
             ' With no row, the header fields stay empty and all rates stay 0. The receipt then
@@ -506,7 +523,7 @@ Public Class frmPrint20
                                 strTeil = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Microsoft.VisualBasic.Left(strText, 25)
-                                strTeil = Len(strTeil1)
+                                strTeil = Len(strTeil1) + 1
                             End If
                             strTeil2 = "      " + Mid(strText, strTeil, 50)
                             e.Graphics.DrawString(strTeil1, fFont, Brushes.Black, L0, L1)
@@ -802,6 +819,7 @@ Public Class frmPrint20
         PrLangu = (PrinterR.Item("MenuNo"))
         PriBill.DocumentName = Prtxt
         '---------------------------
+        RemoveHandler PriBill.PrintPage, AddressOf PRIbill_PrintpagePaper
         AddHandler PriBill.PrintPage, AddressOf PRIbill_PrintpagePaper
         dlg.Document = PriBill
         With PrintBill1
@@ -862,8 +880,9 @@ Public Class frmPrint20
                 Dim ptLogo As New Point((L2 - w) / 2, L1)
                 Dim orig As New Rectangle(ptLogo.X, ptLogo.Y, w, CInt(w * ImgR))
                 e.Graphics.DrawImage(imgLogo, orig)
+                imgLogo.Dispose()
                 fHeight = h
-                L1 = fHeight + LinHei
+                L1 = L1 + fHeight + LinHei
             End If
             '-----------------------------------------------------------
 
@@ -874,7 +893,9 @@ Public Class frmPrint20
             Try
                 sqlR = sqlite_cmd.ExecuteReader()
             Catch ex As Exception
-
+                SQLconn4.Close()
+                e.Cancel = True
+                Exit Sub
             End Try
             sqlR.Read()
             If sqlR.HasRows Then
@@ -963,7 +984,7 @@ Public Class frmPrint20
                                 strTeil = Len(strTeil1) + 1
                             Else
                                 strTeil1 = Microsoft.VisualBasic.Left(strText, 25)
-                                strTeil = Len(strTeil1)
+                                strTeil = Len(strTeil1) + 1
                             End If
                             strTeil2 = "      " + Mid(strText, strTeil, 50)
                             e.Graphics.DrawString(strTeil1, fFont, Brushes.Black, L0, L1)
