@@ -99,7 +99,7 @@ Module modLimit
             If IsNothing(Mydatabase1) = True Then Mydatabase1 = ""
             If Mydatabase1 = "" Or Strings.Right(Mydatabase1, 3) <> "Rdb" Or Dir(Mydatabase1) = "" Then
                 Cpath()
-                Dim G As Integer = Len(ph) - 14
+                Dim G As Integer = Math.Max(Len(ph) - 14, 0)
                 Dim B$ = Mid(ph, 1, G) & "Container.Rdb"
                 If File.Exists(B) = True Then
 
@@ -149,6 +149,7 @@ Module modLimit
         Frm00ProgressBar.Close()
         Cursor.Current = Cursors.Default
         Frm00selectPerson.ShowDialog()
+        GC.KeepAlive(m)
     End Sub
     Sub DataFind()
         sqlite_cmd = SQLconn5.CreateCommand
