@@ -49,10 +49,11 @@ Partial Module ModPrint
                 Dim imgRect As New Rectangle(relImgTopLeft.X, relImgTopLeft.Y, imgWidth, CInt(imgWidth * aspectRatio))
                 e.Graphics.DrawImage(logoImage, imgRect)
                 linHoehe = imgHeight
-                ' Text below the logo starts at the scaled image height plus one line of the base
-                ' font.
-                StartY = linHoehe + linHoeheInt
+                ' Text below the logo starts one line of the base font below the bottom of the
+                ' scaled image.
+                StartY = StartY + linHoehe + linHoeheInt
             End With
+            logoImage.Dispose()
 
         End If
 
@@ -62,21 +63,24 @@ Partial Module ModPrint
         sqlite_cmd.Parameters.AddWithValue("@billNr", Billnummer)
 
         SQLconn1.Open()
-        sqlR = sqlite_cmd.ExecuteReader()
-        ' When no sales row matches the bill number, the rates stay 0 and the texts stay empty, so
-        ' the discount, service and local tax lines are left out.
-        sqlR.Read()
-        If (sqlR.HasRows() = True) Then
-            PromPerc = sqlR.Item("PromPerc")
-            localTax = sqlR.Item("local")
-            serviceProz = sqlR.Item("service")
-            billDatTime = sqlR.Item("billDatTime").ToString
-            tableName = sqlR.Item("tablename").ToString
-            tableColor = sqlR.Item("tablecolor").ToString
-            cashierName = sqlR.Item("Cashier").ToString
-            sqlR.Close()
-        End If
-        SQLconn1.Close()
+        Try
+            sqlR = sqlite_cmd.ExecuteReader()
+            ' When no sales row matches the bill number, the rates stay 0 and the texts stay empty, so
+            ' the discount, service and local tax lines are left out.
+            sqlR.Read()
+            If (sqlR.HasRows() = True) Then
+                PromPerc = sqlR.Item("PromPerc")
+                localTax = sqlR.Item("local")
+                serviceProz = sqlR.Item("service")
+                billDatTime = sqlR.Item("billDatTime").ToString
+                tableName = sqlR.Item("tablename").ToString
+                tableColor = sqlR.Item("tablecolor").ToString
+                cashierName = sqlR.Item("Cashier").ToString
+            End If
+        Finally
+            If sqlR IsNot Nothing Then sqlR.Close()
+            SQLconn1.Close()
+        End Try
 
         'Die Kopfdaten Kunde etc
 
@@ -164,7 +168,7 @@ Partial Module ModPrint
                             ilen = Len(strTeil1) + 1
                         Else
                             strTeil1 = Left(txtOut, 25)
-                            ilen = Len(strTeil1)
+                            ilen = Len(strTeil1) + 1
                         End If
                         strTeil2 = "      " & Mid(txtOut, ilen, 50)
                         e.Graphics.DrawString(strTeil1, fBase, Brushes.Black, StartX, StartY)
