@@ -494,6 +494,9 @@ L0:
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            Msg = ex.Message
+            MsgOK = GetCaption(idLang, "b017") : MsgFarbe = Color.Red
+            FrmXmessage.ShowDialog()
         End Try
         SQLconn1.Close()
         DeleteTXT()
