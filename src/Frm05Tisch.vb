@@ -47,7 +47,7 @@ Public Class Frm05Tisch
         '----- Call procedures
 
         '--- Check Table nr "Name"
-        If TxtTable.Text = "" Then Exit Sub
+        If Trim(TxtTable.Text) = "" Then Exit Sub
 
         '--- [DB] - Save
         sqlite_cmd = SQLconn1.CreateCommand
@@ -58,10 +58,17 @@ Public Class Frm05Tisch
 
         CreateTXT()
         SQLconn1.Open()
-        ' Any update error is discarded; the window still closes and both lists are refilled.
+        ' An update error is shown, and the window stays open without refilling the lists.
         Try
             sqlite_cmd.ExecuteNonQuery()
         Catch ex As Exception
+            SQLconn1.Close()
+            DeleteTXT()
+            Msg = ex.Message
+            MsgOK = GetCaption(idLang, "b017")
+            MsgFarbe = Color.Red
+            FrmXmessage.ShowDialog()
+            Exit Sub
         End Try
 
         SQLconn1.Close()
