@@ -388,11 +388,11 @@ Public Class Frm05TabsEdit
     Private Sub ButExtr2_Click(sender As Object, e As EventArgs) Handles ButExtr2.Click
 
         Frm05ExtrAll.LblNum.Text = TxtID.Text
-        ' The extras form receives the item number and name1 under Thai, name2 otherwise.
+        ' The extras form receives the item number and the Thai name2 under Thai, name1 otherwise.
         If idLang = "th" Then
-            Frm05ExtrAll.LblText.Text = TxtName1.Text
-        Else
             Frm05ExtrAll.LblText.Text = TxtName2.Text
+        Else
+            Frm05ExtrAll.LblText.Text = TxtName1.Text
         End If
         Frm05ExtrAll.ShowDialog()
 
