@@ -900,7 +900,7 @@ Public Class FrmPrint20
                 Dim r01 As New Rectangle(p01.X, p01.Y, Bneu01, Bneu01 * verhaeltnis)
                 e.Graphics.DrawImage(i01, r01)
                 i1.Dispose()
-                Zeilenabstand = Hneu01 : YPos = Zeilenabstand + iw
+                Zeilenabstand = Hneu01 : YPos = YPos + Zeilenabstand + iw
             End If
 
             sqlite_cmd = SQLconn4.CreateCommand
