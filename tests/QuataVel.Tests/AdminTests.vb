@@ -97,15 +97,20 @@ Public Class AdminTests
     <Fact>
     Public Sub ARenamedTableShowsOnTheTableScreen()
         StartWithBoss()
+        Dim AfterBlank As Object = Nothing
         AsBoss(Sub(a)
                    a.ButTable.PerformClick()
                    WhenShown(Of Frm05Tisch)(Sub(t)
+                                                t.TxtTable.Text = "   "
+                                                Press(t.ButTableSave)
+                                                AfterBlank = Query("SELECT Name FROM TischNr WHERE tabNr = 1").Rows(0)(0)
                                                 t.TxtTable.Text = "Garden"
                                                 Press(t.ButTableSave)
                                             End Sub)
                    ClickCell(a.DGVtable, 0, 1)
                    a.ButTableEdit.PerformClick()
                End Sub)
+        Assert.Equal("1", AfterBlank)
         Assert.Equal("Garden", TableT.Rows(0)("Name"))
         Assert.Equal("Garden", Query("SELECT Name FROM TischNr WHERE tabNr = 1").Rows(0)(0))
     End Sub
