@@ -517,8 +517,7 @@ Public Class Frm05TabsEdit
                 FrmXmessage.ShowDialog()
                 Exit Sub
             End Try
-            ' DeleteTXT runs whether or not the command succeeded, because the command's exception
-            ' is caught just above.
+            ' DeleteTXT runs here after a successful command; on an error the catch above runs it.
             DeleteTXT()
 
         Else    'Update
