@@ -5,7 +5,7 @@
 -- Statements in the code:
 --   modLimit.Main            SELECT lang FROM tlang                (first row -> idLang)
 --   Frm00selectPerson /
---   Frm05AdminMain.13        update tlang set lang= @lang          (no WHERE: all rows)
+--   Frm05AdminMain.Reports16To21AndExit  update tlang set lang= @lang          (no WHERE: all rows)
 --   ModOpenDB.FillLangu      Select id, <Mid(idLang,1,2)> from Sprache
 -- GetCaption(idLang, id) then does LT.Rows.Find(id) (DataTable, case-INsensitive) and returns
 -- the column named idLang; an id that is missing throws (NullReferenceException), a NULL text
@@ -21,8 +21,9 @@ CREATE TABLE tlang (
 );
 INSERT INTO tlang (lang) VALUES ('en');
 
--- Language codes the program can select (Frm05ChangeLangu; Frm03Order.7/.8 switch to 'th'
--- temporarily to build sellTxt):  th en de it fr es pt tr nr sv ru sr nl ar cn kr jp
+-- Language codes the program can select (Frm05ChangeLangu; Frm03Order.StartWaitAndQuantity and
+-- Frm03Order.StartWaitAndClose switch to 'th' temporarily to build sellTxt):
+--   th en de it fr es pt tr nr sv ru sr nl ar cn kr jp
 -- id compared case-insensitively by the DataTable (billNr/billnr, Kz1/kz1, Serv/serv are
 -- the same row) -> COLLATE NOCASE keeps SQLite consistent with that.
 CREATE TABLE Sprache (
