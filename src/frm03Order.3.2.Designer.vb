@@ -1,4 +1,0 @@
-Partial Class frm03Order
-    Inherits System.Windows.Forms.Form
-
-End Class

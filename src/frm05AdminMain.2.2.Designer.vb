@@ -1,4 +1,0 @@
-Partial Class frm05AdminMain
-    Inherits System.Windows.Forms.Form
-
-End Class
