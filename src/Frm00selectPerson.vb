@@ -545,7 +545,7 @@ Public Class Frm00selectPerson
     Private Sub ScanPorts()
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Application.DoEvents()
-        Debug.WriteLine("Scan Ports: Addimat USB 2 Waiter Lock (serial)")
+        Debug.WriteLine("Scan Ports: " & VirtualComPort.Addimat_UsbDeviceName)
         Dim Laenge As Integer
         Dim Ports As String = vcp.GetConnectedWaiterLockPorts()
         Debug.WriteLine("Scan Ports: " & Ports)
@@ -610,7 +610,7 @@ Public Class Frm00selectPerson
         AddiLogin()
     End Sub
 
-    Private Sub Timer2_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Try
             ' Exceptions are only logged, so a failed poll does not escape the tick handler and
             ' later ticks keep polling.

@@ -8,8 +8,7 @@ Public Class Frm02ShowSales
         CaptionX(Me)
         Dim view As New DataView(SalesT)
         view.RowFilter = "tablename = '" & Replace(TBname, "'", "''") & "' AND tablecolor = '" & Replace(TBcolor, "'", "''") & "'"
-        Dim Lines As DataTable = view.ToTable(False, "time", "servicename", "sellNR", If(idLang = "th", "sellTxt", "sellTxt2"), "sellprice")
-        DGV1.DataSource = Lines
+        DGV1.DataSource = view.ToTable(False, "time", "servicename", "sellNR", If(idLang = "th", "sellTxt", "sellTxt2"), "sellprice")
     End Sub
 
     Private Sub ButClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButClose.Click

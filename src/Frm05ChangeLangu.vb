@@ -9,7 +9,7 @@ Public Class Frm05ChangeLangu
     ''' name, so a lookup by the designer name "Frm05ChangeLangu" will not match once the form has
     ''' loaded.
     ''' </summary>
-    Private Sub _01ChangeLangu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm05ChangeLangu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = Titel
         Me.Name = Application.ProductName
     End Sub

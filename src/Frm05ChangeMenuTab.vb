@@ -121,7 +121,7 @@ Public Class Frm05ChangeMenuTab
     End Sub
 
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Closing here also runs the FormClosed handler, which may restart Timer2.
         Frm05AdminMain.ChangeLang()
         Me.Close()

@@ -10,7 +10,7 @@ Public Class FrmXcalculator
     ''' LblBez.Text picks the mode before the form loads: "K" guest count, "D" discount percent, "R"
     ''' bill number. Any other value keeps the designer layout and only clears the display.
     ''' </summary>
-    Private Sub Frm04PromPerc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmXcalculator_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If LblBez.Text = "K" Then
             ' The comma key shows the decimal separator itself, so BtKomma_Click appends it and
             ' its duplicate check looks for the same text.
