@@ -128,7 +128,7 @@ Public Class Frm01SelPersonTime
         If DGV1.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Color.Red Then
             UZTRec = New DataView(UAnwesendT)
             ' Lookup is by name and only the first match is used.
-            UZTRec.RowFilter = "ZeitName = '" & DGV1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value & "'"
+            UZTRec.RowFilter = "ZeitName = '" & Replace(DGV1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, "'", "''") & "'"
             AnwesendRec = UZTRec
             sqlite_cmd = SQLconn1.CreateCommand
 
@@ -164,7 +164,7 @@ Public Class Frm01SelPersonTime
             TimerUnload.Enabled = True
         Else
             UZTRec = New DataView(UZT)
-            UZTRec.RowFilter = "Zeitname = '" & DGV1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value & "'"
+            UZTRec.RowFilter = "Zeitname = '" & Replace(DGV1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, "'", "''") & "'"
             AnwesendRec = UZTRec
             sqlite_cmd = SQLconn1.CreateCommand
 

@@ -171,6 +171,18 @@ Public Class StaffTimeTests
         sqlR.Close()
         SQLconn1.Close()
     End Sub
+
+    <Fact>
+    Public Sub AHostessWithAnApostropheInHerNameClocksInAndOut()
+        StartWithBoss()
+        Execute("INSERT INTO DrinkPerson (id, namethai, nameengl, TimeRec) VALUES (1, @p0, @p0, 1)", "Ann's")
+        FillUsers()
+        ClockInOrOut(1)
+        ClockInOrOut(1)
+        Dim Rows = Query("SELECT ZeitName, ZeitOut FROM StaffTime")
+        Assert.Equal("Ann's", Rows.Rows.Cast(Of DataRow).Single()("ZeitName"))
+        Assert.NotEqual("", Rows.Rows(0)("ZeitOut"))
+    End Sub
 End Class
 
 Public Class LanguageAndLicenceTests

@@ -202,10 +202,10 @@ Friend Module Program
         Next
     End Sub
 
-    ''' <summary>The first person of the staff-time screen clocks in or out, from the person screen.</summary>
-    Public Sub ClockInOrOut()
+    ''' <summary>The person in the given column of the staff-time screen's first row clocks in or out, from the person screen.</summary>
+    Public Sub ClockInOrOut(Optional column As Integer = 0)
         WhenShown(Of Frm01SelPersonTime)(Sub(t)
-                                             ClickCell(t.DGV1, 0, 0)
+                                             ClickCell(t.DGV1, 0, column)
                                              t.BtCancel.PerformClick()
                                          End Sub)
         WhenShown(Of Frm00selectPerson)(Sub(f)
