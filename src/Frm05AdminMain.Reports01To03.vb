@@ -97,7 +97,7 @@ Partial Public Class Frm05AdminMain
         ' The end picker is reset to ZeitW, and RepEnd is also set directly in case the picker
         ' already showed that date.
         GetSchichtw()
-        DateTimePicker2.Text = ZeitW
+        DateTimePicker2.Text = ZeitW.Date
         RepEnd = CType(GetGlobalDate(ZeitW).ToString, Integer)
 
 
@@ -132,12 +132,12 @@ Partial Public Class Frm05AdminMain
 
         ' The start picker is set before it is hidden. The end picker is set last so that its
         ' handler copies the date across.
-        DateTimePicker1.Text = ZeitW
+        DateTimePicker1.Text = ZeitW.Date
         LblDateRange.Visible = False
         Lblfrom.Visible = False
         DateTimePicker1.Visible = False
         LblTo.Visible = False
-        DateTimePicker2.Text = ZeitW
+        DateTimePicker2.Text = ZeitW.Date
     End Sub
     Private Sub RBThisMonth_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBThisMonth.CheckedChanged
         LblDateRange.Visible = True
@@ -146,7 +146,7 @@ Partial Public Class Frm05AdminMain
         LblTo.Visible = True
         DateTimePicker1.Text = GetFirstDayOfMonth(Now)
         GetSchichtw()
-        DateTimePicker2.Text = ZeitW
+        DateTimePicker2.Text = ZeitW.Date
     End Sub
     Private Sub RBLastMonth_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBLastMonth.CheckedChanged
         LblDateRange.Visible = True

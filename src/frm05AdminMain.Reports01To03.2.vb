@@ -118,14 +118,14 @@ Partial Public Class frm05AdminMain
 
         getSchichtw()
         ' Both pickers get ZeitW after getSchichtw() has run, so start and end are the same day.
-        DateTimePicker1.Text = ZeitW
+        DateTimePicker1.Text = ZeitW.Date
         lblDateRange.Visible = False
         lblfrom.Visible = False
         DateTimePicker1.Visible = False
         lblTo.Visible = False
 
         ' date invisible
-        DateTimePicker2.Text = ZeitW
+        DateTimePicker2.Text = ZeitW.Date
 
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class frm05AdminMain
         DateTimePicker1.Text = GetFirstDayOfMonth(Now)
 
         getSchichtw()
-        DateTimePicker2.Text = ZeitW
+        DateTimePicker2.Text = ZeitW.Date
 
 
     End Sub
