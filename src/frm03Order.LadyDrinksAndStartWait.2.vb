@@ -314,9 +314,14 @@ Partial Public Class frm03Order
             lblEngZub.Text = Microsoft.VisualBasic.Right(EngOrder.ToString, myZubaEngOrder)
             Dim mylenThaiOrder, myZubaThaiOrder As String
             mylenThaiOrder = Len(ThaiOrder)
-            myZubaThaiOrder = Len(ThaiOrder) - Len(Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
-            lblThaiTxt.Text = Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
-            lblThaiZub.Text = Microsoft.VisualBasic.Right(ThaiOrder.ToString, myZubaThaiOrder)
+            If InStr(1, ThaiOrder, "/") > 0 Then
+                myZubaThaiOrder = Len(ThaiOrder) - Len(Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1))
+                lblThaiTxt.Text = Mid$(ThaiOrder, 1, InStr(1, ThaiOrder, "/") - 1)
+                lblThaiZub.Text = Microsoft.VisualBasic.Right(ThaiOrder.ToString, myZubaThaiOrder)
+            Else
+                lblThaiTxt.Text = ThaiOrder
+                lblThaiZub.Text = ""
+            End If
         Else
             lblEngTxt.Text = EngOrder
             lblThaiTxt.Text = ThaiOrder
