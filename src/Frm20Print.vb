@@ -1605,6 +1605,7 @@ closingbill:
                 Dim iMax0 As Integer = dv0.Count
                 I = 0
                 If iMax0 > 0 Then
+                    Sum = SumTotal - VatT.Compute("Sum(STEU)", "") 'VAT already in the turnover
                     For ix As Integer = 0 To iMax0 - 1
                         MyFont = New Font("Microsoft Sans Serif", 10, FontStyle.Regular)
                         MyFontHeight = MyFont.GetHeight(e.Graphics) 'as Fontheight
@@ -2068,6 +2069,7 @@ closingpageday:
                 Dim iMax0 As Integer = dv0.Count
                 I = 0
                 If iMax0 > 0 Then
+                    Sum = SumTotal - VatT.Compute("Sum(STEU)", "") 'VAT already in the turnover
                     For ix As Integer = 0 To iMax0 - 1
                         MyFont = New Font("Microsoft Sans Serif", 10, FontStyle.Regular)
                         MyFontHeight = MyFont.GetHeight(e.Graphics) 'as Fontheight

@@ -251,8 +251,8 @@ Partial Module ModPrint
         myheight = myfont.GetHeight(e.Graphics)
         loeschen1 = GetCaptionPr(PrLayout, "Bill_Total") & " " & GetCaptionPr(PrLayout, "Bill_Umsatz")
         e.Graphics.DrawString(loeschen1, myfont, System.Drawing.Brushes.Black, e.MarginBounds.Left, PosY)
-        ' SumVatIn starts at the day's turnover. Only the VatInc = 1 branch adds each rate's STEU
-        ' to it; every other path prints it unchanged.
+        ' SumVatIn starts at the day's turnover. Only the VatInc = 1 branch changes it: it starts
+        ' again from the net and adds each rate's STEU back; every other path prints it unchanged.
         Dim SumVatIn As Double = SumCashier
         loeschen1 = Format(SumCashier, "#,##0.00 " & Curr)
         e.Graphics.DrawString(loeschen1, myfont, System.Drawing.Brushes.Black, n1, PosY, sf1)
@@ -329,6 +329,8 @@ Partial Module ModPrint
                 n4 = 0
 
                 If n2 > 0 Then
+                    ' The VatInc 1 queries above already add the VAT to the turnover.
+                    SumVatIn = SumCashier - VatT.Compute("Sum(STEU)", "")
                     For n As Integer = 0 To n2 - 1
 
                         myfont = New Font("Microsoft Sans Serif", 10)

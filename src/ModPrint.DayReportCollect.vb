@@ -348,6 +348,8 @@ Partial Module ModPrint
                 ' With VatInc 1 and no VAT rows, the jump skips the sum line and goes straight to
                 ' the footer.
                 If rowcash > 0 Then
+                    ' The VatInc 1 queries above already add the VAT to the turnover.
+                    sumVat = paywithTotal - VatT.Compute("Sum(STEU)", "")
                     Do While rowcash > 0
                         Fparagraph = New Font("Microsoft Sans Serif", 10)
                         hText = Fparagraph.GetHeight(e.Graphics)
@@ -357,8 +359,8 @@ Partial Module ModPrint
                         e.Graphics.DrawString(txt, Fparagraph, Brushes.Black, myWidth, mY, right_format)
                         mY = mY + hText
 
-                        ' sumVat starts as the turnover, set after the cashier loop, and each
-                        ' rate's STEU is added to it before the sum is printed.
+                        ' sumVat starts as the net of the turnover, set above, and each rate's
+                        ' STEU is added to it before the sum is printed.
                         sumVat += dvLay(rowindex)("STEU")
                         rowindex = rowindex + 1
                         rowcash -= 1
