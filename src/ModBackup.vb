@@ -389,6 +389,8 @@ Module ModBackup
         sqlite_cmd.ExecuteNonQuery()
         sqlite_cmd.CommandText = "INSERT INTO BackDB.zOption SELECT * FROM zOption"
         sqlite_cmd.ExecuteNonQuery()
+        sqlite_cmd.CommandText = "INSERT INTO BackDB.Customer SELECT * FROM Customer"
+        sqlite_cmd.ExecuteNonQuery()
         ' This sets Step on every zOption row just copied into the backup. The live zOption is
         ' left unchanged.
         If VArt = "F" Then

@@ -76,6 +76,7 @@ Public Class ReportTests
         Dim Said As New List(Of String)
         Dim NewPeriodOffered As Boolean = True
         AfterASaleOnTheReportPage(Sub(a)
+                                      Execute("INSERT INTO Customer (CUid, CUname1) VALUES (1, 'Miller')")
                                       ChooseFolder(Folder)
                                       WhenShown(Of FrmXmessage)(Sub(m)
                                                                     Said.Add(m.LblTop.Text)
@@ -90,6 +91,7 @@ Public Class ReportTests
         Assert.False(NewPeriodOffered)
         Dim Copy = Directory.GetFiles(Folder, "Restaurant.Rdb", SearchOption.AllDirectories).Single()
         Assert.Contains("_FGSbackup", Copy)
+        Assert.Equal("Miller", Query("SELECT CUname1 FROM Customer", Copy).Rows(0)(0))
         Dim Export = Directory.GetFiles(Folder, "*(Rest).mdb").Single()
         Dim Rows = Query("SELECT sellTxt, sellprice FROM salesData ORDER BY ID", Export)
         Assert.Equal({"Beer 3.5", "Soup 5", "Beer 3.5"}, Rows.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
