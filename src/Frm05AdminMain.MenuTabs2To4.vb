@@ -164,14 +164,17 @@ Partial Public Class Frm05AdminMain
                 Call CreateTXT()
                 SQLconn1.Open()
                 ' The item row, its extras (ExtrPerItem.ItemNr) and its happy-hour entry
-                ' (HappyHour.id) are deleted by the same id. Each delete has its own Try, so a
-                ' failure in one still lets the later ones run, and the connection is still
-                ' closed.
+                ' (HappyHour.id) are deleted by the same id. If the item stays, so do they. After
+                ' it, each delete has its own Try, so a failure in one still lets the later one
+                ' run, and the connection is still closed.
                 sqlite_cmd.CommandText = "delete from Tab2 where ((Tab2.id)=" & DeleteID & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    Call DeleteTXT()
                     MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & DeleteID & ")"
                 Try
@@ -341,7 +344,10 @@ Partial Public Class Frm05AdminMain
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    Call DeleteTXT()
                     MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & DeleteID & ")"
                 Try

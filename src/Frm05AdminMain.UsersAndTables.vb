@@ -532,14 +532,17 @@ Partial Public Class Frm05AdminMain
                 CreateTXT()
                 SQLconn1.Open()
                 ' The item is removed first, then its ExtrPerItem rows and its HappyHour row, all
-                ' keyed by the same id. Each statement has its own Try, so one failure does not
-                ' stop the others and the connection is still closed. Only the first failure is
-                ' reported.
+                ' keyed by the same id. If the item stays, so do they. After it, each statement has
+                ' its own Try, so one failure does not stop the other and the connection is still
+                ' closed. Only the first failure is reported.
                 sqlite_cmd.CommandText = "delete from Tab1 where ((Tab1.id)=" & ArtNr & ")"
                 Try
                     sqlite_cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    SQLconn1.Close()
+                    DeleteTXT()
                     MsgBox("Delete not possible")
+                    Exit Sub
                 End Try
                 sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & ArtNr & ")"
                 Try

@@ -544,12 +544,16 @@ Partial Public Class frm05AdminMain
             CreateTXT()
             SQLconn1.Open()
             ' Deleting an item also removes its ExtrPerItem rows (by ItemNr) and its HappyHour row
-            ' with the same id. Only this first delete reports a failure.
+            ' with the same id. Only this first delete reports a failure, and then the others do
+            ' not run.
             sqlite_cmd.CommandText = "delete from Tab1 where ((Tab1.id)=" & DVZahl & ")"
             Try
                 sqlite_cmd.ExecuteNonQuery()
             Catch ex As Exception
+                SQLconn1.Close()
+                DeleteTXT()
                 MsgBox("Delete not possible")
+                Exit Sub
             End Try
             sqlite_cmd.CommandText = "delete from ExtrPerItem where ((ExtrPerItem.ItemNr)=" & DVZahl & ")"
             Try
