@@ -500,7 +500,7 @@ Module ModContainer
             sqlR.Close()
         End If
         Dim HeuteVan As Date = StringToDate(Schichtw)
-        sqlite_cmd.CommandText = "SELECT min(StockIn.ID) AS LetzteID FROM StockIn WHERE ZeitDatum = @HeuteVan "
+        sqlite_cmd.CommandText = "SELECT min(StockIn.ID) AS LetzteID FROM StockIn WHERE DatumZeit = @HeuteVan "
         sqlite_cmd.Parameters.Clear()
         ' The shift value is converted to a date and then back to text before it is matched.
         sqlite_cmd.Parameters.AddWithValue("@HeuteVan", CStr(HeuteVan))
